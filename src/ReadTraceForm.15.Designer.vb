@@ -1,0 +1,54 @@
+Partial Class ReadTraceForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SaveFileDialog2 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ViewTraceSaveToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PictureToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripDropDownButton1 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ViewTrace1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace8ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace9ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripDropDownButton2 As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents Trace1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace8ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace9ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Trace10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenViewTraceFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveViewTraceFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ViewTrace1ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace2ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace2ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace3ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace3ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace4ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace4ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace5ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace5ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace6ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace6ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace7ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace7ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace8ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace8ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace9ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace9ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace10ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace10ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace1ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewTrace2ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,34 @@
+Public Class SaveTypeForm
+
+    Private Sub SelectSaveOkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectSaveOkButton.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' AutoCheck is off, so this handler keeps exactly one button checked and writes both settings
+    ''' itself.
+    ''' </summary>
+    Private Sub NormalRadioButton_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles NormalRadioButton.Enter
+        ' Entering the button that is already selected changes nothing.
+        If NormalRadioButton.Checked = False Then
+            NormalRadioButton.Checked = True
+            SaveTonerRadioButton.Checked = False
+
+
+            My.Settings.selectnormal = True
+            My.Settings.selectsavetoner = False
+        End If
+    End Sub
+
+    Private Sub SaveTonerRadioButton_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveTonerRadioButton.Enter
+        If SaveTonerRadioButton.Checked = False Then
+            NormalRadioButton.Checked = False
+            SaveTonerRadioButton.Checked = True
+
+
+            My.Settings.selectnormal = False
+            My.Settings.selectsavetoner = True
+        End If
+    End Sub
+
+End Class
