@@ -4,20 +4,6 @@ Imports System.Math
 Partial Public Class GetTrace
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Trace Mode
-    ''' </summary>
-    Const VIEW As Integer = 3, BLANK As Integer = 4
-    ''' <summary>
-    ''' Trace Detection
-    ''' </summary>
-    Const NORMAL As Integer = 0, POSITIVE As Integer = 1, NEGATIVE As Integer = 2
-    ''' <summary>
-    ''' Mode codes VIEW and BLANK reuse the values 3 and 4 of SAMPLE and AVERAGE, so a TraStat entry
-    ''' is read by its column: column 0 holds a mode code and column 1 a detector code.
-    ''' </summary>
-    Const SAMPLE As Integer = 3, AVERAGE As Integer = 4, QUASI As Integer = 5, EAVERAGE As Integer = 6
-
 #Region "Trace"
     Private Sub TrcViewRadioButton_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tra1ViewRadioButton.CheckedChanged, Tra2ViewRadioButton.CheckedChanged, Tra4ViewRadioButton.CheckedChanged, Tra3ViewRadioButton.CheckedChanged
         Dim TS As String

@@ -5,10 +5,6 @@ Partial Public Class GetTrace
 
 #Region "Variables"
 
-    ''' <summary>
-    ''' Divisor applied to each raw two-byte trace sample.
-    ''' </summary>
-    Const PEAKEXC_MAXVALUE As Double = 100.0
 
 #End Region
 
@@ -241,7 +237,7 @@ Partial Public Class GetTrace
     ''' Returns "" when ConnectFlag is False or on a write, and returns Nothing after an exception.
     ''' sendflag is left unchanged when ConnectFlag is False.
     ''' </summary>
-    Function SendCommand(ByVal commandstring As String, ByVal selectcase As Boolean, ByRef sendflag As Boolean) As String
+    Function SendCommand(ByVal commandstring As String, ByVal selectcase As Boolean, Optional ByRef sendflag As Boolean = False) As String
         'Send data and return value to other function 
         'commandstring = input command 
         'selectcase = false: "Write only" , selectcase=true: "Query" 

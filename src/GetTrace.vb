@@ -153,6 +153,23 @@ Partial Public Class GetTrace
     Const AVERAGE As Integer = 4
     Const QUASI As Integer = 5
     Const EAVERAGE As Integer = 6
+    ' The same codes by name, as TraStat stores them
+    Enum TraceStates
+        Clear_Write = CLEAN
+        Max_Hold = GetTrace.MAX_HOLD
+        Min_Hold = GetTrace.MIN_HOLD
+        View = GetTrace.VIEW
+        Blank = GetTrace.BLANK
+    End Enum
+    Enum DetectStates
+        Normal = GetTrace.NORMAL
+        Positive_Peak = POSITIVE
+        Negative_Peak = NEGATIVE
+        Sampling = SAMPLE
+        Average = GetTrace.AVERAGE
+        Quasi_Peak = QUASI
+        EAverage = GetTrace.EAVERAGE
+    End Enum
 
     ' Marker
 

@@ -2,6 +2,9 @@ Imports System.Net.Sockets
 Imports System.Drawing
 Imports System.Text
 
+Public Delegate Sub Image930UpdateDelegate(ByVal bmp As Bitmap)
+Public Delegate Sub Image930StateDelegate(ByVal state As Boolean)
+
 Public Class ImageRead930Class
     Private imageUpdateCallBack As Image930UpdateDelegate
     Private imageStateCallBack As Image930StateDelegate

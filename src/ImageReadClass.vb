@@ -3,6 +3,9 @@ Imports System.Threading
 Imports System.Net.Sockets
 Imports System.Drawing
 
+Public Delegate Sub ImageUpdateDelegate(ByVal bmp As Bitmap)
+Public Delegate Sub ImageStateDelegate(ByVal state As Boolean)
+
 Public Class ImageReadClass
 
     Private imageUpdateCallBack As ImageUpdateDelegate

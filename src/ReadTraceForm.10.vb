@@ -4,7 +4,6 @@ Partial Public Class ReadTraceForm
     Inherits System.Windows.Forms.Form
 
     Private Const FREQ_MAXVALUE As Double = 3000
-    Private Const LIMITLINE_COUNT As Double = 100
 
     Friend WithEvents OpenProbeFactorFileDialog As System.Windows.Forms.OpenFileDialog
 
@@ -187,7 +186,7 @@ Partial Public Class ReadTraceForm
 
     End Sub
 
-    Private Sub OpenProbeFactorButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenProbeFactorButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenProbeFactorButton.Click
         Try
             If OpenProbeFactorFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
                 If OpenProbeFactorFileDialog.FileName <> "" Then
@@ -228,6 +227,9 @@ Partial Public Class ReadTraceForm
                     End While
                     file.Close()
                     openFactorDataFlag = False
+                    ' Mono keeps the current cell in edit mode with its text from before the load, which
+                    ' the panel's VisibleChanged would write back; ending the edit shows the loaded value.
+                    ProbeFactorDataGridView.CancelEdit()
                 End If
 
             End If

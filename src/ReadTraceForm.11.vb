@@ -20,9 +20,6 @@ Partial Public Class ReadTraceForm
     Const MAIN_SHIFT_Y As Integer = 32
 #End Region
 
-#Region "Custom Constants"
-    Const LIMITLINE_COUNT As Double = 100
-#End Region
 
 #Region "Factor Treat"
 
@@ -30,7 +27,7 @@ Partial Public Class ReadTraceForm
     ''' Writes the probe-factor table as "frequency,amplitude," lines under a header line,
     ''' overwriting the chosen file.
     ''' </summary>
-    Private Sub SaveProbeFactorButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveProbeFactorButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveProbeFactorButton.Click
         Try
             If SaveFileDialogProbeFactor.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim filename As String = SaveFileDialogProbeFactor.FileName()
@@ -62,7 +59,7 @@ Partial Public Class ReadTraceForm
     ''' Replaces the cable-loss table with the numeric rows of a CSV file in the save format. Lines
     ''' that are malformed or non-numeric are skipped.
     ''' </summary>
-    Private Sub OpenCableLossButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenCableLossButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenCableLossButton.Click
         Try
             If OpenCableLossFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim filename As String = OpenCableLossFileDialog.FileName()
@@ -104,6 +101,9 @@ Partial Public Class ReadTraceForm
                     End While
                     reader2.Close()
                     openFactorDataFlag = False
+                    ' Mono keeps the current cell in edit mode with its text from before the load, which
+                    ' the panel's VisibleChanged would write back; ending the edit shows the loaded value.
+                    CableLossDataGridView.CancelEdit()
                 End If
             End If
         Catch minfo As Exception
@@ -121,7 +121,7 @@ Partial Public Class ReadTraceForm
         Me.CableLossDataGridView.Rows(Me.CableLossDataGridView.Rows.Count - 1).HeaderCell.Value = "---"
     End Sub
 
-    Private Sub SaveCableLossButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveCableLossButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveCableLossButton.Click
         Try
             If SaveCableLossFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim filename As String = SaveCableLossFileDialog.FileName()
@@ -148,7 +148,7 @@ Partial Public Class ReadTraceForm
     ''' <summary>
     ''' Same as the cable-loss load, but for the preamp table.
     ''' </summary>
-    Private Sub OpenPreampFactorButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenPreampFactorButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenPreampFactorButton.Click
         Try
             If OpenPreampFactorFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim filename As String = OpenPreampFactorFileDialog.FileName()
@@ -182,6 +182,9 @@ Partial Public Class ReadTraceForm
                     End While
                     reader2.Close()
                     openFactorDataFlag = False
+                    ' Mono keeps the current cell in edit mode with its text from before the load, which
+                    ' the panel's VisibleChanged would write back; ending the edit shows the loaded value.
+                    PreampFactorDataGridView.CancelEdit()
                 End If
             End If
         Catch minfo As Exception
@@ -194,7 +197,7 @@ Partial Public Class ReadTraceForm
         End If
     End Sub
 
-    Private Sub SavePreampFactorButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SavePreampFactorButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SavePreampFactorButton.Click
         Try
             If SavePreampFactorFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Dim filename As String = SavePreampFactorFileDialog.FileName()
@@ -385,7 +388,7 @@ Partial Public Class ReadTraceForm
 
 #Region "Add peak"
 
-    Private Sub OpenIntervalCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenIntervalCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenIntervalCheckBox.CheckedChanged
         ' The peak button is usable only while the interval markers and band are shown.
         If Me.OpenIntervalCheckBox.Checked Then
             Me.AddPeakButton.Enabled = True
@@ -403,12 +406,12 @@ Partial Public Class ReadTraceForm
     ''' <summary>
     ''' Shared by both markers, so sender decides which one moves.
     ''' </summary>
-    Private Sub Interval_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Interval_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles IntervalX1PictureBox.MouseDown, IntervalX2PictureBox.MouseDown
         Interval_pos = e
     End Sub
 
     Private Sub Interval_MouseMove(ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.MouseEventArgs)
+        ByVal e As System.Windows.Forms.MouseEventArgs) Handles IntervalX1PictureBox.MouseMove, IntervalX2PictureBox.MouseMove
         Dim Interval As Control
         Dim x As Integer
         Dim gripHeight As Integer
@@ -451,14 +454,14 @@ Partial Public Class ReadTraceForm
     ''' edges.
     ''' </summary>
     Private Sub IntervalPink_MouseDown(ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.MouseEventArgs)
+        ByVal e As System.Windows.Forms.MouseEventArgs) Handles IntervalPinkPictureBox.MouseDown
         IntervalPink_pos = e
         Me.IntervalX1PictureBox.Visible = False
         Me.IntervalX2PictureBox.Visible = False
     End Sub
 
     Private Sub IntervalPink_MouseUp(ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.MouseEventArgs)
+        ByVal e As System.Windows.Forms.MouseEventArgs) Handles IntervalPinkPictureBox.MouseUp
         ' The markers are snapped to the band's edges, keeping their left/right order. Only the
         ' X2-right branch clamps the left edge to MAIN_SHIFT_X. When the markers coincide, they
         ' are shown again unmoved.
@@ -479,7 +482,7 @@ Partial Public Class ReadTraceForm
     End Sub
 
     Private Sub IntervalPink_MouseMove(ByVal sender As Object, _
-        ByVal e As System.Windows.Forms.MouseEventArgs)
+        ByVal e As System.Windows.Forms.MouseEventArgs) Handles IntervalPinkPictureBox.MouseMove
         Dim IntervalPink As Control
         Dim x As Integer
         IntervalPink = CType(sender, Control)
@@ -502,7 +505,7 @@ Partial Public Class ReadTraceForm
 
     End Sub
 
-    Private Sub AddPeakButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddPeakButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddPeakButton.Click
         ' Passes the trace array, LastTraReadCounter - 1 and the stored RBW value.
         WidePeakSearch(Me.TraDataValue, LastTraReadCounter - 1, Me.RBWValue)
     End Sub

@@ -376,7 +376,7 @@ Partial Public Class ReadTraceForm
 
     End Function
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         DataLabel.Text = "Data: " + Now.ToString("yyyy-MM-dd") + "     Time: " + Now.ToString("HH : mm : ss")
     End Sub
 
@@ -388,20 +388,28 @@ Partial Public Class ReadTraceForm
         e.Handled = True
     End Sub
 
-    Private Sub EMIFolderTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub EMIFolderTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles EMIFolderTextBox.KeyDown
         e.Handled = True
     End Sub
 
-    Private Sub OpenFolderButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenFolderButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFolderButton.Click
+        '的到DIR盘
+        If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            EMIFolderTextBox.Text = FolderBrowserDialog1.SelectedPath
+            FillLimitMenus()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Refills the standard and additional limit-file menus from the limit folder's *.csv files.
+    ''' </summary>
+    Public Function FillLimitMenus()
         Dim str As String
         Dim flag As Boolean = False
         Dim str2 As String
         Dim num As Integer
 
-        '的到DIR盘
-        If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            EMIFolderTextBox.Text = FolderBrowserDialog1.SelectedPath
-
+        If IO.Directory.Exists(EMIFolderTextBox.Text) Then
             '目录电量的第一层
             RadiationMenuItem11.DropDownItems.Clear()
             AddRadiationMenuItem11.DropDownItems.Clear()
@@ -435,9 +443,8 @@ Partial Public Class ReadTraceForm
             Dim filst = My.Computer.FileSystem.GetFiles(EMIFolderTextBox.Text, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
 
             For Each foundFile As String In filst
-                ' Only the first occurrence of the folder prefix is removed, leaving the bare file
-                ' name.
-                str = Replace(foundFile, EMIFolderTextBox.Text + "\", "", 1)
+                ' The bare file name; GetFiles joins with "/" under Mono, so "\" cannot be cut off.
+                str = IO.Path.GetFileName(foundFile)
                 ' The two characters after "EN550" pick the submenu, e.g. "EN55022_Radiation.csv"
                 ' gives "22". Names containing "Radiation" go to the radiation list, others to
                 ' conduction, and unmatched codes go to Other.
@@ -505,9 +512,10 @@ Partial Public Class ReadTraceForm
                 End If
             Next
         End If
-    End Sub
+        Return Nothing
+    End Function
 
-    Private Sub AddLimitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddLimitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddLimitButton.Click
         LimitSetForm.ShowDialog()
     End Sub
 
@@ -545,13 +553,13 @@ Partial Public Class ReadTraceForm
         Return Nothing
     End Function
 
-    Private Sub ModeNameComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ModeNameComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModeNameComboBox.SelectedIndexChanged
         ShowModeNameLabel()
         ModeNameDescriptionLabel.Text = ReturnDescription(EMIFolderTextBox.Text + "\" + ModeNameComboBox.Text)
         ReDrawLimit()
     End Sub
 
-    Private Sub AdditionalComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AdditionalComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AdditionalComboBox.SelectedIndexChanged
         AdditionalLabel.Text = ReturnDescription(EMIFolderTextBox.Text + "\" + AdditionalComboBox.Text)
         ReDrawLimit()
 

@@ -321,7 +321,7 @@ Partial Public Class ReadTraceForm
     End Function
 
     '//===============================================
-    Private Sub ReflevelTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ReflevelTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ReflevelTextBox.KeyPress
 
         ' Allows digits, control keys such as Backspace, and a minus sign. A decimal point is
         ' allowed only when the text is non-empty and has none yet.
@@ -334,7 +334,7 @@ Partial Public Class ReadTraceForm
     End Sub
 
     '//===============================================
-    Private Sub ReflevelTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReflevelTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReflevelTextBox.TextChanged
 
         ' The text is compared with the numbers late-bound, so it is clamped to
         ' AMP_MINVALUE..AMP_MAXVALUE as soon as it parses. A lone "-" does not parse and is left

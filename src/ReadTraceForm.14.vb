@@ -372,7 +372,7 @@ Partial Public Class ReadTraceForm
 
     End Function
 
-    Private Sub ReflevelTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ReflevelTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReflevelTextBox.Leave
 
 
         If RefValueLabel.Text = "--" Then
@@ -395,14 +395,14 @@ Partial Public Class ReadTraceForm
     ''' The flag marks a change made by the user, so SelectedIndexChanged redraws only for user
     ''' selections and not for changes made in code.
     ''' </summary>
-    Private Sub ScaleComboBox_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ScaleComboBox_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScaleComboBox.SelectionChangeCommitted
 
         ScaleChangeFlag = True
 
 
     End Sub
 
-    Private Sub ScaleComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ScaleComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScaleComboBox.SelectedIndexChanged
 
         If ScaleChangeFlag = True Then
 
@@ -491,10 +491,10 @@ Partial Public Class ReadTraceForm
     End Function
 
 
-    Private Sub EditFreqTextBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditFreq20TextBox.Enter, EditFreq19TextBox.Enter, EditFreq18TextBox.Enter, EditFreq17TextBox.Enter, EditFreq16TextBox.Enter, EditFreq15TextBox.Enter, EditFreq14TextBox.Enter
+    Private Sub EditFreqTextBox_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditFreq20TextBox.Enter, EditFreq19TextBox.Enter, EditFreq18TextBox.Enter, EditFreq17TextBox.Enter, EditFreq16TextBox.Enter, EditFreq15TextBox.Enter, EditFreq14TextBox.Enter, EditFreq13TextBox.Enter, EditFreq12TextBox.Enter, EditFreq11TextBox.Enter, EditFreq10TextBox.Enter, EditFreq9TextBox.Enter, EditFreq8TextBox.Enter, EditFreq7TextBox.Enter, EditFreq6TextBox.Enter, EditFreq5TextBox.Enter, EditFreq4TextBox.Enter, EditFreq3TextBox.Enter, EditFreq2TextBox.Enter, EditFreq1TextBox.Enter
 
     End Sub
-    Private Sub EditFreqTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditFreq20TextBox.Leave, EditFreq19TextBox.Leave, EditFreq18TextBox.Leave, EditFreq17TextBox.Leave, EditFreq16TextBox.Leave, EditFreq15TextBox.Leave, EditFreq14TextBox.Leave
+    Private Sub EditFreqTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditFreq20TextBox.Leave, EditFreq19TextBox.Leave, EditFreq18TextBox.Leave, EditFreq17TextBox.Leave, EditFreq16TextBox.Leave, EditFreq15TextBox.Leave, EditFreq14TextBox.Leave, EditFreq13TextBox.Leave, EditFreq12TextBox.Leave, EditFreq11TextBox.Leave, EditFreq10TextBox.Leave, EditFreq9TextBox.Leave, EditFreq8TextBox.Leave, EditFreq7TextBox.Leave, EditFreq6TextBox.Leave, EditFreq5TextBox.Leave, EditFreq4TextBox.Leave, EditFreq3TextBox.Leave, EditFreq2TextBox.Leave, EditFreq1TextBox.Leave
 
         Dim DataStrName As String
         Dim index As Integer

@@ -41,7 +41,7 @@ Partial Public Class ReadTraceForm
             Next
         Next
     End Sub
-    Private Sub ProbeFactorGroupBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ProbeFactorGroupBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ProbeFactorGroupBox.VisibleChanged
         ' When the box is hidden during an edit, the typed text is written into the cell so that
         ' it is not lost.
         If StartFormFlag = True And ProbeFactorGroupBox.Visible = False And ProbeFactorDataGridView.NewRowIndex > 0 Then ProbeFactorDataGridView.CurrentCell.Value = ProbeFactorDataGridView.CurrentCell.EditedFormattedValue
@@ -79,7 +79,7 @@ Partial Public Class ReadTraceForm
     End Sub
 
 
-    Private Sub CableLossGroupBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CableLossGroupBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CableLossGroupBox.VisibleChanged
         If StartFormFlag = True And CableLossGroupBox.Visible = False And CableLossDataGridView.NewRowIndex > 0 Then CableLossDataGridView.CurrentCell.Value = CableLossDataGridView.CurrentCell.EditedFormattedValue
         If CableLossGroupBox.Visible = True Then
             If CableLossDataGridView.RowCount > 2 Then CableLossDataSort()
@@ -257,7 +257,7 @@ Partial Public Class ReadTraceForm
             Next
         Next
     End Sub
-    Private Sub PreampFactorGroupBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PreampFactorGroupBox_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreampFactorGroupBox.VisibleChanged
         If StartFormFlag = True And PreampFactorGroupBox.Visible = False And PreampFactorDataGridView.NewRowIndex > 0 Then PreampFactorDataGridView.CurrentCell.Value = PreampFactorDataGridView.CurrentCell.EditedFormattedValue
         If PreampFactorGroupBox.Visible = True Then
             If PreampFactorDataGridView.RowCount > 2 Then PreampFactorDataSort()

@@ -173,7 +173,7 @@ Partial Public Class ReadTraceForm
     ''' <summary>
     ''' Empties all thirteen report fields in one step.
     ''' </summary>
-    Private Sub ButtonClean_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ButtonClean_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonClean.Click
         ClientTextBox.Text = ""
         DistanceTextBox.Text = ""
         ModelTextBox.Text = ""
@@ -194,7 +194,7 @@ Partial Public Class ReadTraceForm
     ''' only when the box already holds text with no ".". The check reads the whole text, not the
     ''' caret position.
     ''' </summary>
-    Private Sub TemperatureTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TemperatureTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TemperatureTextBox.KeyPress
         ' sender.text is resolved at run time, so this handler only works on controls that have a
         ' Text property.
         If Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse ((e.KeyChar = "-") OrElse ((sender.text.IndexOf(".") = -1) AndAlso (sender.text <> "") AndAlso (e.KeyChar = "."))) Then
@@ -207,7 +207,7 @@ Partial Public Class ReadTraceForm
     ''' <summary>
     ''' Same rule as the temperature box, but "-" is rejected.
     ''' </summary>
-    Private Sub TitleTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub TitleTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles HumidityTextBox.KeyPress, PowerVTextBox.KeyPress, PowerHzTextBox.KeyPress
         If Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse ((sender.text.IndexOf(".") = -1) AndAlso (sender.text <> "") AndAlso (e.KeyChar = ".")) Then
             e.Handled = False
         Else

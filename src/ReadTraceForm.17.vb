@@ -42,7 +42,7 @@ Partial Public Class ReadTraceForm
         Return Nothing
     End Function
 
-    Private Sub AdditionalCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AdditionalCheckBox_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AdditionalCheckBox.CheckedChanged
         ' The limit is redrawn before the controls change state.
         ReDrawLimit()
         If (AdditionalCheckBox.Checked = True) Then
@@ -89,7 +89,7 @@ Partial Public Class ReadTraceForm
         Return Nothing
     End Function
 
-    Private Sub FailMaskComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FailMaskComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FailMaskComboBox.SelectedIndexChanged
         ShowModeNameLabel()
     End Sub
 
@@ -116,7 +116,7 @@ Partial Public Class ReadTraceForm
 
 #Region "Word Report"
 
-    Private Sub WebToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub WebToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WebToolStripButton.Click
         SaveRTF()
     End Sub
 

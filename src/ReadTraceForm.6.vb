@@ -46,7 +46,7 @@ Partial Public Class ReadTraceForm
     ''' Shared by the probe factor, cable loss and preamp factor buttons. sender.name picks which
     ''' one, so those control names must stay as written here.
     ''' </summary>
-    Private Sub ProbeFactorToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub ProbeFactorToolStripButton_Click(sender As Object, e As EventArgs) Handles ProbeFactorToolStripButton.Click, CableLossToolStripButton.Click, PreampFactorToolStripButton.Click
         '判斷LimitLine開啟時傳送START按鈕狀態改變
         If LimitLineCounter >= 2 AndAlso SettingToolStripButton.Checked = True Then
             StartToolStripButton.Enabled = True
@@ -146,7 +146,7 @@ Partial Public Class ReadTraceForm
         Me.Update()
     End Sub
 
-    Private Sub PeakTableToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub PeakTableToolStripButton_Click(sender As Object, e As EventArgs) Handles PeakTableToolStripButton.Click
         ' Any exception from CheckDataGridViewData or the grid fills skips the rest of the
         ' handler, leaving panels in whatever state they reached.
         Try
@@ -221,7 +221,7 @@ Partial Public Class ReadTraceForm
         End Try
 
     End Sub
-    Private Sub EditPeakTableToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub EditPeakTableToolStripButton_Click(sender As Object, e As EventArgs) Handles EditPeakTableToolStripButton.Click
         Try
             '確認是否需將TextBox資料輸入至排序用陣列
             CheckDataGridViewData()

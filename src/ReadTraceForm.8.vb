@@ -301,7 +301,7 @@ Partial Public Class ReadTraceForm
     End Sub
 
 
-    Private Sub EditFreqTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EditFreq20TextBox.KeyPress, EditFreq19TextBox.KeyPress, EditFreq18TextBox.KeyPress, EditFreq17TextBox.KeyPress, EditFreq16TextBox.KeyPress, EditFreq15TextBox.KeyPress, EditFreq14TextBox.KeyPress
+    Private Sub EditFreqTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EditFreq20TextBox.KeyPress, EditFreq19TextBox.KeyPress, EditFreq18TextBox.KeyPress, EditFreq17TextBox.KeyPress, EditFreq16TextBox.KeyPress, EditFreq15TextBox.KeyPress, EditFreq14TextBox.KeyPress, EditFreq13TextBox.KeyPress, EditFreq12TextBox.KeyPress, EditFreq11TextBox.KeyPress, EditFreq10TextBox.KeyPress, EditFreq9TextBox.KeyPress, EditFreq8TextBox.KeyPress, EditFreq7TextBox.KeyPress, EditFreq6TextBox.KeyPress, EditFreq5TextBox.KeyPress, EditFreq4TextBox.KeyPress, EditFreq3TextBox.KeyPress, EditFreq2TextBox.KeyPress, EditFreq1TextBox.KeyPress
         ' This allows digits and control keys, plus a single "." only after at least one
         ' character.
         If Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar) OrElse (sender.text.IndexOf(".") = -1 AndAlso sender.text <> "" AndAlso e.KeyChar = ".") Then
@@ -313,7 +313,7 @@ Partial Public Class ReadTraceForm
 
     End Sub
 
-    Private Sub EditFreqTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditFreq20TextBox.TextChanged, EditFreq19TextBox.TextChanged, EditFreq18TextBox.TextChanged, EditFreq17TextBox.TextChanged, EditFreq16TextBox.TextChanged, EditFreq15TextBox.TextChanged, EditFreq14TextBox.TextChanged
+    Private Sub EditFreqTextBox_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditFreq20TextBox.TextChanged, EditFreq19TextBox.TextChanged, EditFreq18TextBox.TextChanged, EditFreq17TextBox.TextChanged, EditFreq16TextBox.TextChanged, EditFreq15TextBox.TextChanged, EditFreq14TextBox.TextChanged, EditFreq13TextBox.TextChanged, EditFreq12TextBox.TextChanged, EditFreq11TextBox.TextChanged, EditFreq10TextBox.TextChanged, EditFreq9TextBox.TextChanged, EditFreq8TextBox.TextChanged, EditFreq7TextBox.TextChanged, EditFreq6TextBox.TextChanged, EditFreq5TextBox.TextChanged, EditFreq4TextBox.TextChanged, EditFreq3TextBox.TextChanged, EditFreq2TextBox.TextChanged, EditFreq1TextBox.TextChanged
         Dim sendername() As Char = sender.Name
         Dim pixel As Integer
         Dim MarkPicPoint As System.Drawing.Point

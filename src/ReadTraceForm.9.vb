@@ -10,9 +10,9 @@ Partial Public Class ReadTraceForm
     Friend WithEvents CableLossDataGridView As System.Windows.Forms.DataGridView
     Friend WithEvents PreampFactorDataGridView As System.Windows.Forms.DataGridView
 
-    Dim FreqStartValue#, FreqStartSetValue#, FreqStopSetValue#
+    Dim FreqStartValue#
     Private openFactorDataFlag As Boolean
-    Private Sub Ctl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Ctl_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Peak1PictureBox.MouseMove, Peak2PictureBox.MouseMove, Peak3PictureBox.MouseMove, Peak4PictureBox.MouseMove, Peak5PictureBox.MouseMove, Peak6PictureBox.MouseMove, Peak7PictureBox.MouseMove, Peak8PictureBox.MouseMove, Peak9PictureBox.MouseMove, Peak10PictureBox.MouseMove, Peak11PictureBox.MouseMove, Peak12PictureBox.MouseMove, Peak13PictureBox.MouseMove, Peak14PictureBox.MouseMove, Peak15PictureBox.MouseMove, Peak16PictureBox.MouseMove, Peak17PictureBox.MouseMove, Peak18PictureBox.MouseMove, Peak19PictureBox.MouseMove, Peak20PictureBox.MouseMove
         Dim CtlSender As Control = sender
         Dim MesgStr = CtlSender.Name
         Dim HZperDot#
@@ -60,13 +60,13 @@ Partial Public Class ReadTraceForm
     End Sub
 #Region "基数表"
     Private WithEvents EditingControl As DataGridViewTextBoxEditingControl
-    Private Sub GridView_rowAdd(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs)
+    Private Sub GridView_rowAdd(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsAddedEventArgs) Handles ProbeFactorDataGridView.RowsAdded, CableLossDataGridView.RowsAdded, PreampFactorDataGridView.RowsAdded
         ' While openFactorDataFlag is set, rows added by loading are left as they are.
         If openFactorDataFlag = True Then Exit Sub
-        ' Count 2 is one filled row plus the grid's new-row placeholder. The test passes if any of
-        ' the three grids has that count, but only the grid whose toolbar button is checked is
-        ' changed.
-        If ProbeFactorDataGridView.Rows.Count = 2 Or CableLossDataGridView.Rows.Count = 2 Or PreampFactorDataGridView.Rows.Count = 2 Then
+        ' Only the grid whose toolbar button is checked is changed, and only for its own rows.
+        If sender IsNot ActiveFactorGrid() Then Exit Sub
+        ' Count 2 is one filled row plus the grid's new-row placeholder.
+        If sender.Rows.Count = 2 Then
             If ProbeFactorToolStripButton.Checked = True Then
                 ' Empty cells become 0 so later numeric reads of the row see a value.
                 If ProbeFactorDataGridView(0, (e.RowIndex - 1)).Value = Nothing Then
@@ -124,10 +124,12 @@ Partial Public Class ReadTraceForm
         End If
 
     End Sub
-    Private Sub GridView_rowRemove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs)
+    Private Sub GridView_rowRemove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles ProbeFactorDataGridView.RowsRemoved, CableLossDataGridView.RowsRemoved, PreampFactorDataGridView.RowsRemoved
         If openFactorDataFlag = True Then Exit Sub
+        If sender IsNot ActiveFactorGrid() Then Exit Sub
         ' Removing row 0 raises this handler again with a count of 1, which stops further removal.
-        If ProbeFactorDataGridView.Rows.Count = 2 Or CableLossDataGridView.Rows.Count = 2 Or PreampFactorDataGridView.Rows.Count = 2 Then
+        ' The new-row placeholder cannot be removed (Mono raises this while creating the grid).
+        If sender.Rows.Count = 2 AndAlso Not sender.Rows(0).IsNewRow Then
             If ProbeFactorToolStripButton.Checked = True Then
                 ProbeFactorDataGridView.Rows.RemoveAt(0)
             ElseIf CableLossToolStripButton.Checked = True Then
@@ -140,7 +142,7 @@ Partial Public Class ReadTraceForm
     End Sub
 #Region "鼠标检测"
 #End Region
-    Private Sub GridView_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs)
+    Private Sub GridView_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles ProbeFactorDataGridView.EditingControlShowing, CableLossDataGridView.EditingControlShowing, PreampFactorDataGridView.EditingControlShowing
         Dim FreqColumn, FreqCurrentColumn As Integer
         If ProbeFactorToolStripButton.Checked = True Then
             FreqColumn = ProbeFactorDataGridView.CurrentCell.ColumnIndex

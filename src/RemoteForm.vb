@@ -24,6 +24,14 @@ Public Class RemoteForm
     ''' imageInstance and imageUpdateThread must exist before Load runs. The delegates are
     ''' registered before the thread starts, so its first callback has a target.
     ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        imageBmp = New Bitmap(800, 600)
+        imageInstance = New ImageReadClass
+        imageUpdateThread = New Thread(AddressOf imageInstance.readBMP)
+        imageUpdateThread.IsBackground = True
+    End Sub
+
     Private Sub RemoteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         AddHandler JPGPictureBox9330.Paint, AddressOf JPGPictureBox9330_Paint
         imageInstance.registerUpdateDelegate(AddressOf updateBMP)
@@ -35,7 +43,7 @@ Public Class RemoteForm
     ''' <summary>
     ''' This only clears connectFlag; the thread is not joined.
     ''' </summary>
-    Private Sub RemoteForm_Closing(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RemoteForm_Closing(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         StopConnectThread()
         Console.WriteLine("Closing")
     End Sub

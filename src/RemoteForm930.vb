@@ -12,6 +12,14 @@ Public Class RemoteForm930
     Dim imageUpdateThread As Thread
     Public imageUpdateControlFlag As Boolean
     Public moveControlFlag As Boolean
+    Public Sub New()
+        InitializeComponent()
+        imageBmp = New Bitmap(800, 600)
+        imageInstance = New ImageRead930Class
+        imageUpdateThread = New Thread(AddressOf imageInstance.readBMP)
+        imageUpdateThread.IsBackground = True
+    End Sub
+
     Private Sub RemoteForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         AddHandler JPGPictureBox.Paint, AddressOf JPGPictureBox_Paint
@@ -22,7 +30,7 @@ Public Class RemoteForm930
         imageUpdateThread.Start()
     End Sub
 
-    Private Sub RemoteForm_Closing(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RemoteForm_Closing(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.FormClosing
         StopConnectThread()
         Console.WriteLine("Closing")
     End Sub

@@ -1,0 +1,136 @@
+' Test helpers: start the instrument stand-in and the mail server on loopback, pump the
+' message loop, and answer the dialogs that the program's forms open.
+Imports System.Diagnostics
+Imports System.Net.Sockets
+Imports System.Threading
+
+Public Module Bench
+
+    Private instrument As Process
+    Private mail As Process
+    Private ReadOnly answers As New List(Of Func(Of Form, Boolean))
+    Private WithEvents answerTimer As System.Windows.Forms.Timer
+    ''' <summary>The texts of the message boxes that were closed, in order.</summary>
+    Public ReadOnly Shown As New List(Of String)
+
+    Public ReadOnly Property Root As String
+        Get
+            Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+            Do Until Directory.Exists(Path.Combine(dir, "stubs"))
+                dir = Path.GetDirectoryName(dir.TrimEnd("/"c))
+            Loop
+            Return dir
+        End Get
+    End Property
+
+    Public Function NewFolder() As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "minevia-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    ''' <summary>Starts the instrument stand-in of the given kind ("default" or "930").</summary>
+    Public Sub StartInstrument(Optional ByVal kind As String = "default")
+        If instrument IsNot Nothing Then StopInstrument()
+        instrument = Quiet(New ProcessStartInfo("mono", """" & Path.Combine(Root, "stubs/Instrument/bin/Debug/net48/Instrument.exe") & """ --kind " & kind))
+        WaitForPort(5025)
+    End Sub
+
+    Public Sub StopInstrument()
+        If instrument Is Nothing Then Return
+        instrument.Kill()
+        instrument.WaitForExit()
+        instrument = Nothing
+    End Sub
+
+    ''' <summary>Starts the SMTP server on 127.0.0.1:8025, keeping what it receives in a new Maildir.</summary>
+    Public Function StartMail() As String
+        If mail IsNot Nothing Then mail.Kill() : mail.WaitForExit()
+        Dim box As String = NewFolder()
+        mail = Quiet(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:8025 -c aiosmtpd.handlers.Mailbox " & box))
+        WaitForPort(8025)
+        Return box
+    End Function
+
+    ''' <summary>The messages that the mail server has kept in the Maildir.</summary>
+    Public Function Mails(ByVal box As String) As String()
+        Dim newDir As String = Path.Combine(box, "new")
+        If Not Directory.Exists(newDir) Then Return New String() {}
+        Return Directory.GetFiles(newDir).Select(Function(f) File.ReadAllText(f)).ToArray()
+    End Function
+
+    ''' <summary>Starts a server whose output is dropped and which ends with the test run.</summary>
+    Private Function Quiet(ByVal info As ProcessStartInfo) As Process
+        info.UseShellExecute = False
+        info.RedirectStandardOutput = True
+        info.RedirectStandardError = True
+        Dim p As Process = Process.Start(info)
+        p.BeginOutputReadLine()
+        p.BeginErrorReadLine()
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() If Not p.HasExited Then p.Kill()
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() If Not p.HasExited Then p.Kill()
+        Return p
+    End Function
+
+    Private Sub WaitForPort(ByVal port As Integer)
+        For i As Integer = 1 To 100
+            Try
+                Using c As New TcpClient("127.0.0.1", port)
+                    Return
+                End Using
+            Catch ex As SocketException
+                Thread.Sleep(100)
+            End Try
+        Next
+        Throw New TimeoutException("nothing listens on port " & port)
+    End Sub
+
+    ''' <summary>Runs the message loop for the given time.</summary>
+    Public Sub Pump(ByVal ms As Integer)
+        Dim until As Date = Date.Now.AddMilliseconds(ms)
+        Do
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop While Date.Now < until
+    End Sub
+
+    ''' <summary>Runs the message loop until the condition holds; false after the time is up.</summary>
+    Public Function WaitUntil(ByVal condition As Func(Of Boolean), Optional ByVal ms As Integer = 20000) As Boolean
+        Dim until As Date = Date.Now.AddMilliseconds(ms)
+        Do Until condition()
+            If Date.Now > until Then Return False
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Queues an answer for the next dialog that opens: it is given the open form and returns True
+    ''' once it has dealt with it. Message boxes with no answer queued are closed and their text kept.
+    ''' </summary>
+    Public Sub Answer(ByVal handler As Func(Of Form, Boolean))
+        answers.Add(handler)
+        StartAnswering()
+    End Sub
+
+    Public Sub StartAnswering()
+        If answerTimer Is Nothing Then
+            answerTimer = New System.Windows.Forms.Timer With {.Interval = 100}
+            answerTimer.Start()
+        End If
+    End Sub
+
+    Private Sub answerTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles answerTimer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If answers.Count > 0 Then
+                If answers(0)(f) Then answers.RemoveAt(0)
+            ElseIf f.GetType().Name = "MessageBoxForm" Then
+                Shown.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                f.Close()
+            End If
+        Next
+    End Sub
+
+End Module

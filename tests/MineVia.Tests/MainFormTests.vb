@@ -1,0 +1,30 @@
+Imports MineVia.My
+
+Public Class MainFormTests
+
+    <Fact>
+    Public Sub MenusOpenEachWindow()
+        Bench.StartInstrument()
+        MySettings.Default.pathfolder = Path.Combine(Bench.Root, "src", "Limit")
+        Dim main As MainForm = MyProject.Forms.MainForm
+        main.Show()
+        Dim opened As New List(Of String)
+        For Each item In {main.SettingEMailToolStripMenuItem, main.LimitLineToolStripMenuItem, main.AboutToolStripMenuItem}
+            Bench.Answer(Function(f)
+                             opened.Add(f.Name & If(TypeOf f Is AboutForm, " " & CType(f, AboutForm).VersionLabel.Text, ""))
+                             f.Close()
+                             Return True
+                         End Function)
+            item.PerformClick()
+        Next
+        Assert.Equal({"SettingEmailForm", "LimitSetForm", "AboutForm Version:3.0.0.0"}, opened)
+
+        For Each item In {main.GetTraceToolStripMenuItem, main.EMIPreTestToolStripMenuItem, main.RemoteToolStripMenuItem}
+            item.PerformClick()
+            Bench.Pump(200)
+        Next
+        Assert.Equal({"GetTrace", "ReadTraceForm", "RemoteForm"}, main.MdiChildren.Select(Function(f) f.Name).OrderBy(Function(n) n))
+        Assert.Empty(Bench.Shown)
+    End Sub
+
+End Class
