@@ -24,7 +24,7 @@ Partial Public Class GetTrace
 
         If LimitTraceSelectComboBox.Text <> "" Then
             ' "Trace3" splits into {"", "3"}, so element 1 holds the trace number and is converted
-            ' to Integer implicitly.
+            ' to Integer implicitly. Traces 1 to 4 are rows 0 to 3 of TraValue.
             Dim tempStrr() As String = Split(LimitTraceSelectComboBox.Text, "Trace")
             Dim LimitTraceNumber As Integer = tempStrr(1)
             ' Uses the current culture. Text that is not a number throws here, before any point is
@@ -33,7 +33,7 @@ Partial Public Class GetTrace
             ' Points 0 to 600 are the 601 points of one trace. The first point over the limit is
             ' enough.
             For pi = 0 To 600
-                If TraValue(LimitTraceNumber, pi) > LimitValue Then
+                If TraValue(LimitTraceNumber - 1, pi) > LimitValue Then
                     SendEmailTempBitmap = True
                     Exit For
                 End If

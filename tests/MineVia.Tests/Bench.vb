@@ -114,6 +114,26 @@ Public Module Bench
         StartAnswering()
     End Sub
 
+    ''' <summary>Answers the next file dialog with the given file name.</summary>
+    Public Sub AnswerFile(ByVal fileName As String)
+        Answer(Function(f)
+                   If f.GetType().Name <> "DialogForm" Then Return False
+                   Dim all As List(Of Control) = Descendants(f)
+                   all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+                   all.OfType(Of Button)().First(Function(b) {"Save", "Open", "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
+                   Return True
+               End Function)
+    End Sub
+
+    Public Function Descendants(ByVal parent As Control) As List(Of Control)
+        Dim all As New List(Of Control)
+        For Each c As Control In parent.Controls
+            all.Add(c)
+            all.AddRange(Descendants(c))
+        Next
+        Return all
+    End Function
+
     Public Sub StartAnswering()
         If answerTimer Is Nothing Then
             answerTimer = New System.Windows.Forms.Timer With {.Interval = 100}
