@@ -1031,11 +1031,12 @@ Partial Public Class ReadTraceForm
     End Sub
 
     ''' <summary>
-    ''' Saves the trace panel as PNG. The trace picture and its markers lie on the form over the
-    ''' panel, so they are drawn into the snapshot at their place. With SaveTypeForm's "save toner"
-    ''' choice the colours are inverted and the inverted panel colour turns white, as GetTrace does.
+    ''' Takes a picture of the trace panel as it is shown. Mono's DrawToBitmap paints a control
+    ''' without its children, so under Mono the panel is copied from the screen. Otherwise
+    ''' DrawToBitmap is used, and picture boxes lying on the form over the panel (not inside it)
+    ''' are drawn in at their place.
     ''' </summary>
-    Public Function SaveBitMap()
+    Private Function CaptureTracePanel() As Bitmap
         Dim panel As Control = SplitContainer1.Panel1
         Dim w As Integer = Math.Max(1, SplitContainer1.SplitterDistance - 1)
         Dim h As Integer = Math.Max(1, panel.Height)
@@ -1046,26 +1047,49 @@ Partial Public Class ReadTraceForm
         Dim overlays As New List(Of Control)
         Dim i As Integer
 
+        Me.Refresh()
+        origin = panel.PointToScreen(Point.Empty)
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            Try
+                gp = Graphics.FromImage(bm)
+                gp.CopyFromScreen(origin, Point.Empty, New Size(w, h))
+                gp.Dispose()
+                Return bm
+            Catch ex As Exception
+                ' Falls back to DrawToBitmap below.
+            End Try
+        End If
+
+        panel.DrawToBitmap(bm, New Rectangle(0, 0, w, h))
+        gp = Graphics.FromImage(bm)
+        overlays.Add(TracePictureBox)
+        For i = 1 To PEAK_COUNTER
+            overlays.AddRange(Me.Controls.Find("Peak" & i & "PictureBox", True))
+        Next
+        overlays.Add(IntervalPinkPictureBox)
+        overlays.Add(IntervalX1PictureBox)
+        overlays.Add(IntervalX2PictureBox)
+        For Each overlay As Control In overlays
+            Dim pb As PictureBox = TryCast(overlay, PictureBox)
+            If pb IsNot Nothing AndAlso pb.Visible AndAlso pb.Image IsNot Nothing AndAlso Not panel.Contains(pb) Then
+                p = pb.PointToScreen(Point.Empty)
+                gp.DrawImage(pb.Image, p.X - origin.X, p.Y - origin.Y, pb.Image.Width, pb.Image.Height)
+            End If
+        Next
+        gp.Dispose()
+        Return bm
+    End Function
+
+    ''' <summary>
+    ''' Saves the picture of the trace panel as PNG. With SaveTypeForm's "save toner" choice the
+    ''' colours are inverted and the inverted panel colour turns white, as GetTrace does.
+    ''' </summary>
+    Public Function SaveBitMap()
+        Dim bm As Bitmap = Nothing
+
         Try
-            panel.DrawToBitmap(bm, New Rectangle(0, 0, w, h))
-            gp = Graphics.FromImage(bm)
-            origin = panel.PointToScreen(Point.Empty)
-            overlays.Add(TracePictureBox)
-            For i = 1 To PEAK_COUNTER
-                overlays.AddRange(Me.Controls.Find("Peak" & i & "PictureBox", True))
-            Next
-            overlays.Add(IntervalPinkPictureBox)
-            overlays.Add(IntervalX1PictureBox)
-            overlays.Add(IntervalX2PictureBox)
-            For Each overlay As Control In overlays
-                Dim pb As PictureBox = TryCast(overlay, PictureBox)
-                If pb IsNot Nothing AndAlso pb.Visible AndAlso pb.Image IsNot Nothing AndAlso Not panel.Contains(pb) Then
-                    p = pb.PointToScreen(Point.Empty)
-                    gp.DrawImage(pb.Image, p.X - origin.X, p.Y - origin.Y, pb.Image.Width, pb.Image.Height)
-                End If
-            Next
-            gp.Dispose()
-            Me.Refresh()
+            ' The panel is taken before the dialogs open, so they are not in the picture.
+            bm = CaptureTracePanel()
 
             SaveTypeForm.ShowDialog()
             If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
@@ -1089,7 +1113,7 @@ Partial Public Class ReadTraceForm
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            bm.Dispose()
+            If bm IsNot Nothing Then bm.Dispose()
         End Try
         Return Nothing
     End Function
