@@ -409,7 +409,7 @@ Partial Public Class ReadTraceForm
 
     ''' <summary>
     ''' Redraws the trace picture from the data in hand, without reloading the limit file: grid,
-    ''' view traces, swept trace, limit lines, then the peak table that is open. rawBmp gets the
+    ''' swept trace, view traces, limit lines, then the peak table that is open. rawBmp gets the
     ''' same layers over the plain grid for the report.
     ''' </summary>
     Public Function DrawSweepTrace()
@@ -423,10 +423,10 @@ Partial Public Class ReadTraceForm
 
         FillTracePixelValue()
 
-        DrawTraceView(gbmp)
-        DrawTraceView(rawGbmp)
         DrawLastTraceDataView(gbmp)
         DrawLastTraceDataView(rawGbmp)
+        DrawTraceView(gbmp)
+        DrawTraceView(rawGbmp)
 
         DrawLimitLine(gbmp)
         DrawLimitLine(rawGbmp)
@@ -1009,12 +1009,18 @@ Partial Public Class ReadTraceForm
     End Sub
 
     ''' <summary>
-    ''' View Trace N shows or hides view trace N (the item checks itself on click).
+    ''' View Trace N shows or hides view trace N. The items check on click, but Mono does not do it
+    ''' for an item with a drop-down, so an item still showing the state before the click is
+    ''' toggled here.
     ''' </summary>
     Private Sub ViewTraceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewTrace1ToolStripMenuItem.Click, ViewTrace2ToolStripMenuItem.Click, ViewTrace3ToolStripMenuItem.Click, ViewTrace4ToolStripMenuItem.Click, ViewTrace5ToolStripMenuItem.Click, ViewTrace6ToolStripMenuItem.Click, ViewTrace7ToolStripMenuItem.Click, ViewTrace8ToolStripMenuItem.Click, ViewTrace9ToolStripMenuItem.Click, ViewTrace10ToolStripMenuItem.Click
-        Dim slot As Integer = MenuItemNumber(CType(sender, ToolStripItem).Name, "ViewTrace", "ToolStripMenuItem") - 1
+        Dim item As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
+        Dim slot As Integer = MenuItemNumber(item.Name, "ViewTrace", "ToolStripMenuItem") - 1
         If slot < 0 OrElse slot > 9 Then Exit Sub
-        ViewTraceToolStripMenuItemCheckedFlag(slot) = CType(sender, ToolStripMenuItem).Checked
+        If item.Checked = ViewTraceToolStripMenuItemCheckedFlag(slot) Then
+            item.Checked = Not item.Checked
+        End If
+        ViewTraceToolStripMenuItemCheckedFlag(slot) = item.Checked
         Try
             DrawSweepTrace()
         Catch ex As Exception
@@ -1051,6 +1057,8 @@ Partial Public Class ReadTraceForm
         origin = panel.PointToScreen(Point.Empty)
         If Type.GetType("Mono.Runtime") IsNot Nothing Then
             Try
+                ' Lets every child finish painting before the screen is read.
+                Application.DoEvents()
                 gp = Graphics.FromImage(bm)
                 gp.CopyFromScreen(origin, Point.Empty, New Size(w, h))
                 gp.Dispose()
