@@ -266,6 +266,8 @@ Partial Public Class GetTrace
         ' shorter than the form.
         Dim bm As New Bitmap(SplitContainer1.SplitterDistance - 1, Me.Height - 40)
         SplitContainer1.Panel1.DrawToBitmap(bm, New Rectangle(0, 0, SplitContainer1.SplitterDistance - 1, Me.Height - 40))
+        ' Mono's DrawToBitmap draws no child controls; the trace picture is added at its place.
+        TracePictureBox.DrawToBitmap(bm, TracePictureBox.Bounds)
         Dim gp As Graphics
         gp = Graphics.FromImage(bm)
         Me.Refresh()
@@ -354,7 +356,7 @@ Partial Public Class GetTrace
                 tempwrite.WriteLine("PeakThresholdValue:" & PeakThresholdTextBox.Text)
                 tempwrite.WriteLine("PeakExcursionValue:" & PeakExcursionTextBox.Text)
                 If PeakTrackCheckBox.Checked = True Then
-                    tempwrite.WriteLine("PeakTrack:Ture")
+                    tempwrite.WriteLine("PeakTrack:True")
                 Else
                     tempwrite.WriteLine("PeakTrack:False")
                 End If

@@ -43,7 +43,9 @@ Partial Public Class GetTrace
             ' Picture.png is written in the current directory, replacing any earlier file, before
             ' SendEmail runs.
             SplitContainer1.Panel1.DrawToBitmap(TempBitMap, New Rectangle(0, 0, SplitContainer1.SplitterDistance - 1, Me.Height - 40))
-            TempBitMap.Save(CurDir() + "\Picture.png", System.Drawing.Imaging.ImageFormat.Png)
+            ' Mono's DrawToBitmap draws no child controls; the trace picture is added at its place.
+            TracePictureBox.DrawToBitmap(TempBitMap, TracePictureBox.Bounds)
+            TempBitMap.Save(IO.Path.Combine(CurDir(), "Picture.png"), System.Drawing.Imaging.ImageFormat.Png)
             SettingEmailForm.SendEmail()
             Return True
         Else
@@ -113,12 +115,12 @@ Partial Public Class GetTrace
             Dim pii As Integer
             Dim Xstart As Integer
             Dim Xend As Integer
-            ' TraStat is indexed by trace number 1 to 4, while TraValue uses trace number minus 1.
+            ' TraStat and TraValue both take the trace number minus 1 as their row.
             For pii = 1 To 4
                 Dim ChannelPower As Double = 0
 
                 ' A trace whose TraStat column 0 holds 4 shows dashes and is not calculated.
-                If TraStat(pii, 0) = 4 Then
+                If TraStat(pii - 1, 0) = 4 Then
                     Me.Controls.Find("ChannelBWTr" & pii & "Label", True)(0).Text = "--"
                     Me.Controls.Find("ChPowerLabelTr" & pii & "Label", True)(0).Text = "--"
                 Else

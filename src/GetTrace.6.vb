@@ -240,9 +240,9 @@ Partial Public Class GetTrace
                     SendCommand(":DET SAMP", False, CmdFlag)
                 Case "RMS"
                     SendCommand(":DET AVER", False, CmdFlag)
-                Case "Qusai"
+                Case "Quasi-Peak"
                     SendCommand(":DET QPE", False, CmdFlag)
-                Case "Eaverage"
+                Case "EAVG"
                     SendCommand(":DET EAV", False, CmdFlag)
             End Select
 

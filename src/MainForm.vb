@@ -75,12 +75,12 @@ Public Class MainForm
         Dim other As Object
         If TypeOf caller Is RemoteForm930 Then other = RemoteForm Else other = RemoteForm930
         If caller IsNot Nothing Then caller.Close()
-        other.IP1TextBox.Text = ip1
-        other.IP2TextBox.Text = ip2
-        other.IP3TextBox.Text = ip3
-        other.IP4TextBox.Text = ip4
+        other.Controls.Find("IP1TextBox", True)(0).Text = ip1
+        other.Controls.Find("IP2TextBox", True)(0).Text = ip2
+        other.Controls.Find("IP3TextBox", True)(0).Text = ip3
+        other.Controls.Find("IP4TextBox", True)(0).Text = ip4
         ShowChild(other)
-        If connectFlag Then other.ClientButton.PerformClick()
+        If connectFlag Then other.Controls.Find("ClientButton", True)(0).PerformClick()
     End Sub
 
 End Class

@@ -500,11 +500,11 @@ Partial Public Class ReadTraceForm
                         OtherMenuItem.DropDownItems.Add(str, Nothing, AddressOf Click_StandardMenu)
                         AddOtherMenuItem.DropDownItems.Add(str, Nothing, AddressOf Click_AddStandardMenu)
                 End Select
-                ' The first file found becomes the default for both the standard and additional
-                ' menus.
+                ' The first file found becomes the default for the standard and additional menus
+                ' whose chosen file is not in the folder; a chosen file still there stays chosen.
                 If Not flag Then    '只是在初期更新列表的standard menu等的文字, 目前
-                    StandardMenuItem.Text = str
-                    AddStandardMenuItem.Text = str
+                    If Not filst.Any(Function(f) IO.Path.GetFileName(f) = StandardMenuItem.Text) Then StandardMenuItem.Text = str
+                    If Not filst.Any(Function(f) IO.Path.GetFileName(f) = AddStandardMenuItem.Text) Then AddStandardMenuItem.Text = str
                     ModeNameDescriptionLabel.Text = ReturnDescription(EMIFolderTextBox.Text + "\" + StandardMenuItem.Text)
                     AdditionalLabel.Text = ReturnDescription(EMIFolderTextBox.Text + "\" + AddStandardMenuItem.Text)
                     ShowModeNameLabel()

@@ -41,9 +41,10 @@ Partial Public Class ReadTraceForm
             For CampValue = 1 To DrawLimitLineCounter - 1
 
                 ' Limit points come in pairs. The segment joining the end of one pair to the start
-                ' of the next (even CampValue) is skipped unless LimitLineValue has the same
-                ' frequency at both indices, so only vertical steps between pairs are drawn.
-                If CampValue Mod 2 = 0 AndAlso LimitLineValue(CampValue - 1).freq <> LimitLineValue(CampValue).freq Then
+                ' of the next (even CampValue) is skipped unless both have the same frequency, so
+                ' only vertical steps between pairs are drawn. DrawLimitLineValue is checked, as
+                ' band edges added to LimitLineValue shift its indices.
+                If CampValue Mod 2 = 0 AndAlso DrawLimitLineValue(CampValue - 1).freq <> DrawLimitLineValue(CampValue).freq Then
 
                 Else
 
@@ -424,7 +425,7 @@ Partial Public Class ReadTraceForm
 
     End Sub
 
-    Private Sub ThresholdNumericUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThresholdNumericUpDown.ValueChanged
+    Private Sub ThresholdNumericUpDown_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThresholdNumericUpDown.ValueChanged, MarginAddNumericUpDown.ValueChanged
 
         ' StartFormFlag keeps value changes during form setup from redrawing.
         If StartFormFlag = True Then
@@ -437,7 +438,7 @@ Partial Public Class ReadTraceForm
 
     End Sub
 
-    Private Sub ThresholdCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThresholdCheckBox.CheckedChanged
+    Private Sub ThresholdCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThresholdCheckBox.CheckedChanged, CheckBoxMarginAdd.CheckedChanged
 
         If StartFormFlag = True Then
 

@@ -330,8 +330,11 @@ Partial Public Class ReadTraceForm
         Me.PrintPreviewDialog1.WindowState = FormWindowState.Maximized
 
         ' The preview renders through the same PrintPage handler as printing, so both outputs
-        ' share one layout.
+        ' share one layout. Mono's preview leaves its own print controller on the document, so
+        ' the one printing uses is put back after it.
+        Dim controller As PrintController = PrintDocument1.PrintController
         Me.PrintPreviewDialog1.ShowDialog()
+        PrintDocument1.PrintController = controller
 
         Return Nothing
     End Function

@@ -413,8 +413,18 @@ Partial Public Class ReadTraceForm
         SettingTabControl.Left = (Me.Width / 2) - (SettingTabControl.Width / 2)
         SettingTabControl.Top = (Me.Height / 2) - (SettingTabControl.Height / 2)
         SettingTabControl.Show()
+        ' The designer adds it behind the split container that fills the form.
+        SettingTabControl.BringToFront()
         Return Nothing
     End Function
+
+    ''' <summary>
+    ''' The Title tab holds the report fields; choosing it also shows the report's Save/Print
+    ''' settings (the logo), which their OK button hides.
+    ''' </summary>
+    Private Sub SetTabControl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SetTabControl.SelectedIndexChanged
+        If SetTabControl.SelectedTab Is TabPage2 Then SaveSettingSet()
+    End Sub
 
     Private Sub SettingOkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingOkButton.Click
         ' An empty settingLogoPath means the default logo. Custom keeps whatever path the open

@@ -217,8 +217,9 @@ Partial Public Class ReadTraceForm
     Public Sub New()
         InitializeComponent()
         ' The limit folder is kept as a full path: file names are joined to it with "\", and Mono
-        ' finds such a path beside a relative folder only for reading.
-        If EMIFolderTextBox.Text <> "" Then EMIFolderTextBox.Text = IO.Path.GetFullPath(EMIFolderTextBox.Text)
+        ' finds such a path beside a relative folder only for reading. The setting is changed, as
+        ' the text box takes it again from its binding when the form is shown.
+        If EMIFolderTextBox.Text <> "" Then My.Settings.pathfolder = IO.Path.GetFullPath(EMIFolderTextBox.Text)
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>

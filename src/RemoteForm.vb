@@ -694,11 +694,11 @@ Public Class RemoteForm
     Function SaveBitMap()
 
         ' Height - 40 leaves out the toolstrip, so a 640-high form gives an 800 × 600 image. Only
-        ' SplitterDistance - 1 = 798 columns of Panel1 are rendered.
+        ' SplitterDistance - 1 = 798 columns of the screen box are rendered.
         Dim TempBitMap As New Bitmap(800, Me.Height - 40)
         Dim PixelColor As Color
         '抓整張畫面
-        SplitContainer1.Panel1.DrawToBitmap(TempBitMap, New Rectangle(0, 0, SplitContainer1.SplitterDistance - 1, Me.Height - 40))
+        JPGPictureBox9330.DrawToBitmap(TempBitMap, New Rectangle(0, 0, SplitContainer1.SplitterDistance - 1, Me.Height - 40))
 
         Dim SaveColor As Color
         Dim TempGraph As Graphics = Graphics.FromImage(TempBitMap)
@@ -757,10 +757,9 @@ Public Class RemoteForm
                                     ' Any colour not listed becomes its gray level.
                                     SaveColor = Color.FromArgb(gray, gray, gray)
                                 End If
-
+                                TempBitMap.SetPixel(x, y, SaveColor)
 
                             End If
-                            TempBitMap.SetPixel(x, y, SaveColor)
 
                         Next
                     Next
@@ -794,10 +793,10 @@ Public Class RemoteForm
 
     Function SendEmailTempBitmap()
         Dim TempBitmap As New Bitmap(JPGPictureBox9330.Image.Width, JPGPictureBox9330.Image.Height)
-        TempBitmap = JPGPictureBox9330.Image
+        TempBitmap = imageBmp
         ' The file name is fixed, so each alert overwrites Picture.png in the current working
         ' directory before SendEmail runs.
-        TempBitmap.Save(CurDir() & "\" & "Picture.png", ImageFormat.Png)
+        TempBitmap.Save(IO.Path.Combine(CurDir(), "Picture.png"), ImageFormat.Png)
 
         SettingEmailForm.SendEmail()
 

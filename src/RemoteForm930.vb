@@ -710,10 +710,10 @@ Public Class RemoteForm930
     Public Function SaveRemotePng()
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             If SaveFileDialog1.FileName <> "" Then
-                ' transbmp is replaced by the PictureBox's Image, so the file holds
-                ' JPGPictureBox.Image as PNG whatever extension is typed.
+                ' transbmp is replaced by the frame on screen, so the file holds imageBmp as PNG
+                ' whatever extension is typed.
                 Dim transbmp As New Bitmap(Me.JPGPictureBox.Image.Width, Me.JPGPictureBox.Image.Height)
-                transbmp = Me.JPGPictureBox.Image
+                transbmp = imageBmp
                 transbmp.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Png)
             End If
         End If
@@ -727,10 +727,10 @@ Public Class RemoteForm930
 
     Public Function SendEmailTempBitmap()
         Dim transbmp As New Bitmap(Me.JPGPictureBox.Image.Width, Me.JPGPictureBox.Image.Height)
-        transbmp = Me.JPGPictureBox.Image
+        transbmp = imageBmp
         ' Written to Picture.png in the current directory before SendEmail is called. Each alarm
         ' overwrites the previous file.
-        transbmp.Save(CurDir() & "\" & "Picture.png", System.Drawing.Imaging.ImageFormat.Png)
+        transbmp.Save(IO.Path.Combine(CurDir(), "Picture.png"), System.Drawing.Imaging.ImageFormat.Png)
         SettingEmailForm.SendEmail()
         Return Nothing
     End Function

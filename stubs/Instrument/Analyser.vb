@@ -46,7 +46,7 @@ Public Class Analyser
     Private ReadOnly Extra As New Dictionary(Of String, String)   ' other settings, kept as sent
     Private ReadOnly Errors As New Queue(Of String)
 
-    ' Remote panel state.
+    ' Remote panel state; ":SYST:KEY?" reads the key count and the last key.
     Public LimitFail As Boolean
     Public LastKey As String, KeyCount As Integer, Entry As String, Active As String
 
@@ -583,6 +583,7 @@ Public Class Analyser
             Case "*WAI", "*TRG", "INIT", "INIT:IMM"
             Case "SYST:ERR", "SYST:ERR:NEXT"
                 If q Then Return Txt(If(Errors.Count > 0, Errors.Dequeue(), "0,""No error"""))
+            Case "SYST:KEY" : If q Then Return Txt(KeyCount & "," & LastKey)
 
             Case "FREQ:STAR" : If q Then Return Txt(Hz(StartHz)) Else SetStart(ParseValue(args))
             Case "FREQ:STOP" : If q Then Return Txt(Hz(StopHz)) Else SetStop(ParseValue(args))

@@ -46,7 +46,8 @@ Public Module Bench
     ''' <summary>Starts the SMTP server on 127.0.0.1:8025, keeping what it receives in a new Maildir.</summary>
     Public Function StartMail() As String
         If mail IsNot Nothing Then mail.Kill() : mail.WaitForExit()
-        Dim box As String = NewFolder()
+        ' aiosmtpd makes the Maildir's own folders only for a folder that is not there yet.
+        Dim box As String = Path.Combine(NewFolder(), "Maildir")
         mail = Quiet(New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:8025 -c aiosmtpd.handlers.Mailbox " & box))
         WaitForPort(8025)
         Return box
@@ -116,6 +117,10 @@ Public Module Bench
 
     ''' <summary>Answers the next file dialog with the given file name.</summary>
     Public Sub AnswerFile(ByVal fileName As String)
+        ' Mono's file dialog opens in the last folder it showed and draws thumbnails of the
+        ' pictures there, which can hang it on closing: point it at an empty folder instead.
+        Dim config As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.MWFConfig")
+        config.GetMethod("SetValue", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic).Invoke(Nothing, New Object() {"FileDialog", "LastFolder", NewFolder()})
         Answer(Function(f)
                    If f.GetType().Name <> "DialogForm" Then Return False
                    Dim all As List(Of Control) = Descendants(f)
