@@ -63,17 +63,6 @@ Public Class ReadTraceLimitTests
                      End Function)
     End Sub
 
-    ''' <summary>Answers the next file dialog with the given file, as Bench.AnswerFile does.</summary>
-    Private Sub AnswerFile(ByVal fileName As String)
-        Act("DialogForm", Sub(f)
-                              Dim all As List(Of Control) = Bench.Descendants(f)
-                              all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                              ' Mono's dialog makes thumbnails of the pictures in a thread that Open waits for.
-                              Bench.Pump(300)
-                              all.OfType(Of Button)().First(Function(b) {"Save", "Open", "OK"}.Contains(b.Text.Replace("&", ""))).PerformClick()
-                          End Sub)
-    End Sub
-
     Private Shared Function Rows(ByVal grid As DataGridView) As String()
         Return grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value) & "," & CStr(r.Cells(1).Value)).ToArray()
     End Function
@@ -210,7 +199,7 @@ Public Class ReadTraceLimitTests
                            New Object() {rt.PreampFactorToolStripButton, rt.OpenPreampFactorButton, rt.SavePreampFactorButton, rt.PreampFactorDataGridView}}
                 Dim grid As DataGridView = t(3)
                 CType(t(0), ToolStripButton).PerformClick()
-                AnswerFile(WriteLimit(folder, "in" & saved.Count & ".csv", "Frequency(MHz),Amplitude(dBuv),", "100,1.5,", "30,2,", "1000,-3.5,"))
+                Bench.AnswerFile(WriteLimit(folder, "in" & saved.Count & ".csv", "Frequency(MHz),Amplitude(dBuv),", "100,1.5,", "30,2,", "1000,-3.5,"))
                 CType(t(1), Button).PerformClick()
                 Assert.Equal({"100,1.5", "30,2", "1000,-3.5"}, Rows(grid))
                 grid.CurrentCell = grid(1, 0)
@@ -220,7 +209,7 @@ Public Class ReadTraceLimitTests
                 ' The settings panel and back: the table is sorted by frequency when it shows again.
                 rt.SettingToolStripButton.PerformClick()
                 rt.SeteingOKButton.PerformClick()
-                AnswerFile(Path.Combine(folder, grid.Name & ".csv"))
+                Bench.AnswerFile(Path.Combine(folder, grid.Name & ".csv"))
                 CType(t(2), Button).PerformClick()
                 saved.Add(File.ReadAllLines(Path.Combine(folder, grid.Name & ".csv")))
             Next
@@ -339,7 +328,7 @@ Public Class ReadTraceLimitTests
             rt.SetTabControl.SelectedTab = rt.TabPage2
             Assert.Same(rt.SettingTabControl, rt.GetChildAtPoint(rt.SettingTabControl.Location + New Size(20, 20)))
             rt.SettingRBtnCustom.Checked = True
-            AnswerFile(Logo(folder, Color.Red))
+            Bench.AnswerFile(Logo(folder, Color.Red))
             rt.SettingLogoCustomOpenBtn.PerformClick()
             rt.SettingOkButton.PerformClick()
             Assert.False(rt.SettingTabControl.Visible)
@@ -367,7 +356,7 @@ Public Class ReadTraceLimitTests
             rt.ModelTextBox.Text = "M-1"
             rt.EUTTextBox.Text = "Router"
             rt.HumidityTextBox.Text = "45"
-            AnswerFile(Path.Combine(folder, "report.rtf"))
+            Bench.AnswerFile(Path.Combine(folder, "report.rtf"))
             rt.WebToolStripButton.PerformClick()
             Dim rtf As String = File.ReadAllText(Path.Combine(folder, "report.rtf"))
             Assert.StartsWith("{\rtf1", rtf)
