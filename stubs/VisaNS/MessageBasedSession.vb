@@ -49,6 +49,8 @@ Namespace NationalInstruments.VisaNS
                 End While
             Catch ex As SocketException When ex.SocketErrorCode = SocketError.TimedOut
                 Throw New TimeoutException("VI_ERROR_TMO: Timeout expired before operation completed (write to " & ResourceName & ").", ex)
+            Catch ex As SocketException
+                Throw ConnectionLost()
             End Try
         End Sub
 
@@ -97,16 +99,23 @@ Namespace NationalInstruments.VisaNS
                     slice = CInt(Math.Max(0L, Math.Min(left, 500L)))
                 End If
                 If sock.Poll(slice * 1000, SelectMode.SelectRead) Then
-                    Dim count As Integer = sock.Receive(m_pending, 0, m_pending.Length, SocketFlags.None)
-                    If count = 0 Then
-                        Throw New System.IO.IOException("VI_ERROR_CONN_LOST: The connection for the given session has been lost (" & ResourceName & ").")
-                    End If
+                    Dim count As Integer = 0
+                    Try
+                        count = sock.Receive(m_pending, 0, m_pending.Length, SocketFlags.None)
+                    Catch ex As SocketException
+                    End Try
+                    ' A closed or reset connection both end the session.
+                    If count = 0 Then Throw ConnectionLost()
                     m_pendingStart = 0
                     m_pendingEnd = count
                 ElseIf limit = 0 Then
                     ThrowTimeout()
                 End If
             Loop
+        End Function
+
+        Private Function ConnectionLost() As Exception
+            Return New System.IO.IOException("VI_ERROR_CONN_LOST: The connection for the given session has been lost (" & ResourceName & ").")
         End Function
 
         Private Sub ThrowTimeout()

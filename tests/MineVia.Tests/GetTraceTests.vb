@@ -328,6 +328,7 @@ Public Class GetTraceTests
 
             For Each toner In {False, True}
                 Bench.Answer(Function(f)
+                                 If Not f.ContainsFocus Then Return False
                                  Dim t As SaveTypeForm = CType(f, SaveTypeForm)
                                  If toner Then t.SaveTonerRadioButton.Focus() Else t.NormalRadioButton.Focus()
                                  t.SelectSaveOkButton.PerformClick()
@@ -362,6 +363,8 @@ Public Class GetTraceTests
     ''' <summary>Sets the e-mail form through the trace window's button: sending on, in the given mode.</summary>
     Private Sub MailMode(ByVal g As GetTrace, ByVal repeat As Boolean)
         Bench.Answer(Function(f)
+                         ' Once the dialog has its first focus, as a user's choice comes after it.
+                         If Not f.ContainsFocus Then Return False
                          Dim m As SettingEmailForm = CType(f, SettingEmailForm)
                          If repeat Then m.SendModeRepeatRadioButton.Focus() Else m.SendModeSingleRadioButton.Focus()
                          m.SendemailCheckBox.Checked = True
@@ -432,6 +435,7 @@ Public Class GetTraceTests
         Dim enabled As New List(Of Boolean)
         Dim kept As String() = Nothing
         Bench.Answer(Function(f)
+                         If Not f.ContainsFocus Then Return False
                          Dim m As SettingEmailForm = CType(f, SettingEmailForm)
                          ' Run after this answer has returned, so that the message boxes it raises are closed and kept.
                          m.BeginInvoke(Sub()
