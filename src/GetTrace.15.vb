@@ -167,7 +167,7 @@ Partial Public Class GetTrace
                         ' The loop runs 0 to 600 inclusive, so TraDataValue needs at least 601
                         ' entries in its second dimension.
                         For i = 0 To 600 Step 1
-                            TempFreqValue = ((TempStep * (i)) + FreqStartValue)
+                            TempFreqValue = ((TempStep * (i)) + FreqStartValue) / 1000000
                             strTemp = TraDataValue(j, i)
 
                             ' Each data row ends with a trailing comma, as the header rows do.

@@ -193,8 +193,8 @@ Partial Public Class GetTrace
       
     End Sub
     ''' <summary>
-    ''' One handler serves three text boxes, so sender decides which setting CheckAmp and AmpChange
-    ''' act on.
+    ''' One handler serves three text boxes: CheckAmp checks the value of each, and only the Ref
+    ''' Level box sends the reference level. The other two send their own setting on Leave.
     ''' </summary>
     Private Sub AmpTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AmpTextBox.KeyUp, PeakThresholdTextBox.KeyUp, LimitTextBox.KeyUp
         If e.KeyCode = Keys.Enter Then
@@ -204,7 +204,7 @@ Partial Public Class GetTrace
                 sender.text = TextLastString
             End If
             CheckAmp(sender)
-            AmpChange(sender)
+            If sender Is AmpTextBox Then AmpChange(sender)
         End If
     End Sub
     Private Sub CenterFreqTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles CenterFreqTextBox.KeyUp

@@ -6,8 +6,21 @@ Public Class MainForm
 
     Private Sub ShowChild(ByVal child As Form)
         child.MdiParent = Me
+        FitLabels(child)
         child.Show()
         child.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's Label draws nothing when a whole line of its text does not fit: a label lower than
+    ''' a line in its font gets that height, at the same place.
+    ''' </summary>
+    Private Sub FitLabels(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            Dim lineHeight As Integer = TextRenderer.MeasureText("0", c.Font).Height
+            If TypeOf c Is Label AndAlso c.Height < lineHeight Then c.Height = lineHeight
+            FitLabels(c)
+        Next
     End Sub
 
     Private Sub GetTraceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GetTraceToolStripMenuItem.Click

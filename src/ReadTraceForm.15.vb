@@ -283,7 +283,18 @@ Partial Public Class ReadTraceForm
         Return Nothing
 
     End Function
+    Dim PrintPageBitmap As Bitmap
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' Mono's printer graphics draws text 100/72 too large in place and size, though pictures
+        ' come out right. Under Mono the page is drawn into a page-sized bitmap, as the preview
+        ' is, and that bitmap is printed.
+        If PrintPageBitmap Is Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
+            PrintPageBitmap = New Bitmap(e.PageBounds.Width, e.PageBounds.Height)
+            PrintDocument1_PrintPage(sender, New PrintPageEventArgs(Graphics.FromImage(PrintPageBitmap), e.MarginBounds, e.PageBounds, e.PageSettings))
+            e.Graphics.DrawImage(PrintPageBitmap, e.PageBounds)
+            PrintPageBitmap = Nothing
+            Return
+        End If
         Dim titleFont As SolidBrush = New SolidBrush(Color.Black)
         Dim bodyFont As Font = New Font("Arial", 20, FontStyle.Bold)
         Dim ex As Exception

@@ -206,9 +206,9 @@ Partial Public Class ReadTraceForm
                 RTFFileRichTextBox.SelectionTabs = setTabs
                 RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "Distance:" & DistanceTextBox.Text & vbTab
                 RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "Model:" & ModelTextBox.Text & vbCrLf
-                RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "Operator:" & OperatorTextBox.Text
+                RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "Operator:" & OperatorTextBox.Text & vbTab
                 RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "Serial No:" & SerialNoTextBox.Text & vbCrLf
-                RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "Test Site:" & TestSiteTextBox.Text
+                RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "Test Site:" & TestSiteTextBox.Text & vbTab
                 RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & "EUT:" & EUTTextBox.Text & vbCrLf
                 setTabs(0) = 0
                 ' The environment line uses three columns, at 0, 200 and 400.

@@ -151,15 +151,14 @@ Partial Public Class ReadTraceForm
                 End If
 
                 If j > 0 Then
-                    ' Every band here is laid across the full FreqStartSetValue..FreqStopSetValue
-                    ' range, not across its own sub band limits.
-                    tempX = Math.Log10(((FreqStopSetValue - FreqStartSetValue) / 600 * (j - 1) + FreqStartSetValue) / FreqStartSetValue) / ScaleFreqInLogGrid
-                    tempY = Math.Log10(((FreqStopSetValue - FreqStartSetValue) / 600 * j + FreqStartSetValue) / FreqStartSetValue) / ScaleFreqInLogGrid
+                    ' Each band is laid across its own start and stop, as in DrawLastTraceDataView.
+                    tempX = Math.Log10(((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * (j - 1) + LastTraDataFreqValue(i * 2)) / FreqStartSetValue) / ScaleFreqInLogGrid
+                    tempY = Math.Log10(((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * j + LastTraDataFreqValue(i * 2)) / FreqStartSetValue) / ScaleFreqInLogGrid
                     gbmp.DrawLine(DrawLinePen, tempX + MAIN_SHIFT_X, MakerPixelValue(j - 1) + MAIN_SHIFT_Y, tempY + MAIN_SHIFT_X, MakerPixelValue(j) + MAIN_SHIFT_Y)
                     rawGbmp.DrawLine(DrawLinePen, tempX + MAIN_SHIFT_X, MakerPixelValue(j - 1) + MAIN_SHIFT_Y, tempY + MAIN_SHIFT_X, MakerPixelValue(j) + MAIN_SHIFT_Y)
                 Else
                     If i <> 0 Then ' If more 2 sub band
-                        tempY = Math.Log10(((FreqStopSetValue - FreqStartSetValue) / 600 * j + FreqStartSetValue) / FreqStartSetValue) / ScaleFreqInLogGrid
+                        tempY = Math.Log10(((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * j + LastTraDataFreqValue(i * 2)) / FreqStartSetValue) / ScaleFreqInLogGrid
                         ' if j = 0, We may draw line from privous band last dot to current band first dot
 
                         '==== handle with the situation that  FreqClimber <> 0 ===

@@ -31,4 +31,12 @@ Public Class SaveTypeForm
         End If
     End Sub
 
+    ''' <summary>
+    ''' Mono's click turns a button with AutoCheck off over again after its Enter handler has
+    ''' checked it, so the clicked button is checked once more.
+    ''' </summary>
+    Private Sub RadioButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NormalRadioButton.Click, SaveTonerRadioButton.Click
+        sender.Checked = True
+    End Sub
+
 End Class

@@ -92,6 +92,14 @@ Public Class SettingEmailForm
             IntervalNumericUpDown.Enabled = True
         End If
     End Sub
+
+    ''' <summary>
+    ''' Mono's click turns a button with AutoCheck off over again after its Enter handler has
+    ''' checked it, so the clicked button is checked once more.
+    ''' </summary>
+    Private Sub SendModeRepeatRadioButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SendModeRepeatRadioButton.Click
+        SendModeRepeatRadioButton.Checked = True
+    End Sub
     '----------------------------------------------------------------------------------------
     Private Sub EmailSettingButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EmailSettingButton.Click
         ' Minutes become milliseconds for both timers. For example, 5 gives 5 * 1000 * 60 =

@@ -130,6 +130,19 @@ Public Module Bench
                End Function)
     End Sub
 
+    ''' <summary>Hands a window message to a control, as Mono's message loop does with mouse and key input.</summary>
+    Public Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
+        Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        wndProc.Invoke(c, New Object() {Message.Create(c.Handle, msg, New IntPtr(wParam), New IntPtr(lParam))})
+    End Sub
+
+    ''' <summary>A left mouse click in the middle of a control: button down, then up.</summary>
+    Public Sub Click(ByVal c As Control)
+        Dim middle As Integer = (c.Height \ 2) << 16 Or (c.Width \ 2)
+        Send(c, &H201, 1, middle)
+        Send(c, &H202, 0, middle)
+    End Sub
+
     Public Function Descendants(ByVal parent As Control) As List(Of Control)
         Dim all As New List(Of Control)
         For Each c As Control In parent.Controls

@@ -79,7 +79,8 @@ Public Class GetTraceTests
             g.SpanTextBox.Text = "200" : g.SpanFreqChange(g.SpanTextBox)
             Assert.Equal({"200", "400"}, {g.StartFreqTextBox.Text, g.StopFreqTextBox.Text})
 
-            g.AmpTextBox.Text = "-20" : g.AmpChange(g.AmpTextBox)
+            ' Enter (its key coming up) in the Ref Level box sends the reference level.
+            g.AmpTextBox.Text = "-20" : Bench.Send(g.AmpTextBox, &H101, Keys.Enter, 0)
             Assert.Equal("-20", Ask(g, ":DISP:TRAC:Y:RLEV?"))
             g.UnitComboBox.SelectedIndex = 1
             Assert.Equal({"DBMV", "26.99"}, {Ask(g, ":UNIT:POW?"), g.AmpTextBox.Text})
@@ -107,6 +108,10 @@ Public Class GetTraceTests
             g.PeakExcursionTextBox.Text = "15" : g.PeakExcursionTextBoxSet(g.PeakExcursionTextBox)
             g.PeakTrackCheckBox.Checked = True
             Assert.Equal({"1", "-45", "15", "1"}, {Ask(g, ":CALC:MARK:PEAK:THR:STAT?"), Ask(g, ":CALC:MARK:PEAK:THR?"), Ask(g, ":CALC:MARK:PEAK:EXC?"), Ask(g, ":CALC:MARK:PEAK:CTR:STAT?")})
+            ' Enter in the Peak Threshold and Limit boxes leaves the reference level alone.
+            Bench.Send(g.PeakThresholdTextBox, &H101, Keys.Enter, 0)
+            Bench.Send(g.LimitTextBox, &H101, Keys.Enter, 0)
+            Assert.Equal("-20", Ask(g, ":DISP:TRAC:Y:RLEV?"))
 
             For Each t In {Tuple.Create(g.Tra1MinRadioButton, g.Trace1DetComboBox, "Positive", "MINH POSITIVE"), Tuple.Create(g.Tra2ViewRadioButton, g.Trace2DetComboBox, "Sample", "VIEW SAMPLE"),
                            Tuple.Create(g.Tra3CWRadioButton, g.Trace3DetComboBox, "RMS", "WRIT AVERAGE"), Tuple.Create(g.Tra4MaxRadioButton, g.Trace4DetComboBox, "Quasi-Peak", "MAXH QUASI")}
@@ -322,7 +327,7 @@ Public Class GetTraceTests
             Assert.Equal("Frequency(MHz),Amplitude(dBm),", lines(first + 1))
             Dim rows = lines.Skip(first + 2).Take(601).Select(Function(l) l.Split(","c)).ToArray()
             ' 601 points from start to stop; the 100 MHz, -20 dBm signal is the middle one.
-            Assert.Equal({90000000.0, 90033333.333, 100000000.0, 110000000.0}, {0, 1, 300, 600}.Select(Function(i) Math.Round(CDbl(rows(i)(0)), 3)))
+            Assert.Equal({90.0, 90.033, 100.0, 110.0}, {0, 1, 300, 600}.Select(Function(i) Math.Round(CDbl(rows(i)(0)), 3)))
             Assert.Equal("-20", rows(300)(1))
             Assert.Equal(4, lines.Where(Function(l) l.StartsWith("Trace")).Count())
 
@@ -330,7 +335,7 @@ Public Class GetTraceTests
                 Bench.Answer(Function(f)
                                  If Not f.ContainsFocus Then Return False
                                  Dim t As SaveTypeForm = CType(f, SaveTypeForm)
-                                 If toner Then t.SaveTonerRadioButton.Focus() Else t.NormalRadioButton.Focus()
+                                 Bench.Click(If(toner, t.SaveTonerRadioButton, t.NormalRadioButton))
                                  t.SelectSaveOkButton.PerformClick()
                                  Return True
                              End Function)
@@ -366,7 +371,7 @@ Public Class GetTraceTests
                          ' Once the dialog has its first focus, as a user's choice comes after it.
                          If Not f.ContainsFocus Then Return False
                          Dim m As SettingEmailForm = CType(f, SettingEmailForm)
-                         If repeat Then m.SendModeRepeatRadioButton.Focus() Else m.SendModeSingleRadioButton.Focus()
+                         Bench.Click(If(repeat, m.SendModeRepeatRadioButton, m.SendModeSingleRadioButton))
                          m.SendemailCheckBox.Checked = True
                          m.EmailSettingButton.PerformClick()
                          Return True

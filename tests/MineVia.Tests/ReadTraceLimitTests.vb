@@ -355,12 +355,13 @@ Public Class ReadTraceLimitTests
             rt.ClientTextBox.Text = "ACME"
             rt.ModelTextBox.Text = "M-1"
             rt.EUTTextBox.Text = "Router"
+            rt.OperatorTextBox.Text = "J. Doe"
             rt.HumidityTextBox.Text = "45"
             Bench.AnswerFile(Path.Combine(folder, "report.rtf"))
             rt.WebToolStripButton.PerformClick()
             Dim rtf As String = File.ReadAllText(Path.Combine(folder, "report.rtf"))
             Assert.StartsWith("{\rtf1", rtf)
-            For Each line In {"Test Report", "Client:ACME", "Distance:" & vbTab & "Model:M-1", "EUT:Router", "Humidity:45  %", "\paperw12240\paperh15840"}
+            For Each line In {"Test Report", "Client:ACME", "Distance:" & vbTab & "Model:M-1", "Operator:J. Doe" & vbTab & "Serial No:", "Test Site:" & vbTab & "EUT:Router", "Humidity:45  %", "\paperw12240\paperh15840"}
                 Assert.Contains(line, rtf)
             Next
         Finally
@@ -389,6 +390,17 @@ Public Class ReadTraceLimitTests
         End Try
     End Sub
 
+    ''' <summary>The 10 x 10 pixel blocks of a page that hold dark pixels, outside the trace picture.</summary>
+    Private Shared Function DarkBlocks(ByVal page As Bitmap) As HashSet(Of Point)
+        Dim blocks As New HashSet(Of Point)
+        For x As Integer = 0 To page.Width - 1
+            For y As Integer = 0 To page.Height - 1
+                If Not New Rectangle(100, 220, 600, 450).Contains(x, y) AndAlso page.GetPixel(x, y).GetBrightness() < 0.5 Then blocks.Add(New Point(x \ 10, y \ 10))
+            Next
+        Next
+        Return blocks
+    End Function
+
     <Fact>
     Public Sub PrintWritesTheReportPage()
         Dim folder As String = Bench.NewFolder()
@@ -398,7 +410,7 @@ Public Class ReadTraceLimitTests
         Dim start As Date = Date.Now.AddSeconds(-1)
         Dim rt As ReadTraceForm = OpenReadTrace(folder)
         Try
-            PreviewPages(rt)
+            Dim preview As Bitmap = PreviewPages(rt)(0)
             Dim printer As String = Nothing
             Act("DialogForm", Sub(f)
                                   printer = Bench.Descendants(f).OfType(Of ComboBox)().First().Text
@@ -412,6 +424,15 @@ Public Class ReadTraceLimitTests
             Assert.Matches("^PDF \S+ \d+ \[.*\] total 1 ", File.ReadAllText(pageLog))
             Dim pdf As String = Directory.GetFiles(pdfs, "*.pdf").First(Function(p) File.GetLastWriteTime(p) >= start)
             Assert.Single(Text.RegularExpressions.Regex.Matches(File.ReadAllText(pdf), "/Type\s*/Page\b"))
+            ' The page as printed, drawn at 100 dots an inch as the preview is, holds the preview's
+            ' text in the same places.
+            Dim png As String = Path.ChangeExtension(pdf, "png")
+            Diagnostics.Process.Start("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=png16m -r100 -sOutputFile=""" & png & """ """ & pdf & """").WaitForExit()
+            Using printed As New Bitmap(png)
+                Dim shown As HashSet(Of Point) = DarkBlocks(preview), put As HashSet(Of Point) = DarkBlocks(printed)
+                Assert.True(shown.Intersect(put).Count() > 0.9 * shown.Union(put).Count(), shown.Intersect(put).Count() & " of " & shown.Union(put).Count())
+            End Using
+            File.Delete(png)
             File.Delete(pdf)
         Finally
             CloseReadTrace(rt)

@@ -138,6 +138,12 @@ Public Class ReadTraceSweepTests
             Assert.Equal("1000.000 108.39 70.00 38.39 96.99 29.40 2.00 20.00 FAIL", Row(form, 1))
             Assert.Equal("100.000 80.39 40.00 40.39 86.99 11.40 2.00 20.00 FAIL", Row(form, 2))
             Assert.Equal("249.950 68.39 70.00 -1.61 71.99 14.40 2.00 20.00 Warning", Row(form, 3))
+            ' The numbers are drawn too: under Mono a label lower than a line of its text shows none.
+            Dim label As Label = form.Peak1FreqLabel
+            Using shown As New Bitmap(label.Width, label.Height)
+                label.DrawToBitmap(shown, New Rectangle(Point.Empty, label.Size))
+                Assert.True(CountPixels(shown, label.BackColor) < label.Width * label.Height)
+            End Using
         Finally
             Close(form)
         End Try
@@ -158,6 +164,14 @@ Public Class ReadTraceSweepTests
             Assert.Equal("249.95", form.EditFreq2TextBox.Text)
             Assert.Equal("68.39 70.00 -1.61 71.99 14.40 2.00 20.00 Warning", Row(form, 2, "Edit"))
             Assert.Equal("-- -- -- -- -- -- --", Row(form, 3, "Edit"))
+            ' Editing a frequency redraws the trace, each band over its own span: the 100 MHz signal
+            ' (80.39 dBuV, 120 rows under the top) stays at its column of the 30 MHz to 1 GHz log grid.
+            form.EditFreq3TextBox.Focus()
+            form.EditFreq3TextBox.Text = "500"
+            form.EditFreq4TextBox.Focus()
+            Dim trace As New Bitmap(form.TracePictureBox.Image)
+            Dim column As Integer = CInt(Math.Log10(100 / 30) / (Math.Log10(1000 / 30) / 600)) + 10
+            Assert.Contains(Enumerable.Range(32, 150), Function(y) trace.GetPixel(column, y).ToArgb() = Color.Yellow.ToArgb())
         Finally
             Close(form)
         End Try
