@@ -17,8 +17,10 @@ Public Class MainForm
     ''' </summary>
     Private Sub FitLabels(ByVal parent As Control)
         For Each c As Control In parent.Controls
-            Dim lineHeight As Integer = TextRenderer.MeasureText("0", c.Font).Height
-            If TypeOf c Is Label AndAlso c.Height < lineHeight Then c.Height = lineHeight
+            If TypeOf c Is Label Then
+                Dim lineHeight As Integer = TextRenderer.MeasureText("0", c.Font).Height
+                If c.Height < lineHeight Then c.Height = lineHeight
+            End If
             FitLabels(c)
         Next
     End Sub
