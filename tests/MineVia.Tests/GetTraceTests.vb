@@ -83,7 +83,7 @@ Public Class GetTraceTests
             g.AmpTextBox.Text = "-20" : Bench.Send(g.AmpTextBox, &H101, Keys.Enter, 0)
             Assert.Equal("-20", Ask(g, ":DISP:TRAC:Y:RLEV?"))
             g.UnitComboBox.SelectedIndex = 1
-            Assert.Equal({"DBMV", "26.99"}, {Ask(g, ":UNIT:POW?"), g.AmpTextBox.Text})
+            Assert.Equal({"DBMV", "26.99", "dBmV", "dBmV"}, {Ask(g, ":UNIT:POW?"), g.AmpTextBox.Text, g.PeakThresholdUnitLabel.Text, g.LimitLabel.Text})
             g.UnitComboBox.SelectedIndex = 0
             Assert.Equal("-20", g.AmpTextBox.Text)
             g.ScaleComboBox.SelectedIndex = 1
@@ -104,6 +104,7 @@ Public Class GetTraceTests
             Assert.Equal({"1", "4", "POW"}, {Ask(g, ":AVER:STAT?"), Ask(g, ":AVER:COUN?"), Ask(g, ":AVER:TYPE?")})
 
             g.PeakThresholdCheckBox.Checked = True
+            Assert.True(g.PeakThresholdTextBox.Enabled)
             g.PeakThresholdTextBox.Text = "-45" : g.PeakThresholdTextBoxSet(g.PeakThresholdTextBox)
             g.PeakExcursionTextBox.Text = "15" : g.PeakExcursionTextBoxSet(g.PeakExcursionTextBox)
             g.PeakTrackCheckBox.Checked = True

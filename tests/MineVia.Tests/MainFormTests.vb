@@ -27,4 +27,16 @@ Public Class MainFormTests
         Assert.Empty(Bench.Shown)
     End Sub
 
+    <Fact>
+    Public Sub SavedSettingsComeBackOnTheNextStart()
+        ' Exit saves the settings; the next start reads each one back as it was, unchanged ones included.
+        MySettings.Default.Reload()
+        Dim names = MySettings.Default.Properties.Cast(Of Configuration.SettingsProperty)().Select(Function(p) p.Name).ToArray()
+        Dim before = names.Select(Function(n) CStr(MySettings.Default.Item(n))).ToArray()
+        MySettings.Default.Save()
+        MySettings.Default.Reload()
+        Assert.Equal(before, names.Select(Function(n) CStr(MySettings.Default.Item(n))))
+        Assert.Equal("127", MySettings.Default.Ipaddr1)
+    End Sub
+
 End Class
