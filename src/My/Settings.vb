@@ -4,8 +4,8 @@ Namespace My
 
         'Mono saves a setting that still holds its default value as an empty value; one that has been assigned is saved as it is.
         Private Sub MySettings_SettingsSaving(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
-            For Each Setting As System.Configuration.SettingsProperty In Properties
-                Me(Setting.Name) = Me(Setting.Name)
+            For Each Setting As System.Configuration.SettingsPropertyValue In PropertyValues
+                Setting.PropertyValue = Setting.PropertyValue
             Next
         End Sub
 
