@@ -263,7 +263,7 @@ Partial Class GetTrace
         '
         'PeakThresholdTextBox
         '
-        PeakThresholdTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Enabled", My.MySettings.Default, "gettracepeakthreshold", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
+        PeakThresholdTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Enabled", My.MySettings.Default, "gettracepeakthreshold", True, System.Windows.Forms.DataSourceUpdateMode.Never))
         PeakThresholdTextBox.Enabled = My.MySettings.Default.gettracepeakthreshold
         PeakThresholdTextBox.Location = New System.Drawing.Point(124, 11)
         PeakThresholdTextBox.Name = "PeakThresholdTextBox"

@@ -236,9 +236,15 @@ Public Class GetTraceTests
             g.Trace2DetComboBox.SelectedItem = "Sample"
             g.Mkr2NorCheckBox.Checked = True
             g.LenSecondNumericUpDown.Value = 7
+            g.PeakThresholdCheckBox.Checked = True
+            ' Mono disables the owner while a dialog is open: the tick stays all the same.
             Bench.AnswerFile(file)
             g.SaveSettingToolStripButton.PerformClick()
+            Assert.True(g.PeakThresholdCheckBox.Checked AndAlso g.PeakThresholdTextBox.Enabled)
+            Assert.Equal("1", Ask(g, ":CALC:MARK:PEAK:THR:STAT?"))
+            Assert.Contains("PeakThreshold:True", IO.File.ReadAllLines(file))
         Finally
+            g.PeakThresholdCheckBox.Checked = False
             Done(g)
         End Try
 
@@ -248,12 +254,13 @@ Public Class GetTraceTests
             g.RestoreSettingsToolStripButton.PerformClick()
             Assert.Equal({"100", "600", "-30", "5", "30kHz", "3kHz", "Sample", "7"}, {g.StartFreqTextBox.Text, g.StopFreqTextBox.Text, g.AmpTextBox.Text,
                          g.ScaleComboBox.Text, g.RBWComboBox.Text, g.VBWComboBox.Text, g.Trace2DetComboBox.Text, CStr(g.LenSecondNumericUpDown.Value)})
-            Assert.True(g.AvgONRadioButton.Checked AndAlso g.PeakTrackCheckBox.Checked AndAlso g.Tra2MinRadioButton.Checked AndAlso g.Mkr2NorCheckBox.Checked)
+            Assert.True(g.AvgONRadioButton.Checked AndAlso g.PeakTrackCheckBox.Checked AndAlso g.Tra2MinRadioButton.Checked AndAlso g.Mkr2NorCheckBox.Checked AndAlso g.PeakThresholdCheckBox.Checked)
             Assert.Equal({"1E+08", "6E+08", "-30", "5", "30000", "3000", "1", "1", "MINH", "1"},
                          {":FREQ:STAR?", ":FREQ:STOP?", ":DISP:TRAC:Y:RLEV?", ":DISP:TRAC:Y:PDIV?", ":BAND?", ":BAND:VID?", ":AVER:STAT?",
                           ":CALC:MARK:PEAK:CTR:STAT?", ":DISP:TRAC2:MODE?", ":CALC:MARK2:STAT?"}.Select(Function(q) Ask(g, q)))
             Assert.Empty(Bench.Shown)
         Finally
+            g.PeakThresholdCheckBox.Checked = False
             Done(g)
         End Try
     End Sub
