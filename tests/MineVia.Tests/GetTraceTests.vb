@@ -17,6 +17,8 @@ Public Class GetTraceTests
     End Function
 
     Private Sub Done(ByVal g As GetTrace)
+        ' Peak Threshold is a saved setting: the next window starts without it.
+        g.PeakThresholdCheckBox.Checked = False
         If g.DisconnectToolStripButton.Enabled Then g.DisconnectToolStripButton.PerformClick()
         g.Close()
         ' GetTrace's parameter reads make ReadTraceForm's default instance, unseen: drop it.
@@ -130,7 +132,6 @@ Public Class GetTraceTests
             Assert.Empty(Bench.Shown)
         Finally
             g.UnitComboBox.SelectedIndex = 0
-            g.PeakThresholdCheckBox.Checked = False
             Done(g)
         End Try
     End Sub
@@ -214,7 +215,6 @@ Public Class GetTraceTests
             Assert.Equal(Num(g, ":CALC:MARK1:X?"), Num(g, ":FREQ:STOP?"), 0)
             Assert.Empty(Bench.Shown)
         Finally
-            g.PeakThresholdCheckBox.Checked = False
             Done(g)
         End Try
     End Sub
@@ -244,7 +244,6 @@ Public Class GetTraceTests
             Assert.Equal("1", Ask(g, ":CALC:MARK:PEAK:THR:STAT?"))
             Assert.Contains("PeakThreshold:True", IO.File.ReadAllLines(file))
         Finally
-            g.PeakThresholdCheckBox.Checked = False
             Done(g)
         End Try
 
@@ -260,7 +259,6 @@ Public Class GetTraceTests
                           ":CALC:MARK:PEAK:CTR:STAT?", ":DISP:TRAC2:MODE?", ":CALC:MARK2:STAT?"}.Select(Function(q) Ask(g, q)))
             Assert.Empty(Bench.Shown)
         Finally
-            g.PeakThresholdCheckBox.Checked = False
             Done(g)
         End Try
     End Sub
