@@ -63,6 +63,11 @@ Public Class AboutForm
         Next FrameCounter
         avi.Close()
 
+        For FrameCounter As Integer = 0 To currentBitmap - 1
+            screenBimaps(FrameCounter).Dispose()
+            screenBimaps(FrameCounter) = Nothing
+        Next FrameCounter
+
     End Sub
 
     Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
