@@ -61,7 +61,7 @@ Partial Public Class GetTrace
                         ' When the delta would put the end before the start frequency, the delta
                         ' is recomputed from the distance between the normal marker and the start
                         ' frequency.
-                        Mkrdelt = Mkrnum - MkrStart
+                        Mkrdelt = MkrStart - Mkrnum
                         Me.Controls.Find("Mkr" & MkrNumStr & "DeltaTextBox", True)(0).Text = Double.Parse(Mkrdelt, System.Globalization.NumberStyles.Float)
                     End If
 
