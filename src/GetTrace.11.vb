@@ -240,9 +240,9 @@ Partial Public Class GetTrace
                 ' either way.
                 If ConnectFlag = True Then
                     RetValue = SendCommand(":BAND?", True, ComRet)
-                    ' NumberStyles.Float accepts exponent replies, and parsing uses the current
+                    ' NumberStyles.Float accepts exponent replies, and parsing uses the invariant
                     ' culture. A reply that cannot be parsed goes to the Catch below.
-                    RBWFreq = Double.Parse(RetValue, NumberStyles.Float)
+                    RBWFreq = Double.Parse(RetValue, NumberStyles.Float, CultureInfo.InvariantCulture)
                     RetValue = FreqUnitChange(RBWFreq)
                     If RetValue <> sender.text Then
                         ' A starred entry turns the EMI filter on, so its read-back has no star.
