@@ -11,7 +11,7 @@ Partial Public Class GetTrace
         ' When connected, MainFreqCheck has already reloaded all four boxes from the instrument;
         ' only offline are they kept consistent here.
         If Not ConnectFlag Then
-            If CStr(sender.text) <= StartFreqTextBox.Text Then
+            If CDbl(sender.text) <= CDbl(StartFreqTextBox.Text) Then
                 ' Stop must stay at least 0.0001 MHz above start; if that would pass 3250, stop is
                 ' pinned at the limit and start moved just below it.
                 If CDbl(StartFreqTextBox.Text) + 0.0001 > FREQ_MAXVALUE Then
