@@ -308,6 +308,8 @@ Partial Public Class GetTrace
                 bm.Save(ImageSaveFileDialog.FileName, System.Drawing.Imaging.ImageFormat.Png)
             End If
         End If
+        gp.Dispose()
+        bm.Dispose()
         Return Nothing
     End Function
 
