@@ -12,7 +12,8 @@ Partial Public Class GetTrace
     ''' settings to the analyzer if connected. Cancelling the dialog changes nothing.
     ''' </summary>
     Public Function RestoreSetting() As Object
-        Dim SavedConnectFlag As Boolean
+        Dim SavedConnectFlag As Boolean = ConnectFlag
+        Dim FileOpen As StreamReader = Nothing
         Try
             If SettingOpenFileDialog.ShowDialog() = DialogResult.OK Then
                 If SettingOpenFileDialog.FileName <> "" Then
@@ -21,7 +22,6 @@ Partial Public Class GetTrace
                     ' tests it during the load sees the analyzer as not connected. The real value
                     ' is put back only after the whole file has been read.
                     ConnectFlag = False
-                    Dim FileOpen As StreamReader
 
                     ' The file is read as ASCII, so any non-ASCII byte becomes "?".
                     FileOpen = My.Computer.FileSystem.OpenTextFileReader(SettingOpenFileDialog.FileName, Encoding.ASCII)
@@ -204,6 +204,10 @@ Partial Public Class GetTrace
 
             End If
         Catch ex As Exception
+            If FileOpen IsNot Nothing Then
+                FileOpen.Close()
+            End If
+            ConnectFlag = SavedConnectFlag
             ' Any failure stops reading at that line. Values from earlier lines stay in the form,
             ' and later lines are not applied.
             MessageBox.Show(ex.Message, "Error09", MessageBoxButtons.OK, MessageBoxIcon.Error)
