@@ -19,6 +19,7 @@ Partial Public Class GetTrace
         Dim lineread As String
         Dim temp As New System.Drawing.Bitmap(TracePictureBox.Image.Width, _
                                               TracePictureBox.Image.Height)
+        temp.Dispose()
         Dim filegraphix As System.Drawing.Graphics
         Dim markerShow As Integer
         Dim refSignal As Boolean = False
@@ -545,6 +546,7 @@ Partial Public Class GetTrace
             LatchupPen(3) = New System.Drawing.Pen(Color.FromArgb(255, 128, 0), 1)
             ' Each tick draws on the mainpb background image. Each access to a resource image
             ' yields a new bitmap, so traces do not build up across steps.
+            tempbp.Dispose()
             tempbp = My.Resources.mainpb
 
             filegraphix = Graphics.FromImage(tempbp)
@@ -608,6 +610,11 @@ Partial Public Class GetTrace
 
             ' Markers are drawn after the traces so they appear on top of them.
             RecordMarkerShow(mkrEnableFlag, DeltamkrEnableFlag, filegraphix)
+            filegraphix.Dispose()
+
+            For m = 0 To 3
+                LatchupPen(m).Dispose()
+            Next
 
             ' The image is assigned only after all drawing, so the screen never shows a half-drawn
             ' step.
@@ -626,6 +633,7 @@ Partial Public Class GetTrace
                 RecordTimer.Enabled = False
 
                 RecordPlayFile.BaseStream.Seek(0, SeekOrigin.Begin)
+                RecordPlayFile.DiscardBufferedData()
                 lineread = RecordPlayFile.ReadLine
 
                 DateProgressBar.Value = 1
