@@ -29,6 +29,7 @@ Partial Public Class GetTrace
                     pic = New Bitmap(CType(OrigPic.image, Image), Me.Controls.Find("Mkr" & marker & "PictureBox", True)(0).Size.Width, Me.Controls.Find("Mkr" & marker & "PictureBox", True)(0).Size.Height)
                     ' The icon is drawn 3 pixels right of and 8 pixels below the computed point.
                     gbmp.DrawImage(pic, New System.Drawing.Point(Picx + 3, Picy + 8))
+                    pic.Dispose()
                 End If
             Else
                 Me.Controls.Find("PlayMkr" & marker & "FreqLabel", True)(0).Text = "--"
@@ -47,6 +48,7 @@ Partial Public Class GetTrace
                 If Picx >= 0 AndAlso Picx <= 601 AndAlso Picy >= 0 AndAlso Picy <= 601 Then
                     pic = New Bitmap(CType(OrigPic.image, Image), Me.Controls.Find("DMkr" & deltamarker & "PictureBox", True)(0).Size.Width, Me.Controls.Find("DMkr" & deltamarker & "PictureBox", True)(0).Size.Height)
                     gbmp.DrawImage(pic, New System.Drawing.Point(Picx + 3, Picy + 8))
+                    pic.Dispose()
                 End If
             Else
                 Me.Controls.Find("PlayDMkr" & deltamarker & "FreqLabel", True)(0).Text = "--"
@@ -106,6 +108,7 @@ Partial Public Class GetTrace
         While TimerRun = True
         End While
         RecordPlayFile.BaseStream.Seek(0, System.IO.SeekOrigin.Begin)
+        RecordPlayFile.DiscardBufferedData()
         Dim line As String
         line = RecordPlayFile.ReadLine
         DateProgressBar.Value = 1
