@@ -7,6 +7,7 @@ Partial Public Class GetTrace
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim tempBitmap = New Bitmap(TracePictureBox.Image.Width, TracePictureBox.Image.Height)
+        tempBitmap.Dispose()
         Dim g As Graphics
         Dim i As Integer
         Dim j As Integer
@@ -109,6 +110,7 @@ Partial Public Class GetTrace
             TraPen(3) = New Pen(Color.FromArgb(255, 128, 0), 1)
             ' The trace lines are drawn onto the grid picture from resources, not onto the bitmap
             ' created above.
+            bm.Dispose()
             bm = My.Resources.mainpb
             g = Graphics.FromImage(bm)
 
@@ -162,7 +164,13 @@ Partial Public Class GetTrace
 
             ' Markers go onto the same Graphics, so they must be drawn before the bitmap is shown.
             MarkerShow(g)
+            g.Dispose()
+            For i = 0 To 3
+                TraPen(i).Dispose()
+            Next
+            Dim oldImage As Image = TracePictureBox.Image
             TracePictureBox.Image = bm
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             If (RecordFlag = True) Then
                 SweepProgressBar.Value = 1
                 CapturingGroupBox.Visible = True
