@@ -69,6 +69,7 @@ Partial Public Class GetTrace
                 If Mkrx >= 0 And Mkrx <= 601 And Mkry >= 0 And Mkry <= 601 Then
                     tmppic = New Bitmap(Mkr_pic.image, Me.Controls.Find("Mkr" & CStr(Marker_i) & "PictureBox", True)(0).Size.Width, Me.Controls.Find("Mkr" & CStr(Marker_i) & "PictureBox", True)(0).Size.Height)
                     gbmp.DrawImage(tmppic, New Point(Mkrx + 1, Mkry + 8))
+                    tmppic.Dispose()
                 End If
             Else
                 ' Unchecked markers are reset to 0 and -180, and the delta loop below reads these
@@ -94,7 +95,11 @@ Partial Public Class GetTrace
                         ' PEAKEXC_MAXVALUE. For example, 1 mW at 50 gives 0.5 mW. The normal loop
                         ' must run first, because it fills MkrXValue and MkrYValue; an unchecked
                         ' normal marker leaves 0 and -180 here.
-                        Mkry = CInt(Int((Changunit_WattstodBm(RefLevel) - Changunit_WattstodBm(MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) / PEAKEXC_MAXVALUE)) * 45.0 / ScaleValue)) ' 45 is the PreDefine Grid Length
+                        If MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) > 0 Then
+                            Mkry = CInt(Int((Changunit_WattstodBm(RefLevel) - Changunit_WattstodBm(MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) / PEAKEXC_MAXVALUE)) * 45.0 / ScaleValue)) ' 45 is the PreDefine Grid Length
+                        Else
+                            Mkry = Integer.MaxValue
+                        End If
                     Case "Volts"
                         Mkry = CInt(Int((Changunit_VoltstodBm(RefLevel) - Changunit_VoltstodBm(MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) / PEAKEXC_MAXVALUE)) * 45.0 / ScaleValue)) ' 45 is the PreDefine Grid Length
                     Case Else
@@ -121,6 +126,7 @@ Partial Public Class GetTrace
                 If Mkrx >= 0 And Mkrx <= 601 And Mkry >= 0 And Mkry <= 601 Then
                     tmppic = New Bitmap(DMkr_pic.image, Me.Controls.Find("DMkr" & CStr(DeltaMarker_i) & "PictureBox", True)(0).Size.Width, Me.Controls.Find("DMkr" & CStr(DeltaMarker_i) & "PictureBox", True)(0).Size.Height)
                     gbmp.DrawImage(tmppic, New Point(Mkrx + 1, Mkry + 8))
+                    tmppic.Dispose()
                 End If
             Else
                 DeltaMkrXValue(DeltaMarker_i - 1) = 0
