@@ -310,7 +310,7 @@ Partial Public Class GetTrace
         'Send data and return value to other function (SendCommand function can't return array) 
         'commandstring = input command, selectcase = false: "Write only" , selectcase=true: "Query" 
         'sendflag = true if success to write , sendflag = false if fail to write
-        Dim buffer() As Byte = Nothing
+        Dim buffer() As Byte = New Byte() {}
         Dim strdata As String = ""
         Try
             If ConnectFlag = True Then
@@ -517,8 +517,8 @@ Partial Public Class GetTrace
                 MessageBox.Show("Model Error!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 MainForm.MenuStrip1.Focus()
                 StopConnect()
-                ' Sessions are disposed here only while ConnectToolStripButton is disabled.
-                If ConnectToolStripButton.Enabled = False Then
+                ' StopConnect has just enabled ConnectToolStripButton, so the session is disposed here.
+                If ConnectToolStripButton.Enabled = True Then
                     If ComPortRadioButton.Checked Then
                         spSession.Dispose()
                     ElseIf TCPIPRadioButton.Checked Then
@@ -527,12 +527,27 @@ Partial Public Class GetTrace
                         mbSession.Dispose()
                     ElseIf GPIBRadioButton.Checked Then
                         mbSession.Dispose()
+                    ElseIf WirelessRadioButton.Checked Then
+                        mbSession.Dispose()
                     End If
                 End If
+            Else
+                DisposeOpenSession()
             End If
         Catch ex As Exception
+            If ConnectFlag = False Then
+                DisposeOpenSession()
+            End If
             MessageBox.Show(ex.Message, "Error04", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+    End Sub
+
+    Private Sub DisposeOpenSession()
+        If ComPortRadioButton.Checked Then
+            If spSession IsNot Nothing Then spSession.Dispose()
+        ElseIf mbSession IsNot Nothing Then
+            mbSession.Dispose()
+        End If
     End Sub
 
 End Class
