@@ -41,8 +41,8 @@ Partial Public Class GetTrace
                         sender.Select(sender.Text.Length, 0)
                     End If
                 Case "dBuV"
-                    If action > 136.9 Then
-                        sender.Text = 136.9
+                    If action > 136.99 Then
+                        sender.Text = 136.99
                         sender.Select(sender.Text.Length, 0)
                     ElseIf action < -13.01 Then
                         sender.Text = -13.01
