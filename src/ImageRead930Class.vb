@@ -49,7 +49,11 @@ Public Class ImageRead930Class
                     imageStateCallBack(connectStateFlag)
 
                 Catch ex As Exception
-
+                    client930Image.Close()
+                    If connectStateFlag Then
+                        connectStateFlag = False
+                        imageStateCallBack(connectStateFlag)
+                    End If
                 End Try
                 If connectStateFlag Then 'start to read image
                     Console.WriteLine("-----> Read Image")
