@@ -44,6 +44,7 @@ Public Class ImageReadClass
                     imageStateCallBack(connectStateFlag)
                 Catch ex As Exception
                     ' Clearing connectFlag stops retries until the caller sets it again.
+                    Client.Close()
                     connectFlag = False
                     connectStateFlag = False
                     imageStateCallBack(connectStateFlag)
