@@ -155,26 +155,26 @@ Partial Public Class ReadTraceForm
                 ' An emptied frequency removes its row on leaving unless it is the new row.
                 If ProbeFactorDataGridView.Item(0, ProbeFactorDataGridView.CurrentCell.RowIndex).EditedFormattedValue = Nothing And ProbeFactorDataGridView.CurrentCell.RowIndex <> ProbeFactorDataGridView.Rows.Count - 1 Then
                     ProbeFactorDataGridView.Rows.Remove(ProbeFactorDataGridView.CurrentRow)
-                End If
-                If sender.Text <> "" Then
+                ElseIf sender.Text <> "" Then
                     ' Round-tripping through Double normalises the typed text before storing it,
                     ' so "012.50" is saved as "12.5".
+                    If sender.Text = "-" Then sender.Text = "0"
                     work = sender.Text
                     ProbeFactorDataGridView.Item(ProbeFactorDataGridView.CurrentCell.ColumnIndex, ProbeFactorDataGridView.CurrentCell.RowIndex).Value = work.ToString
                 End If
             ElseIf CableLossToolStripButton.Checked = True AndAlso CableLossDataGridView.NewRowIndex > 0 Then
                 If CableLossDataGridView.Item(0, CableLossDataGridView.CurrentCell.RowIndex).EditedFormattedValue = Nothing And CableLossDataGridView.CurrentCell.RowIndex <> CableLossDataGridView.Rows.Count - 1 Then
                     CableLossDataGridView.Rows.Remove(CableLossDataGridView.CurrentRow)
-                End If
-                If sender.Text <> "" Then
+                ElseIf sender.Text <> "" Then
+                    If sender.Text = "-" Then sender.Text = "0"
                     work = sender.Text
                     CableLossDataGridView.Item(CableLossDataGridView.CurrentCell.ColumnIndex, CableLossDataGridView.CurrentCell.RowIndex).Value = work.ToString
                 End If
             ElseIf PreampFactorToolStripButton.Checked = True AndAlso PreampFactorDataGridView.NewRowIndex > 0 Then
                 If PreampFactorDataGridView.Item(0, PreampFactorDataGridView.CurrentCell.RowIndex).EditedFormattedValue = Nothing And PreampFactorDataGridView.CurrentCell.RowIndex <> PreampFactorDataGridView.Rows.Count - 1 Then
                     PreampFactorDataGridView.Rows.Remove(PreampFactorDataGridView.CurrentRow)
-                End If
-                If sender.Text <> "" Then
+                ElseIf sender.Text <> "" Then
+                    If sender.Text = "-" Then sender.Text = "0"
                     work = sender.Text
                     PreampFactorDataGridView.Item(PreampFactorDataGridView.CurrentCell.ColumnIndex, PreampFactorDataGridView.CurrentCell.RowIndex).Value = work.ToString
                 End If
