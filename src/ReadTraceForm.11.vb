@@ -36,16 +36,19 @@ Partial Public Class ReadTraceForm
                     Dim writer2 As StreamWriter
                     Dim Writedata As Char()
                     writer2 = My.Computer.FileSystem.OpenTextFileWriter(filename, False, System.Text.Encoding.ASCII)
-                    writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
-                    ' Writes rows 0 to RowCount-2, leaving out the grid's last row. An empty cell
-                    ' makes Value.ToString throw, and the error is reported in the message box.
-                    ' With ASCII encoding, any non-ASCII character is written as '?'.
-                    For i As Integer = 1 To readerCount - 1
-                        Writedata = CStr(ProbeFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
-                                      ProbeFactorDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
-                        writer2.WriteLine(Writedata)
-                    Next
-                    writer2.Close()
+                    Try
+                        writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
+                        ' Writes rows 0 to RowCount-2, leaving out the grid's last row. An empty cell
+                        ' makes Value.ToString throw, and the error is reported in the message box.
+                        ' With ASCII encoding, any non-ASCII character is written as '?'.
+                        For i As Integer = 1 To readerCount - 1
+                            Writedata = CStr(ProbeFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
+                                          ProbeFactorDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
+                            writer2.WriteLine(Writedata)
+                        Next
+                    Finally
+                        writer2.Close()
+                    End Try
                 End If
             End If
         Catch minfo As Exception
@@ -130,13 +133,16 @@ Partial Public Class ReadTraceForm
                     Dim writer2 As StreamWriter
                     Dim Writedata As Char()
                     writer2 = My.Computer.FileSystem.OpenTextFileWriter(filename, False, System.Text.Encoding.ASCII)
-                    writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
-                    For i As Integer = 1 To readerCount - 1
-                        Writedata = CStr(Me.CableLossDataGridView.Item(0, i - 1).Value.ToString & "," & _
-                                      Me.CableLossDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
-                        writer2.WriteLine(Writedata)
-                    Next
-                    writer2.Close()
+                    Try
+                        writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
+                        For i As Integer = 1 To readerCount - 1
+                            Writedata = CStr(Me.CableLossDataGridView.Item(0, i - 1).Value.ToString & "," & _
+                                          Me.CableLossDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
+                            writer2.WriteLine(Writedata)
+                        Next
+                    Finally
+                        writer2.Close()
+                    End Try
                 End If
             End If
         Catch minfo As Exception
@@ -206,13 +212,16 @@ Partial Public Class ReadTraceForm
                     Dim writer2 As StreamWriter
                     Dim Writedata As Char()
                     writer2 = My.Computer.FileSystem.OpenTextFileWriter(filename, False, System.Text.Encoding.ASCII)
-                    writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
-                    For i As Integer = 1 To readerCount - 1
-                        Writedata = CStr(Me.PreampFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
-                                      Me.PreampFactorDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
-                        writer2.WriteLine(Writedata)
-                    Next
-                    writer2.Close()
+                    Try
+                        writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
+                        For i As Integer = 1 To readerCount - 1
+                            Writedata = CStr(Me.PreampFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
+                                          Me.PreampFactorDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
+                            writer2.WriteLine(Writedata)
+                        Next
+                    Finally
+                        writer2.Close()
+                    End Try
                 End If
             End If
         Catch minfo As Exception
