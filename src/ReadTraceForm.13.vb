@@ -26,7 +26,7 @@ Partial Public Class ReadTraceForm
         Const AMP_MAXVALUE As Double = 150
         Const AMP_MINVALUE As Double = -20
         Dim ampmin As Double
-        Dim myReader As StreamReader
+        Dim myReader As StreamReader = Nothing
         Dim ch() As Char
         Dim i, j As Integer
         Dim temp_value As Double
@@ -106,8 +106,8 @@ Partial Public Class ReadTraceForm
                     Next
 
                     ' After sorting, the points are taken in pairs. Each even index starts a
-                    ' segment and the next index ends it.
-                    For i = 0 To (LimitLineCounter / 2) - 1
+                    ' segment and the next index ends it. A last point without a partner is not used.
+                    For i = 0 To (LimitLineCounter \ 2) - 1
                         ' A pair stays whole when both of its ends fall inside one band. Band n
                         ' runs from Band_Range(n) to Band_Range(n + 1).
                         If ((LimitLineValue((i * 2)).freq >= Band_Range(0)) AndAlso (LimitLineValue((i * 2) + 1).freq <= Band_Range(1))) OrElse
@@ -227,6 +227,8 @@ Partial Public Class ReadTraceForm
         Catch ex As Exception
 
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
         End Try
         ' Errors are reported in message boxes and never thrown, and the result is always Nothing.
         Return Nothing
@@ -238,7 +240,7 @@ Partial Public Class ReadTraceForm
     Public Function ReadDataAdditionalDrawLimitLine(pathstring As String, startvalue As Double, stopvalue As Double)
         ' Reads a second limit line into LimitLineAdditionalValue with the same clamping and
         ' sorting, but without band splitting or RBW assignment.
-        Dim myReader As StreamReader
+        Dim myReader As StreamReader = Nothing
         Dim ch() As Char
         Dim i, j As Integer
 
@@ -314,6 +316,8 @@ Partial Public Class ReadTraceForm
         Catch ex As Exception
 
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
         End Try
         Return Nothing
 
