@@ -140,6 +140,9 @@ Partial Public Class ReadTraceForm
 
         End If
 
+        linepen1.Dispose()
+        linepen2.Dispose()
+
         DrawLimitLine = Nothing
 
     End Function
@@ -311,6 +314,9 @@ Partial Public Class ReadTraceForm
 
         End If
 
+        linepen1.Dispose()
+        linepen2.Dispose()
+
         DrawAdditionalLimitLine = Nothing
 
     End Function
@@ -326,6 +332,8 @@ Partial Public Class ReadTraceForm
         rawBmp = New Bitmap(TracePictureBox.Width, TracePictureBox.Height) ' 建立新的Bitmap取得Form內圖片
 
         Dim resultgbmp As Graphics
+        tbmp.Dispose()
+        gbmp.Dispose()
 
 
         ' With no mode name shown nothing is redrawn, and the frequency values below keep their
@@ -338,9 +346,11 @@ Partial Public Class ReadTraceForm
             gbmp = ShowLogGrid(My.Resources.mainpb_log, FreqStartSetValue, FreqStopSetValue)
             ' rawBmp gets the same layers over the no-background grid. Both bitmaps must receive
             ' every draw call to stay in step.
+            rawBmp.Dispose()
             rawBmp = ShowLogGrid(My.Resources.mainpb_log_nobg, FreqStartSetValue, FreqStopSetValue)
 
             resultgbmp = Graphics.FromImage(gbmp)
+            If rawGbmp IsNot Nothing Then rawGbmp.Dispose()
             rawGbmp = Graphics.FromImage(rawBmp)
 
             DrawLastTraceDataView(resultgbmp)
@@ -358,7 +368,10 @@ Partial Public Class ReadTraceForm
 
             End If
 
+            resultgbmp.Dispose()
+            Dim oldImage As Image = TracePictureBox.Image
             TracePictureBox.Image = gbmp
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
 
             ' Both values are scaled by 1,000,000; e.g. 30 to 1000 gives a start of 30,000,000 and
@@ -546,7 +559,7 @@ Partial Public Class ReadTraceForm
         BoolBreak = False
         If Me.Controls.Find("EditFreq" & index & "TextBox", True)(0).Text <> "" Then
 
-            CurrentFreq = Double.Parse(Me.Controls.Find("EditFreq" & index & "TextBox", True)(0).Text)
+            If Not Double.TryParse(Me.Controls.Find("EditFreq" & index & "TextBox", True)(0).Text, CurrentFreq) Then Exit Sub
             For DataArrayItem = 0 To (LimitLineCounter / 2) - 1
                 FLineleft = LimitLineValue(DataArrayItem * 2).freq
                 FLineright = LimitLineValue(DataArrayItem * 2 + 1).freq
@@ -621,9 +634,9 @@ Partial Public Class ReadTraceForm
 
         Dim WaringDrawMainLimline As Double
 
-        ' The main limit is skipped only when the additional limit is on and the fail mask selects
-        ' it alone.
-        If FailMaskComboBox.SelectedIndex <> 1 Or AdditionalCheckBox.Checked = False Then
+        ' The main limit is skipped only when the additional limit is on, the fail mask selects
+        ' it alone and the main margin is off.
+        If FailMaskComboBox.SelectedIndex <> 1 Or AdditionalCheckBox.Checked = False Or ThresholdCheckBox.Checked = True Then
 
             If LimitLineCounter > 1 Then
 
@@ -650,6 +663,8 @@ Partial Public Class ReadTraceForm
 
                         MainLimvalue = LLineleft
 
+                        WaringDrawMainLimline = MainLimvalue + mainvalue
+
                     Else
 
                         LimlineSlop = (LLineright - LLineleft) / (FLineright - FLineleft)
@@ -669,7 +684,7 @@ Partial Public Class ReadTraceForm
             End If
         End If
 
-        If FailMaskComboBox.SelectedIndex <> 0 And AdditionalCheckBox.Checked = True Then
+        If (FailMaskComboBox.SelectedIndex <> 0 Or CheckBoxMarginAdd.Checked = True) And AdditionalCheckBox.Checked = True Then
 
             If LimitLineAdditionalCounter > 1 Then
 
@@ -692,6 +707,8 @@ Partial Public Class ReadTraceForm
                     If AddFLineright = AddFLineleft Then
 
                         AddLimvalue = AddLLineleft
+
+                        WaringAddLimline = AddLimvalue + addvalue
 
                     Else
 
