@@ -270,6 +270,7 @@ Partial Public Class ReadTraceForm
         printtable()
     End Sub
     Dim DocumentImage As Bitmap
+    Private DocumentLeftLogoFromFile As Bitmap
     Public Function printtable()
         ' The trace picture is captured before the dialog opens, so PrintPage has DocumentImage
         ' ready.
@@ -308,7 +309,11 @@ Partial Public Class ReadTraceForm
                 ' A missing or unreadable logo file falls back to the built-in resource logo
                 ' rather than stopping the print.
                 Try
-                    DocumentLeftLogo = New Bitmap(settingLogoPath)
+                    Using logoFile As Bitmap = New Bitmap(settingLogoPath)
+                        If DocumentLeftLogoFromFile IsNot Nothing Then DocumentLeftLogoFromFile.Dispose()
+                        DocumentLeftLogoFromFile = New Bitmap(logoFile)
+                    End Using
+                    DocumentLeftLogo = DocumentLeftLogoFromFile
                 Catch ex
                     DocumentLeftLogo = My.Resources.EMIDocumentLogo
                 End Try
@@ -324,6 +329,8 @@ Partial Public Class ReadTraceForm
         CopyString(e.Graphics, 60, 670)
         ' Everything fits on one page, so no further pages are requested.
         e.HasMorePages = False
+        titleFont.Dispose()
+        bodyFont.Dispose()
     End Sub
 
 #End Region
