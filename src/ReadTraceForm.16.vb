@@ -155,6 +155,7 @@ Partial Public Class ReadTraceForm
         If Rel10Label.Visible Then g.DrawString(Rel10Label.Text, font, Brushes.DarkOrange, New PointF(619 - 1, 460 - 1))
         If Rel11Label.Visible Then g.DrawString(Rel11Label.Text, font, Brushes.DarkOrange, New PointF(619 - 1, 500 - 1))
         font.Dispose()
+        g.Dispose()
         Return Nothing
     End Function
 
@@ -285,6 +286,10 @@ Partial Public Class ReadTraceForm
                 Next
             End If
         End If
+        myPen.Dispose()
+        drawFont.Dispose()
+        drawBrush.Dispose()
+        drawBrush2.Dispose()
         Return Nothing
     End Function
 End Class
