@@ -38,6 +38,10 @@ Partial Public Class ReadTraceForm
         ' The memo is laid out in a 750 x 40 rectangle, so DrawString wraps long text and clips
         ' anything that does not fit.
         g.DrawString("Memo:" & MemoTextBox.Text, FontArial, MySolidBrush, New RectangleF(25 + x, 138 + y, 750, 40))
+        FontArial.Dispose()
+        MyPen.Dispose()
+        MySolidBrush.Dispose()
+        FontLargeArial.Dispose()
 
         Return Nothing
     End Function
@@ -166,6 +170,7 @@ Partial Public Class ReadTraceForm
         myGraphics = Graphics.FromImage(image)
         ' Both logos are scaled to 165 x 50 pixels, whatever their source size.
         myGraphics.DrawImage(DocumentLeftLogo, 0, 0, 165, 50)
+        myGraphics.Dispose()
 
         If SaveFileDialog2.ShowDialog = DialogResult.OK Then
             If SaveFileDialog2.FileName <> "" Then
@@ -190,6 +195,7 @@ Partial Public Class ReadTraceForm
                     ' is False, because it is drawn here without a check.
                     myGraphics = Graphics.FromImage(image2)
                     myGraphics.DrawImage(DocumentRightLogo, 0, 0, 165, 50)
+                    myGraphics.Dispose()
                     DataO.SetData(image2)
                     Clipboard.SetDataObject(DataO, True)
                     RTFFileRichTextBox.Paste()
@@ -227,6 +233,7 @@ Partial Public Class ReadTraceForm
                 ImageCopyFromScreen()
                 myGraphics = Graphics.FromImage(reportImage)
                 myGraphics.DrawImage(DocumentImage, 0, 0, 600, 450)
+                myGraphics.Dispose()
                 DataO.SetData(reportImage)
                 Clipboard.SetDataObject(DataO, True)
 
@@ -282,6 +289,7 @@ Partial Public Class ReadTraceForm
                         ' returns an empty array and the (0) index throws.
                         For i = 1 To PEAK_COUNTER
                             RTFFileRichTextBox.SelectionTabs = settingTab
+                            RTFFileRichTextBox.SelectionBackColor = RTFFileRichTextBox.BackColor
                             RTFFileRichTextBox.SelectionColor = setColor
                             RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & i.ToString & vbTab
                             RTFFileRichTextBox.SelectionColor = Color.Black
@@ -311,7 +319,10 @@ Partial Public Class ReadTraceForm
                         For i = 1 To PEAK_COUNTER
                             RTFFileRichTextBox.SelectionTabs = settingTab
 
+                            RTFFileRichTextBox.SelectionBackColor = RTFFileRichTextBox.BackColor
+                            RTFFileRichTextBox.SelectionColor = setColor
                             RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & i.ToString & vbTab 'Peak number
+                            RTFFileRichTextBox.SelectionColor = Color.Black
                             If Me.Controls.Find("EditFreq" & i & "TextBox", True)(0).Text <> "" Then
                                 RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & ReturnString(Me.Controls.Find("EditFreq" & i & "TextBox", True)(0).Text, 6) & vbTab 'Freq
                                 RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & ReturnString(Me.Controls.Find("EditReadLevel" & i & "Label", True)(0).Text, 6) & vbTab 'Ampl
@@ -331,6 +342,8 @@ Partial Public Class ReadTraceForm
                                 Else
                                     RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & vbCrLf
                                 End If
+                            Else
+                                RTFFileRichTextBox.SelectedText = RTFFileRichTextBox.SelectedText & vbCrLf
                             End If
 
                         Next
@@ -367,7 +380,7 @@ Partial Public Class ReadTraceForm
 
                 ' The whole file is read before anything is written, because the write at
                 ' nCharCount overwrites bytes that still have to be copied after b.
-                Bytes = New Byte(fs.Length) {}
+                Bytes = New Byte(fs.Length - 1) {}
                 fs.Seek(0, SeekOrigin.Begin)
 
                 fs.Read(Bytes, 0, fs.Length)
@@ -378,6 +391,8 @@ Partial Public Class ReadTraceForm
             End If
 
         End If
+        image.Dispose()
+        image2.Dispose()
 
 
         Return Nothing
