@@ -51,14 +51,14 @@ Partial Public Class ReadTraceForm
                         Continue For
                     End If
                     ' The segment crosses the grid's left edge. The amplitude at FreqStartSetValue
-                    ' is linearly interpolated between points j-1 and j, stored in point j's slot,
+                    ' is linearly interpolated between points j-1 and j, stored in point j-1's slot,
                     ' and the segment starts at column 0.
                     If tempX < 0 AndAlso tempY < 600 Then
                         TraPoint1Value = ((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * (j - 1) + LastTraDataFreqValue(i * 2))
                         TraPoint2Value = ((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * j + LastTraDataFreqValue(i * 2))
-                        TraceDataPixelValue(j) = Int((RefLevel - ((LastTraDataValue(i, j) - LastTraDataValue(i, j - 1)) * (FreqStartSetValue - TraPoint2Value) / (TraPoint2Value - TraPoint1Value) + LastTraDataValue(i, j))) * 45 / ScaleValue)
+                        TraceDataPixelValue(j - 1) = Int((RefLevel - ((LastTraDataValue(i, j) - LastTraDataValue(i, j - 1)) * (FreqStartSetValue - TraPoint2Value) / (TraPoint2Value - TraPoint1Value) + LastTraDataValue(i, j))) * 45 / ScaleValue)
                         tempX = 0
-                    ElseIf tempX < 600 AndAlso tempY > 600 Then
+                    ElseIf tempX >= 0 AndAlso tempX < 600 AndAlso tempY > 600 Then
                         TraPoint1Value = ((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * (j - 1) + LastTraDataFreqValue(i * 2))
                         TraPoint2Value = ((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * j + LastTraDataFreqValue(i * 2))
                         TraceDataPixelValue(j) = Int((RefLevel - ((LastTraDataValue(i, j) - LastTraDataValue(i, j - 1)) * (FreqStopSetValue - TraPoint2Value) / (TraPoint2Value - TraPoint1Value) + LastTraDataValue(i, j))) * 45 / ScaleValue)
@@ -66,7 +66,10 @@ Partial Public Class ReadTraceForm
                     ElseIf tempX < 0 AndAlso tempY > 600 Then
                         TraPoint1Value = ((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * (j - 1) + LastTraDataFreqValue(i * 2))
                         TraPoint2Value = ((LastTraDataFreqValue(i * 2 + 1) - LastTraDataFreqValue(i * 2)) / 600 * j + LastTraDataFreqValue(i * 2))
+                        TraceDataPixelValue(j - 1) = Int((RefLevel - ((LastTraDataValue(i, j) - LastTraDataValue(i, j - 1)) * (FreqStartSetValue - TraPoint2Value) / (TraPoint2Value - TraPoint1Value) + LastTraDataValue(i, j))) * 45 / ScaleValue)
                         TraceDataPixelValue(j) = Int((RefLevel - ((LastTraDataValue(i, j) - LastTraDataValue(i, j - 1)) * (FreqStopSetValue - TraPoint2Value) / (TraPoint2Value - TraPoint1Value) + LastTraDataValue(i, j))) * 45 / ScaleValue)
+                        tempX = 0
+                        tempY = 600
                     End If
                     gbmp.DrawLine(DrawLinePen, tempX + MAIN_SHIFT_X, TraceDataPixelValue(j - 1) + MAIN_SHIFT_Y, tempY + MAIN_SHIFT_X, TraceDataPixelValue(j) + MAIN_SHIFT_Y)
 
@@ -89,6 +92,7 @@ Partial Public Class ReadTraceForm
         Next 'i
 
         ' The drawing goes onto the Graphics passed in. The return value is always Nothing.
+        DrawLinePen.Dispose()
         Return Nothing
     End Function
 
@@ -126,10 +130,16 @@ Partial Public Class ReadTraceForm
         ' Each picture is drawn twice: tempBmp with the background for display, and rawBmp without
         ' it, kept in the rawBmp and rawGbmp fields. Every drawing call below is made on both so
         ' they stay alike.
+        bmp.Dispose()
+        tempBmp.Dispose()
         tempBmp = ShowLogGrid(My.Resources.Resources.mainpb_log, FreqStartSetValue, FreqStopSetValue)
+        rawBmp.Dispose()
         rawBmp = ShowLogGrid(My.Resources.Resources.mainpb_log_nobg, FreqStartSetValue, FreqStopSetValue)
 
         gbmp = Graphics.FromImage(tempBmp)
+        If rawGbmp IsNot Nothing Then
+            rawGbmp.Dispose()
+        End If
         rawGbmp = Graphics.FromImage(rawBmp)
         ScaleFreqInLogGrid = Math.Log10(FreqStopSetValue / FreqStartSetValue) / 600
 
@@ -195,7 +205,12 @@ Partial Public Class ReadTraceForm
             EditPeakSearch(preTraDataValue, RBWValue, FreqStartValue, FreqSpanValue, rawGbmp, LastTraReadCounter)
         End If
         ' Only the background version is shown; rawBmp stays in the field.
+        gbmp.Dispose()
+        Dim oldImage As Image = TracePictureBox.Image
         TracePictureBox.Image = tempBmp
+        If oldImage IsNot Nothing Then
+            oldImage.Dispose()
+        End If
         TracePictureBox.Refresh()
         Return Nothing
     End Function
@@ -224,10 +239,16 @@ Partial Public Class ReadTraceForm
         rawBmp = New Bitmap(TracePictureBox.Width, TracePictureBox.Height)
         DrawLinePen = New Pen(Color.Yellow, 1)
 
+        bmp.Dispose()
+        tempBmp.Dispose()
         tempBmp = ShowLogGrid(My.Resources.Resources.mainpb_log, FreqStartSetValue, FreqStopSetValue)
+        rawBmp.Dispose()
         rawBmp = ShowLogGrid(My.Resources.Resources.mainpb_log_nobg, FreqStartSetValue, FreqStopSetValue)
 
         gbmp = Graphics.FromImage(tempBmp)
+        If rawGbmp IsNot Nothing Then
+            rawGbmp.Dispose()
+        End If
         rawGbmp = Graphics.FromImage(rawBmp)
         ScaleFreqInLogGrid = Math.Log10(FreqStopSetValue / FreqStartSetValue) / 600
 
@@ -235,6 +256,7 @@ Partial Public Class ReadTraceForm
             For j = 0 To 600
                 MakerPixelValue(j) = 0 + MAIN_SHIFT_X
                 If RefLevel > TraDataValue(i, j) Then
+                    MakerPixelValue(j) = Int((RefLevel - TraDataValue(i, j)) * 45 / ScaleValue)
                 Else
                     MakerPixelValue(j) = 0
                 End If
@@ -290,7 +312,12 @@ Partial Public Class ReadTraceForm
             EditPeakSearch(TraDataValue, RBWValue, FreqStartValue, FreqSpanValue, gbmp, LastTraReadCounter)
             EditPeakSearch(TraDataValue, RBWValue, FreqStartValue, FreqSpanValue, rawGbmp, LastTraReadCounter)
         End If
+        gbmp.Dispose()
+        Dim oldImage As Image = TracePictureBox.Image
         TracePictureBox.Image = tempBmp
+        If oldImage IsNot Nothing Then
+            oldImage.Dispose()
+        End If
         TracePictureBox.Refresh()
         Return Nothing
     End Function
@@ -456,7 +483,7 @@ Partial Public Class ReadTraceForm
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Open Image Failed", MessageBoxButtons.OK, MessageBoxIcon.Stop)
         End Try
-        SettingCustomTextBox.Enabled = True
+        SettingCustomTextBox.Enabled = SettingRBtnCustom.Checked
     End Sub
 
     Private Sub SettingRBtnCustom_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingRBtnCustom.CheckedChanged
