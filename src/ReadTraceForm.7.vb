@@ -567,21 +567,20 @@ Partial Public Class ReadTraceForm
             COMComboBox.Enabled = (True)
             BauRateComboBox.Enabled = (True)
             If ComPortRadioButton.Checked Then
-                spSession.Dispose()
+                If spSession IsNot Nothing Then spSession.Dispose()
             ElseIf TCPIPRadioButton.Checked Then
-                mbSession.Dispose()
+                If mbSession IsNot Nothing Then mbSession.Dispose()
             ElseIf USBRadioButton.Checked Then
-                mbSession.Dispose()
+                If mbSession IsNot Nothing Then mbSession.Dispose()
             ElseIf GPIBRadioButton.Checked Then
-                mbSession.Dispose()
+                If mbSession IsNot Nothing Then mbSession.Dispose()
             ElseIf WirelessRadioButton.Checked Then
-                mbSession.Dispose()
+                If mbSession IsNot Nothing Then mbSession.Dispose()
             End If
         Catch ErrorMessage As Exception
-            ProbeFactorDataGridView.Enabled = False
-            CableLossDataGridView.Enabled = False
-            PreampFactorDataGridView.Enabled = False
-            StopSweep()
+            ProbeFactorDataGridView.Enabled = True
+            CableLossDataGridView.Enabled = True
+            PreampFactorDataGridView.Enabled = True
             MessageBox.Show(ErrorMessage.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Return Nothing
