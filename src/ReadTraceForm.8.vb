@@ -79,6 +79,7 @@ Partial Public Class ReadTraceForm
             TimeValue = TimeValue * 1000000
             Return TimeValue.ToString & "  us"
         Else
+            TimeValue = TimeValue * 1000000000
             Return TimeValue.ToString & "  ns"
         End If
     End Function
@@ -90,13 +91,13 @@ Partial Public Class ReadTraceForm
         FreqString = LCase(FreqString)
         If InStr(FreqString, "ghz") > 0 Then
             strArray = Split(FreqString, "ghz")
-            Return (CDbl(strArray(0)) / 1000000000)
+            Return (CDbl(strArray(0)) * 1000000000)
         ElseIf InStr(FreqString, "mhz") > 0 Then
             strArray = Split(FreqString, "mhz")
-            Return (CDbl(strArray(0)) / 1000000)
+            Return (CDbl(strArray(0)) * 1000000)
         ElseIf InStr(FreqString, "khz") > 0 Then
             strArray = Split(FreqString, "khz")
-            Return (CDbl(strArray(0)) / 1000)
+            Return (CDbl(strArray(0)) * 1000)
         Else
             strArray = Split(FreqString, "hz")
             Return (CDbl(strArray(0)))
@@ -356,7 +357,8 @@ Partial Public Class ReadTraceForm
                 Dim _multivalue As Double = Math.Log10(((FreqStartValue / 1000000) + (FreqSpanValue / 1000000)) / (FreqStartValue / 1000000)) / 600
                 ' The text is read as MHz. With the example above, 10 MHz gives log10(10) /
                 ' 0.003333 = 300, and the Double is rounded to the nearest Integer.
-                Dim pix As Integer = Math.Log10(Val(sender.Text) / (FreqStartValue / 1000000)) / _multivalue
+                Dim pix As Integer = -1
+                If Val(sender.Text) > 0 Then pix = Math.Log10(Val(sender.Text) / (FreqStartValue / 1000000)) / _multivalue
 
                 If pix >= 0 AndAlso pix <= 600 Then
                     Dim myControl As Control
