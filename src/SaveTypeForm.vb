@@ -4,6 +4,13 @@ Public Class SaveTypeForm
         Me.Close()
     End Sub
 
+    Private Sub SaveTypeForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Start with focus on the saved choice so that the initial focus keeps it.
+        If My.Settings.selectsavetoner Then
+            Me.ActiveControl = SaveTonerRadioButton
+        End If
+    End Sub
+
     ''' <summary>
     ''' AutoCheck is off, so this handler keeps exactly one button checked and writes both settings
     ''' itself.
