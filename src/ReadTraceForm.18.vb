@@ -206,6 +206,7 @@ Partial Public Class ReadTraceForm
         End If
         ' Only the background version is shown; rawBmp stays in the field.
         gbmp.Dispose()
+        DrawLinePen.Dispose()
         Dim oldImage As Image = TracePictureBox.Image
         TracePictureBox.Image = tempBmp
         If oldImage IsNot Nothing Then
@@ -313,6 +314,7 @@ Partial Public Class ReadTraceForm
             EditPeakSearch(TraDataValue, RBWValue, FreqStartValue, FreqSpanValue, rawGbmp, LastTraReadCounter)
         End If
         gbmp.Dispose()
+        DrawLinePen.Dispose()
         Dim oldImage As Image = TracePictureBox.Image
         TracePictureBox.Image = tempBmp
         If oldImage IsNot Nothing Then
