@@ -618,7 +618,9 @@ Partial Public Class GetTrace
 
             ' The image is assigned only after all drawing, so the screen never shows a half-drawn
             ' step.
+            Dim oldImage As Image = TracePictureBox.Image
             TracePictureBox.Image = tempbp
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
             DateProgressBar.PerformStep()
 
