@@ -62,8 +62,8 @@ Partial Public Class GetTrace
             Case "dBuV"
 
 
-                If in_number > 136.9 Then
-                    sender.Text = 136.9
+                If in_number > 136.99 Then
+                    sender.Text = 136.99
                     sender.Select(sender.Text.Length, 0)
 
                 Else
