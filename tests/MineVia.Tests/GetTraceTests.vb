@@ -258,6 +258,13 @@ Public Class GetTraceTests
                          {":FREQ:STAR?", ":FREQ:STOP?", ":DISP:TRAC:Y:RLEV?", ":DISP:TRAC:Y:PDIV?", ":BAND?", ":BAND:VID?", ":AVER:STAT?",
                           ":CALC:MARK:PEAK:CTR:STAT?", ":DISP:TRAC2:MODE?", ":CALC:MARK2:STAT?"}.Select(Function(q) Ask(g, q)))
             Assert.Empty(Bench.Shown)
+            ' A line that can't be read ends the restore there, and the window stays connected.
+            IO.File.WriteAllText(file, "Start:200" & vbLf & "Unit:9" & vbLf)
+            Bench.AnswerFile(file)
+            g.RestoreSettingsToolStripButton.PerformClick()
+            Assert.Equal(1, Bench.Shown.Count)
+            g.StopFreqTextBox.Text = "700" : g.StopFreqChange(g.StopFreqTextBox)
+            Assert.Equal("7E+08", Ask(g, ":FREQ:STOP?"))
         Finally
             Done(g)
         End Try
@@ -587,6 +594,14 @@ Public Class GetTraceTests
             Assert.Equal("500", g.Mkr1NorTextBox.Text)
             g.Mkr1DeltaTextBox.Text = "100" : g.MkrDeltaTextBoxSetting(g.Mkr1DeltaTextBox)
             Assert.Equal({"100", "550"}, {g.Mkr1SpanTextBox.Text, g.Mkr1CenterTextBox.Text})
+            ' A negative delta that would pass the start frequency ends there.
+            g.Mkr1DeltaTextBox.Text = "-400" : g.MkrDeltaTextBoxSetting(g.Mkr1DeltaTextBox)
+            g.Mkr1NorTextBox.Text = "300" : g.MkrNorTextBoxSetting(g.Mkr1NorTextBox)
+            Assert.Equal({"-300", "-300", "150"}, {g.Mkr1DeltaTextBox.Text, g.Mkr1SpanTextBox.Text, g.Mkr1CenterTextBox.Text})
+            ' Frequencies are compared as numbers: 1000 MHz lies above 200 MHz.
+            g.StartFreqTextBox.Text = "200" : g.StartFreqChange(g.StartFreqTextBox)
+            g.StopFreqTextBox.Text = "1000" : g.StopFreqChange(g.StopFreqTextBox)
+            Assert.Equal({"1000", "800", "600"}, {g.StopFreqTextBox.Text, g.SpanTextBox.Text, g.CenterFreqTextBox.Text})
             Assert.Empty(Bench.Shown)
         Finally
             g.LimitTextBox.Text = "-50"

@@ -206,6 +206,13 @@ Public Class ReadTraceLimitTests
                 grid.BeginEdit(True)
                 grid.EditingControl.Text = "7.5"
                 grid.EndEdit()
+                ' A lone minus sign, which typing lets through, is taken as 0 on leaving the cell.
+                grid.Focus()
+                grid.CurrentCell = grid(1, 1)
+                grid.BeginEdit(True)
+                grid.EditingControl.Text = "-"
+                CType(t(1), Button).Focus()
+                Assert.Equal("0", CStr(grid(1, 1).Value))
                 ' The settings panel and back: the table is sorted by frequency when it shows again.
                 rt.SettingToolStripButton.PerformClick()
                 rt.SeteingOKButton.PerformClick()
@@ -214,7 +221,7 @@ Public Class ReadTraceLimitTests
                 saved.Add(File.ReadAllLines(Path.Combine(folder, grid.Name & ".csv")))
             Next
             For Each lines In saved
-                Assert.Equal({"Frequency(MHz),Amplitude(dBuv),", "30,2,", "100,7.5,", "1000,-3.5,"}, lines)
+                Assert.Equal({"Frequency(MHz),Amplitude(dBuv),", "30,0,", "100,7.5,", "1000,-3.5,"}, lines)
             Next
         Finally
             CloseReadTrace(rt)
@@ -357,6 +364,7 @@ Public Class ReadTraceLimitTests
             rt.EUTTextBox.Text = "Router"
             rt.OperatorTextBox.Text = "J. Doe"
             rt.HumidityTextBox.Text = "45"
+            rt.EditPeakTableToolStripButton.PerformClick()
             Bench.AnswerFile(Path.Combine(folder, "report.rtf"))
             rt.WebToolStripButton.PerformClick()
             Dim rtf As String = File.ReadAllText(Path.Combine(folder, "report.rtf"))
@@ -364,6 +372,11 @@ Public Class ReadTraceLimitTests
             For Each line In {"Test Report", "Client:ACME", "Distance:" & vbTab & "Model:M-1", "Operator:J. Doe" & vbTab & "Serial No:", "Test Site:" & vbTab & "EUT:Router", "Humidity:45  %", "\paperw12240\paperh15840"}
                 Assert.Contains(line, rtf)
             Next
+            Assert.EndsWith("}", rtf.TrimEnd())
+            ' Each row of the manual table has a line of its own, also while its frequency is empty.
+            Dim report As New RichTextBox
+            report.LoadFile(Path.Combine(folder, "report.rtf"))
+            Assert.Contains("2" & vbTab, report.Lines)
         Finally
             CloseReadTrace(rt)
         End Try

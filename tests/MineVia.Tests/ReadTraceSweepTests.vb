@@ -227,6 +227,16 @@ Public Class ReadTraceSweepTests
                 form.SaveToolStripButton.PerformClick()
                 pictures.Add(New Bitmap(Path.Combine(dir, toner & ".png")))
             Next
+            ' The dialog of the next start opens on the saved choice, and OK keeps it.
+            MyProject.Forms.SaveTypeForm = Nothing
+            Bench.Answer(Function(f)
+                             If TypeOf f IsNot SaveTypeForm Then Return False
+                             CType(f, SaveTypeForm).SelectSaveOkButton.PerformClick()
+                             Return True
+                         End Function)
+            Bench.AnswerFile(Path.Combine(dir, "saved.png"))
+            form.SaveToolStripButton.PerformClick()
+            pictures.Add(New Bitmap(Path.Combine(dir, "saved.png")))
         Finally
             Close(form)
         End Try
@@ -239,6 +249,7 @@ Public Class ReadTraceSweepTests
         Assert.True(CountPixels(tonerbm, Color.FromArgb(0, 0, 255)) > 300)
         Assert.Equal(0, CountPixels(tonerbm, Color.FromArgb(74, 84, 86)))
         Assert.Equal(0, CountPixels(tonerbm, Color.FromArgb(181, 171, 169)))
+        Assert.Equal(0, CountPixels(pictures(2), Color.FromArgb(74, 84, 86)))
         Assert.Empty(Bench.Shown)
     End Sub
 
@@ -275,6 +286,21 @@ Public Class ReadTraceSweepTests
             ' Without a margin the warning level is the reference level, 107 dBuV.
             Assert.EndsWith("FAIL", Row(form, 1))
             Assert.Equal("249.950 68.39 70.00 -1.61 71.99 14.40 2.00 20.00", Row(form, 3))
+        Finally
+            Close(form)
+        End Try
+        Assert.Empty(Bench.Shown)
+        ' With the fail mask on the additional limit alone, the main limit's margin still sets the
+        ' warning level: 70 - 6 dBuV at 500 MHz, above the noise there.
+        form = Open()
+        Try
+            form.AddOtherMenuItem.DropDownItems(0).PerformClick()
+            form.AdditionalCheckBox.Checked = True
+            form.FailMaskComboBox.SelectedIndex = 1
+            form.EditPeakTableToolStripButton.PerformClick()
+            form.EditFreq1TextBox.Text = "500"
+            SingleSweep(form)
+            Assert.DoesNotContain("Warning", Row(form, 1, "Edit"))
         Finally
             Close(form)
         End Try
@@ -317,6 +343,18 @@ Public Class ReadTraceSweepTests
             Assert.False(form.StopToolStripButton.Enabled)
             Assert.Equal(1, Bench.Shown.Count)
             Assert.Contains("VI_ERROR_CONN_LOST", Bench.Shown(0))
+        Finally
+            Bench.Shown.Clear()
+            Close(form)
+        End Try
+        ' Without the instrument the sweep doesn't start, and the window is ready for another try.
+        form = Open()
+        Try
+            Bench.StopInstrument()
+            form.StartToolStripButton.PerformClick()
+            Assert.True(form.StartToolStripButton.Enabled AndAlso form.ProbeFactorDataGridView.Enabled)
+            Assert.Equal(1, Bench.Shown.Count)
+            Assert.StartsWith("VI_ERROR_RSRC_NFOUND", Bench.Shown(0))
         Finally
             Bench.Shown.Clear()
             Close(form)

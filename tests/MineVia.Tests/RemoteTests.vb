@@ -121,18 +121,20 @@ Public Class RemoteTests
         End Try
     End Sub
 
-    <Fact>
-    Public Sub LosingTheInstrumentDisconnectsThePanel()
-        Dim remote As RemoteForm = CType(OpenPanel("default"), RemoteForm)
+    <Theory>
+    <InlineData("default")>
+    <InlineData("930")>
+    Public Sub LosingTheInstrumentDisconnectsThePanel(ByVal kind As String)
+        Dim panel As Form = OpenPanel(kind)
         Try
             Bench.Shown.Clear()
             Bench.StopInstrument()
-            Assert.True(Bench.WaitUntil(Function() remote.ClientButton.Enabled))
-            Assert.False(remote.ButtonFrequency.Enabled)
+            Assert.True(Bench.WaitUntil(Function() panel.Controls.Find("ClientButton", True)(0).Enabled))
+            Assert.False(panel.Controls.Find("ButtonFrequency", True)(0).Enabled)
             Assert.Equal({"Connect Failed!!!"}, Bench.Shown)
         Finally
             Bench.Shown.Clear()
-            ClosePanel(remote)
+            ClosePanel(panel)
         End Try
     End Sub
 
