@@ -371,10 +371,9 @@ Partial Public Class GetTrace
             ' decoded. For example, with 6 bytes only the pairs at 0 and 2 are read, and bytes 4
             ' and 5 are skipped.
             For B1 = 0 To buffer.Length - 3 Step 2
-                ' Each sample is two bytes, high byte first, divided by PEAKEXC_MAXVALUE, then
-                ' offset by 58. For example, bytes 18 and 52 give (18*256+52)/100 - 58 = 46.60 -
-                ' 58 = -11.4.
-                val = (buffer(B1) * 256 + buffer(B1 + 1)) / PEAKEXC_MAXVALUE - 58
+                ' Each sample is two bytes, high byte first, divided by 100, then offset by 58.
+                ' For example, bytes 18 and 52 give (18*256+52)/100 - 58 = 46.60 - 58 = -11.4.
+                val = (buffer(B1) * 256 + buffer(B1 + 1)) / 100 - 58
 
 
                 Select Case (UnitComboBox.Text)
@@ -455,7 +454,7 @@ Partial Public Class GetTrace
                 mbSession.Timeout = 5000
                 mbSession.TerminationCharacterEnabled = False
                 ' 10 is the ASCII line feed, so reads end at LF.
-                mbSession.TerminationCharacter = MAIN_SHIFT_X
+                mbSession.TerminationCharacter = 10
                 mbSession.TerminationCharacterEnabled = True
                 mbSession.SendEndEnabled = True
                 deviceName = CStr(mbSession.Query("*idn?"))
@@ -477,7 +476,7 @@ Partial Public Class GetTrace
                 ' 9000, not taken from the resource scan.
                 mbSession = CType(ResourceManager.GetLocalManager().Open("TCPIP0::" + IP1TextBox.Text + "." + IP2TextBox.Text + "." + IP3TextBox.Text + "." + IP4TextBox.Text + "::9000::SOCKET"), MessageBasedSession)
                 mbSession.IOProtocol = IOProtocol.Normal
-                mbSession.TerminationCharacter = MAIN_SHIFT_X
+                mbSession.TerminationCharacter = 10
                 mbSession.SendEndEnabled = True
                 mbSession.TerminationCharacterEnabled = True
                 mbSession.Timeout = 3000

@@ -183,13 +183,13 @@ Partial Public Class GetTrace
                 If RecordFlag = True Then
                     ' The progress bar counts 100 ms steps, e.g. a 150 s interval gives 150000 /
                     ' 100 = 1500.
-                    SweepProgressBar.Maximum = Int(IntervalSec * 1000) / PEAKEXC_MAXVALUE
+                    SweepProgressBar.Maximum = Int(IntervalSec * 1000) / 100
                 Else
                     ' Sweeps shorter than 100 ms would give a maximum below 1, so it is held at 1.
-                    If Int(tempvalue) / PEAKEXC_MAXVALUE < 1 Then
+                    If Int(tempvalue) / 100 < 1 Then
                         SweepProgressBar.Maximum = 1
                     Else
-                        SweepProgressBar.Maximum = Int(tempvalue) / PEAKEXC_MAXVALUE
+                        SweepProgressBar.Maximum = Int(tempvalue) / 100
                     End If
                 End If
 

@@ -187,14 +187,14 @@ Partial Public Class GetTrace
                 If (RecordFlag = True) Then
                     ' One progress step is 100 ms. For example, 1 min 30 s gives 90000 / 100 =
                     ' 900.
-                    SweepProgressBar.Maximum = Int(RecordTime * 1000) / PEAKEXC_MAXVALUE
+                    SweepProgressBar.Maximum = Int(RecordTime * 1000) / 100
                 Else
                     ' Sweep times under 100 ms would give a maximum of 0, so the maximum is held
                     ' at 1.
-                    If ((Int(SweepTimeValue) / PEAKEXC_MAXVALUE) < 1) Then
+                    If ((Int(SweepTimeValue) / 100) < 1) Then
                         SweepProgressBar.Maximum = 1
                     Else
-                        SweepProgressBar.Maximum = Int(SweepTimeValue) / PEAKEXC_MAXVALUE
+                        SweepProgressBar.Maximum = Int(SweepTimeValue) / 100
                     End If
                 End If
 

@@ -92,16 +92,16 @@ Partial Public Class GetTrace
                     Case "Watts"
                         ' In Watts and Volts the delta reading is a percentage of the normal
                         ' marker with the same index, so the absolute level is reference × delta /
-                        ' PEAKEXC_MAXVALUE. For example, 1 mW at 50 gives 0.5 mW. The normal loop
-                        ' must run first, because it fills MkrXValue and MkrYValue; an unchecked
-                        ' normal marker leaves 0 and -180 here.
+                        ' 100. For example, 1 mW at 50 gives 0.5 mW. The normal loop must run
+                        ' first, because it fills MkrXValue and MkrYValue; an unchecked normal
+                        ' marker leaves 0 and -180 here.
                         If MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) > 0 Then
-                            Mkry = CInt(Int((Changunit_WattstodBm(RefLevel) - Changunit_WattstodBm(MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) / PEAKEXC_MAXVALUE)) * 45.0 / ScaleValue)) ' 45 is the PreDefine Grid Length
+                            Mkry = CInt(Int((Changunit_WattstodBm(RefLevel) - Changunit_WattstodBm(MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) / 100)) * 45.0 / ScaleValue)) ' 45 is the PreDefine Grid Length
                         Else
                             Mkry = Integer.MaxValue
                         End If
                     Case "Volts"
-                        Mkry = CInt(Int((Changunit_VoltstodBm(RefLevel) - Changunit_VoltstodBm(MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) / PEAKEXC_MAXVALUE)) * 45.0 / ScaleValue)) ' 45 is the PreDefine Grid Length
+                        Mkry = CInt(Int((Changunit_VoltstodBm(RefLevel) - Changunit_VoltstodBm(MkrYValue(DeltaMarker_i - 1) * DeltaMkrYValue(DeltaMarker_i - 1) / 100)) * 45.0 / ScaleValue)) ' 45 is the PreDefine Grid Length
                     Case Else
                         ' In dB units the delta adds to the reference level: a -20 dBm marker with
                         ' a -3 dB delta is drawn at -23 dBm.
