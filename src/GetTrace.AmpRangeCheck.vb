@@ -11,16 +11,16 @@ Partial Public Class GetTrace
     Public Function CheckAmp(ByVal sender)
         ' Throws FormatException when the text is empty or only a sign, so callers must catch
         ' partial input.
-        Dim action As Double = Double.Parse(sender.Text, Globalization.NumberStyles.Float)
+        Dim amplitude As Double = Double.Parse(sender.Text, Globalization.NumberStyles.Float)
         With UnitComboBox
             Select Case .Text
                 Case "dBm"
-                    If action > AMP_MAXVALUE Then
+                    If amplitude > AMP_MAXVALUE Then
                         sender.Text = AMP_MAXVALUE
                         ' Setting Text puts the caret at the start, so this moves it back to the
                         ' end.
                         sender.Select(sender.Text.Length, 0)
-                    ElseIf action < AMP_MINVALUE Then
+                    ElseIf amplitude < AMP_MINVALUE Then
                         sender.Text = AMP_MINVALUE
                         sender.Select(sender.Text.Length, 0)
                     ElseIf sender.Text = "00" Then
@@ -30,10 +30,10 @@ Partial Public Class GetTrace
                 Case "dBmV"
                     ' These are the dBm limits shifted by 46.99: 30 + 46.99 = 76.99 and -120 +
                     ' 46.99 = -73.01.
-                    If action > 76.99 Then
+                    If amplitude > 76.99 Then
                         sender.Text = 76.99
                         sender.Select(sender.Text.Length, 0)
-                    ElseIf action < -73.01 Then
+                    ElseIf amplitude < -73.01 Then
                         sender.Text = -73.01
                         sender.Select(sender.Text.Length, 0)
                     ElseIf sender.Text = "00" Then
@@ -41,10 +41,10 @@ Partial Public Class GetTrace
                         sender.Select(sender.Text.Length, 0)
                     End If
                 Case "dBuV"
-                    If action > 136.99 Then
+                    If amplitude > 136.99 Then
                         sender.Text = 136.99
                         sender.Select(sender.Text.Length, 0)
-                    ElseIf action < -13.01 Then
+                    ElseIf amplitude < -13.01 Then
                         sender.Text = -13.01
                         sender.Select(sender.Text.Length, 0)
                     ElseIf sender.Text = "00" Then
@@ -52,10 +52,10 @@ Partial Public Class GetTrace
                         sender.Select(sender.Text.Length, 0)
                     End If
                 Case "Watts"
-                    If action > 1 Then
+                    If amplitude > 1 Then
                         sender.Text = 1
                         sender.Select(sender.Text.Length, 0)
-                    ElseIf action < 0.000000000000001 Then
+                    ElseIf amplitude < 0.000000000000001 Then
                         ' Kept as a string because assigning the Double would write "1E-15" into
                         ' the box.
                         sender.Text = "0.000000000000001"
@@ -65,10 +65,10 @@ Partial Public Class GetTrace
                         sender.Select(sender.Text.Length, 0)
                     End If
                 Case "Volts"
-                    If action > 7.07 Then
+                    If amplitude > 7.07 Then
                         sender.Text = 7.07
                         sender.Select(sender.Text.Length, 0)
-                    ElseIf action < 0.0000002236 Then
+                    ElseIf amplitude < 0.0000002236 Then
                         sender.Text = "0.0000002236"
                         sender.Select(sender.Text.Length, 0)
                     ElseIf sender.Text = "00" Then

@@ -60,19 +60,19 @@ Partial Public Class GetTrace
     Public Function ChcekLimitTrace()
         If LimitTraceSelectComboBox.Text <> "" Then
             ' The text is kept before Items.Clear, because clearing the list drops the selection.
-            Dim temStr1 As String = LimitTraceSelectComboBox.Text
+            Dim previousSelection As String = LimitTraceSelectComboBox.Text
             Dim CheckCombo() As String = Split(LimitTraceSelectComboBox.Text, "Trace")
             ' Find searches nested containers. Indexing (0) throws if no control has that name.
-            Dim version0CrBoxChanged As RadioButton = Me.Controls.Find("Tra" & CheckCombo(1) & "BlankRadioButton", True)(0)
+            Dim selectedBlankRadio As RadioButton = Me.Controls.Find("Tra" & CheckCombo(1) & "BlankRadioButton", True)(0)
             LimitTraceSelectComboBox.Items.Clear()
             For i = 1 To 4
-                Dim version0CrBox As RadioButton = Me.Controls.Find("Tra" & i & "BlankRadioButton", True)(0)
+                Dim blankRadio As RadioButton = Me.Controls.Find("Tra" & i & "BlankRadioButton", True)(0)
 
-                If version0CrBox.Checked = False Then LimitTraceSelectComboBox.Items.Add("Trace" & i)
+                If blankRadio.Checked = False Then LimitTraceSelectComboBox.Items.Add("Trace" & i)
             Next i
             ' If the selected trace has just been blanked, the first remaining trace is chosen.
             ' With all four blanked, the list stays empty and nothing is selected.
-            If version0CrBoxChanged.Checked = True Then
+            If selectedBlankRadio.Checked = True Then
                 If LimitTraceSelectComboBox.Items.Count <> 0 Then LimitTraceSelectComboBox.SelectedIndex = 0
             Else
 
@@ -80,7 +80,7 @@ Partial Public Class GetTrace
                 ' stops on it before the index reaches Count.
                 For i = 0 To LimitTraceSelectComboBox.Items.Count
                     LimitTraceSelectComboBox.SelectedIndex = i
-                    If temStr1 = LimitTraceSelectComboBox.Text Then Exit For
+                    If previousSelection = LimitTraceSelectComboBox.Text Then Exit For
 
                 Next i
 
@@ -120,7 +120,7 @@ Partial Public Class GetTrace
                 Dim ChannelPower As Double = 0
 
                 ' A trace whose TraStat column 0 holds 4 shows dashes and is not calculated.
-                If TraStat(pii - 1, 0) = 4 Then
+                If TraStat(pii - 1, 0) = BLANK Then
                     Me.Controls.Find("ChannelBWTr" & pii & "Label", True)(0).Text = "--"
                     Me.Controls.Find("ChPowerLabelTr" & pii & "Label", True)(0).Text = "--"
                 Else

@@ -399,7 +399,7 @@ Partial Public Class GetTrace
                     End If
                     ' TraStat row is the trace number minus 1, column 0 holds the mode: 0
                     ' clear-write, 1 max-hold, 2 min-hold.
-                    TraStat(TraNum - 1, 0) = 0
+                    TraStat(TraNum - 1, 0) = CLEAN
                 End If
             End If
 
@@ -433,7 +433,7 @@ Partial Public Class GetTrace
                     Else
                         pic.Image = My.Resources.Resources.tr_DMAX
                     End If
-                    TraStat(TraNum - 1, 0) = 1
+                    TraStat(TraNum - 1, 0) = MAX_HOLD
                 End If
             End If
 
@@ -465,7 +465,7 @@ Partial Public Class GetTrace
                     Else
                         pic.Image = My.Resources.Resources.tr_DMIN
                     End If
-                    TraStat(TraNum - 1, 0) = 2
+                    TraStat(TraNum - 1, 0) = MIN_HOLD
                 End If
             End If
 

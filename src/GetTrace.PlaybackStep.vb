@@ -26,8 +26,7 @@ Partial Public Class GetTrace
         ' Seven slots, of which markers 1 to 6 use indices 0 to 5.
         Dim mkrEnableFlag As Boolean() = New Boolean(6) {}
         Dim DeltamkrEnableFlag As Boolean() = New Boolean(6) {}
-        Dim latchuppoint As Integer(,) = New Integer(4, 600) {}
-        Dim LatchupPen As System.Drawing.Pen() = New Pen(4) {}
+        Dim TracePens As System.Drawing.Pen() = New Pen(4) {}
         ' Upper bounds 4 and 600 give 5 x 601 slots. Only traces 0 to 3 and points 0 to 600 are
         ' used.
         Dim MemoRead As String(,) = New String(4, 600) {}
@@ -175,7 +174,7 @@ Partial Public Class GetTrace
 
                             Tra1StatPictureBox.Image = Global.MineVia.My.Resources.Resources.tr_BLANK
                             Trace1PictureBox.Image = Global.MineVia.My.Resources.Resources.ICONBLANK
-                            TraStat(0, 0) = 4
+                            TraStat(0, 0) = BLANK
 
                         Else
 
@@ -258,7 +257,7 @@ Partial Public Class GetTrace
 
                             Tra2StatPictureBox.Image = Global.MineVia.My.Resources.Resources.tr_BLANK
                             Trace2PictureBox.Image = Global.MineVia.My.Resources.Resources.ICONBLANK
-                            TraStat(1, 0) = 4
+                            TraStat(1, 0) = BLANK
 
                         Else
                             SplitString = Split(SubMkrSplitString(1), ",")
@@ -332,7 +331,7 @@ Partial Public Class GetTrace
 
                             Tra3StatPictureBox.Image = Global.MineVia.My.Resources.Resources.tr_BLANK
                             Trace3PictureBox.Image = Global.MineVia.My.Resources.Resources.ICONBLANK
-                            TraStat(2, 0) = 4
+                            TraStat(2, 0) = BLANK
 
                         Else
 
@@ -409,7 +408,7 @@ Partial Public Class GetTrace
 
                             Tra4StatPictureBox.Image = Global.MineVia.My.Resources.Resources.tr_BLANK
                             Trace4PictureBox.Image = Global.MineVia.My.Resources.Resources.ICONBLANK
-                            TraStat(3, 0) = 4
+                            TraStat(3, 0) = BLANK
 
                         Else
 
@@ -540,10 +539,10 @@ Partial Public Class GetTrace
 
 
             Dim tempbp As New System.Drawing.Bitmap(TracePictureBox.Width, TracePictureBox.Height)
-            LatchupPen(0) = New System.Drawing.Pen(Color.Yellow, 1)
-            LatchupPen(1) = New System.Drawing.Pen(Color.Fuchsia, 1)
-            LatchupPen(2) = New System.Drawing.Pen(Color.Cyan, 1)
-            LatchupPen(3) = New System.Drawing.Pen(Color.FromArgb(255, 128, 0), 1)
+            TracePens(0) = New System.Drawing.Pen(Color.Yellow, 1)
+            TracePens(1) = New System.Drawing.Pen(Color.Fuchsia, 1)
+            TracePens(2) = New System.Drawing.Pen(Color.Cyan, 1)
+            TracePens(3) = New System.Drawing.Pen(Color.FromArgb(255, 128, 0), 1)
             ' Each tick draws on the mainpb background image. Each access to a resource image
             ' yields a new bitmap, so traces do not build up across steps.
             tempbp.Dispose()
@@ -557,7 +556,7 @@ Partial Public Class GetTrace
 
                 ' Blank traces are neither drawn nor copied into TraDataValue, which keeps its
                 ' earlier values for them.
-                If TraStat(m, 0) = 4 Then
+                If TraStat(m, 0) = BLANK Then
 
                     Continue For
 
@@ -592,7 +591,7 @@ Partial Public Class GetTrace
                     ' the line.
                     If p > 0 Then
 
-                        filegraphix.DrawLine(LatchupPen(m), p - 1 + MAIN_SHIFT_X, TraPixelValue(m, p - 1) + MAIN_SHIFT_Y, _
+                        filegraphix.DrawLine(TracePens(m), p - 1 + MAIN_SHIFT_X, TraPixelValue(m, p - 1) + MAIN_SHIFT_Y, _
                                                  p + MAIN_SHIFT_X, TraPixelValue(m, p) + MAIN_SHIFT_Y)
 
                     End If
@@ -613,7 +612,7 @@ Partial Public Class GetTrace
             filegraphix.Dispose()
 
             For m = 0 To 3
-                LatchupPen(m).Dispose()
+                TracePens(m).Dispose()
             Next
 
             ' The image is assigned only after all drawing, so the screen never shows a half-drawn

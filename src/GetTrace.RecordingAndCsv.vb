@@ -246,7 +246,7 @@ Partial Public Class GetTrace
 
             For j = 0 To (4 - 1) Step 1
                 ' Blank traces write only their name line and no data line.
-                If TraStat(j, 0) = 4 Then ' 4:blank 
+                If TraStat(j, 0) = BLANK Then
                     RecordFile.WriteLine("Trace" + CStr(j + 1) + ":Blank,")
                 Else
                     ' Non-blank traces write both TraStat values, then 601 amplitude values on one
