@@ -18,17 +18,17 @@ Partial Public Class ReadTraceForm
         ' refused below because fl would be zero.
         Dim fl As Double = Math.Log10(FreqStopSetValue / FreqStartSetValue) / 600
 
-        Dim CampValue As Integer
+        Dim PointIndex As Integer
 
-        Dim FreqItem As Integer
-        Dim AmpItem As Integer
+        Dim StartColumn As Integer
+        Dim StopColumn As Integer
 
-        Dim MainFreqItem As Integer
-        Dim MainAmpItem As Integer
-        Dim MainAmpItem2 As Integer
+        Dim Column As Integer
+        Dim StartRow As Integer
+        Dim StopRow As Integer
 
-        Dim MarginAmpItem As Integer
-        Dim MarginAmpItem2 As Integer
+        Dim MarginStartRow As Integer
+        Dim MarginStopRow As Integer
 
         If (FreqStopSetValue = FreqStartSetValue) Then
 
@@ -38,76 +38,76 @@ Partial Public Class ReadTraceForm
         Else
 
 
-            For CampValue = 1 To DrawLimitLineCounter - 1
+            For PointIndex = 1 To DrawLimitLineCounter - 1
 
                 ' Limit points come in pairs. The segment joining the end of one pair to the start
-                ' of the next (even CampValue) is skipped unless both have the same frequency, so
+                ' of the next (even PointIndex) is skipped unless both have the same frequency, so
                 ' only vertical steps between pairs are drawn. DrawLimitLineValue is checked, as
                 ' band edges added to LimitLineValue shift its indices.
-                If CampValue Mod 2 = 0 AndAlso DrawLimitLineValue(CampValue - 1).freq <> DrawLimitLineValue(CampValue).freq Then
+                If PointIndex Mod 2 = 0 AndAlso DrawLimitLineValue(PointIndex - 1).freq <> DrawLimitLineValue(PointIndex).freq Then
 
                 Else
 
                     ' Log column of a frequency, rounded on assignment to Integer; with the span
                     ' above, 300 gives 1/0.00254 ≈ 394.
-                    FreqItem = Log10(DrawLimitLineValue(CampValue - 1).freq / FreqStartSetValue) / fl
-                    AmpItem = Log10(DrawLimitLineValue(CampValue).freq / FreqStartSetValue) / fl
+                    StartColumn = Log10(DrawLimitLineValue(PointIndex - 1).freq / FreqStartSetValue) / fl
+                    StopColumn = Log10(DrawLimitLineValue(PointIndex).freq / FreqStartSetValue) / fl
 
-                    If DrawLimitLineValue(CampValue - 1).amp < Val(ReflevelTextBox.Text) Then
+                    If DrawLimitLineValue(PointIndex - 1).amp < Val(ReflevelTextBox.Text) Then
 
                         ' Pixel offset below the reference level at 45 pixels per scale division;
                         ' e.g. reference 80, limit 40, scale 10 gives 180. Levels at or above the
                         ' reference are pinned to row 0.
-                        MainAmpItem = Abs(Int((CDbl(ReflevelTextBox.Text) - DrawLimitLineValue(CampValue - 1).amp) * 45 / ScaleComboBox.Text))
+                        StartRow = Abs(Int((CDbl(ReflevelTextBox.Text) - DrawLimitLineValue(PointIndex - 1).amp) * 45 / ScaleComboBox.Text))
 
                     Else
-                        MainAmpItem = 0
+                        StartRow = 0
                     End If
 
-                    If DrawLimitLineValue(CampValue).amp < Val(ReflevelTextBox.Text) Then
+                    If DrawLimitLineValue(PointIndex).amp < Val(ReflevelTextBox.Text) Then
 
-                        MainAmpItem2 = Abs(Int((CDbl(ReflevelTextBox.Text) - DrawLimitLineValue(CampValue).amp) * 45 / ScaleComboBox.Text))
+                        StopRow = Abs(Int((CDbl(ReflevelTextBox.Text) - DrawLimitLineValue(PointIndex).amp) * 45 / ScaleComboBox.Text))
 
                     Else
 
-                        MainAmpItem2 = 0
+                        StopRow = 0
 
                     End If
 
                     ' The margin line is the limit shifted by ThresholdNumericUpDown, pinned at
                     ' the reference level the same way.
-                    If DrawLimitLineValue(CampValue - 1).amp + ThresholdNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
+                    If DrawLimitLineValue(PointIndex - 1).amp + ThresholdNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
 
-                        MarginAmpItem = Abs(Int((CDbl(ReflevelTextBox.Text) - (DrawLimitLineValue(CampValue - 1).amp + ThresholdNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
+                        MarginStartRow = Abs(Int((CDbl(ReflevelTextBox.Text) - (DrawLimitLineValue(PointIndex - 1).amp + ThresholdNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
 
                     Else
 
-                        MarginAmpItem = 0
+                        MarginStartRow = 0
 
                     End If
 
-                    If DrawLimitLineValue(CampValue).amp + ThresholdNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
+                    If DrawLimitLineValue(PointIndex).amp + ThresholdNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
 
-                        MarginAmpItem2 = Abs(Int((CDbl(ReflevelTextBox.Text) - (DrawLimitLineValue(CampValue).amp + ThresholdNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
+                        MarginStopRow = Abs(Int((CDbl(ReflevelTextBox.Text) - (DrawLimitLineValue(PointIndex).amp + ThresholdNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
 
                     Else
 
-                        MarginAmpItem2 = 0
+                        MarginStopRow = 0
 
                     End If
 
 
                     ' Both ends fall in one column, so only the larger pixel offset is stored.
-                    If FreqItem = AmpItem Then
+                    If StartColumn = StopColumn Then
 
                         '當start 與 Stop相同時 取amp最高值
-                        If (MainAmpItem > MainAmpItem2) Then
+                        If (StartRow > StopRow) Then
 
-                            LimDataValue(FreqItem) = MainAmpItem
+                            LimDataValue(StartColumn) = StartRow
 
                         Else
 
-                            LimDataValue(FreqItem) = MainAmpItem2
+                            LimDataValue(StartColumn) = StopRow
 
                         End If
 
@@ -116,9 +116,9 @@ Partial Public Class ReadTraceForm
 
                         ' LimDataValue holds one pixel offset per column, linearly interpolated
                         ' between the segment ends. Columns are not range-checked here.
-                        For MainFreqItem = FreqItem To AmpItem
+                        For Column = StartColumn To StopColumn
 
-                            LimDataValue(MainFreqItem) = ((MainAmpItem2 - MainAmpItem) / (AmpItem - FreqItem)) * (MainFreqItem - FreqItem) + MainAmpItem
+                            LimDataValue(Column) = ((StopRow - StartRow) / (StopColumn - StartColumn)) * (Column - StartColumn) + StartRow
 
                         Next
 
@@ -126,11 +126,11 @@ Partial Public Class ReadTraceForm
 
                     ' MAIN_SHIFT_X and MAIN_SHIFT_Y move column and row coordinates into the grid
                     ' area of the bitmap.
-                    gbmp.DrawLine(linepen1, FreqItem + MAIN_SHIFT_X, MainAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MainAmpItem2 + MAIN_SHIFT_Y)
+                    gbmp.DrawLine(linepen1, StartColumn + MAIN_SHIFT_X, StartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, StopRow + MAIN_SHIFT_Y)
 
                     If ThresholdCheckBox.Checked = True Then
 
-                        gbmp.DrawLine(linepen2, FreqItem + MAIN_SHIFT_X, MarginAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MarginAmpItem2 + MAIN_SHIFT_Y)
+                        gbmp.DrawLine(linepen2, StartColumn + MAIN_SHIFT_X, MarginStartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, MarginStopRow + MAIN_SHIFT_Y)
 
                     End If
 
@@ -155,17 +155,17 @@ Partial Public Class ReadTraceForm
 
         Dim fl As Double = Math.Log10(FreqStopSetValue / FreqStartSetValue) / 600
 
-        Dim CampValue As Integer
+        Dim PointIndex As Integer
 
-        Dim FreqItem As Integer
-        Dim AmpItem As Integer
+        Dim StartColumn As Integer
+        Dim StopColumn As Integer
 
-        Dim MainFreqItem As Integer
-        Dim MainAmpItem As Integer
-        Dim MainAmpItem2 As Integer
+        Dim Column As Integer
+        Dim StartRow As Integer
+        Dim StopRow As Integer
 
-        Dim MarginAmpItem As Integer
-        Dim MarginAmpItem2 As Integer
+        Dim MarginStartRow As Integer
+        Dim MarginStopRow As Integer
 
         If (FreqStopSetValue = FreqStartSetValue) Then
 
@@ -174,71 +174,71 @@ Partial Public Class ReadTraceForm
 
         Else
 
-            For CampValue = 1 To LimitLineAdditionalCounter - 1
+            For PointIndex = 1 To LimitLineAdditionalCounter - 1
 
-                FreqItem = Log10(LimitLineAdditionalValue(CampValue - 1).freq / FreqStartSetValue) / fl
-                AmpItem = Log10(LimitLineAdditionalValue(CampValue).freq / FreqStartSetValue) / fl
+                StartColumn = Log10(LimitLineAdditionalValue(PointIndex - 1).freq / FreqStartSetValue) / fl
+                StopColumn = Log10(LimitLineAdditionalValue(PointIndex).freq / FreqStartSetValue) / fl
 
-                If LimitLineAdditionalValue(CampValue - 1).amp < Val(ReflevelTextBox.Text) Then
+                If LimitLineAdditionalValue(PointIndex - 1).amp < Val(ReflevelTextBox.Text) Then
 
-                    MainAmpItem = Abs(Int((CDbl(ReflevelTextBox.Text) - LimitLineAdditionalValue(CampValue - 1).amp) * 45 / ScaleComboBox.Text))
-
-                Else
-                    MainAmpItem = 0
-                End If
-
-                If LimitLineAdditionalValue(CampValue).amp < Val(ReflevelTextBox.Text) Then
-
-                    MainAmpItem2 = Abs(Int((CDbl(ReflevelTextBox.Text) - LimitLineAdditionalValue(CampValue).amp) * 45 / ScaleComboBox.Text))
+                    StartRow = Abs(Int((CDbl(ReflevelTextBox.Text) - LimitLineAdditionalValue(PointIndex - 1).amp) * 45 / ScaleComboBox.Text))
 
                 Else
-
-                    MainAmpItem2 = 0
-
+                    StartRow = 0
                 End If
 
-                If LimitLineAdditionalValue(CampValue - 1).amp + MarginAddNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
+                If LimitLineAdditionalValue(PointIndex).amp < Val(ReflevelTextBox.Text) Then
 
-                    MarginAmpItem = Abs(Int((CDbl(ReflevelTextBox.Text) - (LimitLineAdditionalValue(CampValue - 1).amp + MarginAddNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
+                    StopRow = Abs(Int((CDbl(ReflevelTextBox.Text) - LimitLineAdditionalValue(PointIndex).amp) * 45 / ScaleComboBox.Text))
 
                 Else
 
-                    MarginAmpItem = 0
+                    StopRow = 0
 
                 End If
 
-                If LimitLineAdditionalValue(CampValue).amp + MarginAddNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
+                If LimitLineAdditionalValue(PointIndex - 1).amp + MarginAddNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
 
-                    MarginAmpItem2 = Abs(Int((CDbl(ReflevelTextBox.Text) - (LimitLineAdditionalValue(CampValue).amp + MarginAddNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
+                    MarginStartRow = Abs(Int((CDbl(ReflevelTextBox.Text) - (LimitLineAdditionalValue(PointIndex - 1).amp + MarginAddNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
 
                 Else
 
-                    MarginAmpItem2 = 0
+                    MarginStartRow = 0
+
+                End If
+
+                If LimitLineAdditionalValue(PointIndex).amp + MarginAddNumericUpDown.Value < Val(ReflevelTextBox.Text) Then
+
+                    MarginStopRow = Abs(Int((CDbl(ReflevelTextBox.Text) - (LimitLineAdditionalValue(PointIndex).amp + MarginAddNumericUpDown.Value)) * 45 / ScaleComboBox.Text))
+
+                Else
+
+                    MarginStopRow = 0
 
                 End If
 
 
-                If FreqItem = AmpItem Then
+                If StartColumn = StopColumn Then
 
                     ' A zero-width segment is stored and drawn only when its column lies on the 0
                     ' to 600 grid.
-                    If FreqItem >= 0 And FreqItem <= 600 Then
+                    If StartColumn >= 0 And StartColumn <= 600 Then
                         '當start 與 Stop相同時 取amp最高值
-                        If (MainAmpItem > MainAmpItem2) Then
+                        If (StartRow > StopRow) Then
 
-                            LimAdditionalDataValue(FreqItem) = MainAmpItem
+                            LimAdditionalDataValue(StartColumn) = StartRow
 
                         Else
 
-                            LimAdditionalDataValue(FreqItem) = MainAmpItem2
+                            LimAdditionalDataValue(StartColumn) = StopRow
 
                         End If
 
-                        gbmp.DrawLine(linepen1, FreqItem + MAIN_SHIFT_X, MainAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MainAmpItem2 + MAIN_SHIFT_Y)
+                        gbmp.DrawLine(linepen1, StartColumn + MAIN_SHIFT_X, StartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, StopRow + MAIN_SHIFT_Y)
 
                         If CheckBoxMarginAdd.Checked = True Then
 
-                            gbmp.DrawLine(linepen2, FreqItem + MAIN_SHIFT_X, MarginAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MarginAmpItem2 + MAIN_SHIFT_Y)
+                            gbmp.DrawLine(linepen2, StartColumn + MAIN_SHIFT_X, MarginStartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, MarginStopRow + MAIN_SHIFT_Y)
 
                         End If
 
@@ -248,42 +248,42 @@ Partial Public Class ReadTraceForm
 
                     ' The segment lies wholly left or right of the grid, so nothing is stored or
                     ' drawn.
-                    If FreqItem > 600 Or AmpItem < 0 Then
+                    If StartColumn > 600 Or StopColumn < 0 Then
 
-                    ElseIf FreqItem < 0 Or AmpItem > 600 Then
+                    ElseIf StartColumn < 0 Or StopColumn > 600 Then
 
-                        If FreqItem < 0 Then
+                        If StartColumn < 0 Then
 
                             ' Only on-grid columns are filled, but the slope still uses the
-                            ' unclipped FreqItem, so stored values stay on the true line.
-                            For MainFreqItem = 0 To AmpItem
+                            ' unclipped StartColumn, so stored values stay on the true line.
+                            For Column = 0 To StopColumn
 
-                                LimAdditionalDataValue(MainFreqItem) = ((MainAmpItem2 - MainAmpItem) / (AmpItem - FreqItem)) * (MainFreqItem - FreqItem) + MainAmpItem
+                                LimAdditionalDataValue(Column) = ((StopRow - StartRow) / (StopColumn - StartColumn)) * (Column - StartColumn) + StartRow
 
                             Next
 
-                            gbmp.DrawLine(linepen1, 0 + MAIN_SHIFT_X, MainAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MainAmpItem2 + MAIN_SHIFT_Y)
+                            gbmp.DrawLine(linepen1, 0 + MAIN_SHIFT_X, StartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, StopRow + MAIN_SHIFT_Y)
 
                             If CheckBoxMarginAdd.Checked = True Then
 
-                                gbmp.DrawLine(linepen2, FreqItem + MAIN_SHIFT_X, MarginAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MarginAmpItem2 + MAIN_SHIFT_Y)
+                                gbmp.DrawLine(linepen2, StartColumn + MAIN_SHIFT_X, MarginStartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, MarginStopRow + MAIN_SHIFT_Y)
 
                             End If
 
                         Else
 
                             ' Same clipping at the right edge, stopping at column 600.
-                            For MainFreqItem = FreqItem To 600
+                            For Column = StartColumn To 600
 
-                                LimAdditionalDataValue(MainFreqItem) = ((MainAmpItem2 - MainAmpItem) / (AmpItem - FreqItem)) * (MainFreqItem - FreqItem) + MainAmpItem
+                                LimAdditionalDataValue(Column) = ((StopRow - StartRow) / (StopColumn - StartColumn)) * (Column - StartColumn) + StartRow
 
                             Next
 
-                            gbmp.DrawLine(linepen1, FreqItem + MAIN_SHIFT_X, MainAmpItem + MAIN_SHIFT_Y, 610, MainAmpItem2 + MAIN_SHIFT_Y)
+                            gbmp.DrawLine(linepen1, StartColumn + MAIN_SHIFT_X, StartRow + MAIN_SHIFT_Y, 610, StopRow + MAIN_SHIFT_Y)
 
                             If CheckBoxMarginAdd.Checked = True Then
 
-                                gbmp.DrawLine(linepen2, FreqItem + MAIN_SHIFT_X, MarginAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MarginAmpItem2 + MAIN_SHIFT_Y)
+                                gbmp.DrawLine(linepen2, StartColumn + MAIN_SHIFT_X, MarginStartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, MarginStopRow + MAIN_SHIFT_Y)
 
                             End If
 
@@ -291,17 +291,17 @@ Partial Public Class ReadTraceForm
 
                     Else
 
-                        For MainFreqItem = FreqItem To AmpItem
+                        For Column = StartColumn To StopColumn
 
-                            LimAdditionalDataValue(MainFreqItem) = ((MainAmpItem2 - MainAmpItem) / (AmpItem - FreqItem)) * (MainFreqItem - FreqItem) + MainAmpItem
+                            LimAdditionalDataValue(Column) = ((StopRow - StartRow) / (StopColumn - StartColumn)) * (Column - StartColumn) + StartRow
 
                         Next
 
-                        gbmp.DrawLine(linepen1, FreqItem + MAIN_SHIFT_X, MainAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MainAmpItem2 + MAIN_SHIFT_Y)
+                        gbmp.DrawLine(linepen1, StartColumn + MAIN_SHIFT_X, StartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, StopRow + MAIN_SHIFT_Y)
 
                         If CheckBoxMarginAdd.Checked = True Then
 
-                            gbmp.DrawLine(linepen2, FreqItem + MAIN_SHIFT_X, MarginAmpItem + MAIN_SHIFT_Y, AmpItem + MAIN_SHIFT_X, MarginAmpItem2 + MAIN_SHIFT_Y)
+                            gbmp.DrawLine(linepen2, StartColumn + MAIN_SHIFT_X, MarginStartRow + MAIN_SHIFT_Y, StopColumn + MAIN_SHIFT_X, MarginStopRow + MAIN_SHIFT_Y)
 
                         End If
 
