@@ -277,18 +277,18 @@ Partial Public Class ReadTraceForm
     ''' </summary>
     Public Function ShowLogGrid(ByVal draw As Bitmap, ByVal FsMHz As Double, ByVal FpMHz As Double) As Bitmap
         Dim i As Integer
-        Dim co As Double
-        Dim do2 As Integer
+        Dim freqMHz As Double
+        Dim lineX As Integer
         Dim count As Integer = 0
         Dim pe As Color = Color.FromArgb(98, 98, 98)
         Dim gp2 As Pen
-        Dim lo As Double
+        Dim decadesPerPixel As Double
         Dim bm2 As Bitmap
         Dim gp2bm As Graphics
         Dim co2 As Color = Color.FromArgb(26, 153, 230)
         Dim br_ As New SolidBrush(co2)
         Dim Font2 As New Font("Arial", 10, FontStyle.Regular)
-        Dim fg2 As Double
+        Dim freqGHz As Double
         Dim finalbm As Bitmap
         Dim finalgbm As Graphics
         Dim f As Double
@@ -312,60 +312,61 @@ Partial Public Class ReadTraceForm
         End If
 
         gp2 = New Pen(pe, 1.0) '机身格线颜色
-        ' Pixel x for frequency co is log10(co / FsMHz) / lo across 600 pixels. For example, for
-        ' 30 to 1000 MHz, lo ≈ 0.00254, so the 100 MHz line falls near x = 206.
-        lo = Math.Log10(FpMHz / FsMHz) / 600 'slope for linear regression find screen Y/FREQUENCY
+        ' Pixel x for frequency freqMHz is log10(freqMHz / FsMHz) / decadesPerPixel across 600
+        ' pixels. For example, for 30 to 1000 MHz, decadesPerPixel ≈ 0.00254, so the 100 MHz line
+        ' falls near x = 206.
+        decadesPerPixel = Math.Log10(FpMHz / FsMHz) / 600 'slope for linear regression find screen Y/FREQUENCY
 
         ' Lines are drawn at 1 to 10 times each decade, starting from 0.1 MHz. f then becomes the
         ' decade end, so the next pass covers the next decade.
         f = 0.1
-        Do Until co >= FpMHz
+        Do Until freqMHz >= FpMHz
             For i = 1 To 10
-                co = (f * i)
-                do2 = Math.Log10(co / FsMHz) / lo 'find Y base on sreen LOG Y/FREQUENCY
+                freqMHz = (f * i)
+                lineX = Math.Log10(freqMHz / FsMHz) / decadesPerPixel 'find Y base on sreen LOG Y/FREQUENCY
                 ' Only lines strictly inside the range are drawn; the two edges get labels
                 ' instead.
-                If (co > FsMHz) And (co < FpMHz) Then
-                    finalgbm.DrawLine(gp2, do2 + MAIN_SHIFT_X, MAIN_SHIFT_Y, do2 + MAIN_SHIFT_X, 483)
+                If (freqMHz > FsMHz) And (freqMHz < FpMHz) Then
+                    finalgbm.DrawLine(gp2, lineX + MAIN_SHIFT_X, MAIN_SHIFT_Y, lineX + MAIN_SHIFT_X, 483)
                     count = count + 1
                     If i = 10 Then
-                        If co < 1000 Then
+                        If freqMHz < 1000 Then
                             ' Decade labels stop short of x = 580, where the stop label goes, so
                             ' the two don't overlap.
-                            If do2 < 580 Then
-                                gp2bm.DrawString(co.ToString + "MHz", Font2, br_, do2, 0)
-                                rawScaleGbmp.DrawString(co.ToString + "MHz", Font2, br_, do2, 0)
+                            If lineX < 580 Then
+                                gp2bm.DrawString(freqMHz.ToString + "MHz", Font2, br_, lineX, 0)
+                                rawScaleGbmp.DrawString(freqMHz.ToString + "MHz", Font2, br_, lineX, 0)
                             End If
                         Else
-                            fg2 = co / 1000.0
-                            If do2 < 580 Then
-                                gp2bm.DrawString(fg2.ToString + "GHz", Font2, br_, do2, 0)
-                                rawScaleGbmp.DrawString(fg2.ToString + "GHz", Font2, br_, do2, 0)
+                            freqGHz = freqMHz / 1000.0
+                            If lineX < 580 Then
+                                gp2bm.DrawString(freqGHz.ToString + "GHz", Font2, br_, lineX, 0)
+                                rawScaleGbmp.DrawString(freqGHz.ToString + "GHz", Font2, br_, lineX, 0)
                             End If
                         End If
                     End If
                 End If
-                If (co >= FpMHz) Then
+                If (freqMHz >= FpMHz) Then
                     Exit For
                 End If
             Next
-            f = co
+            f = freqMHz
         Loop
         If FsMHz < 1000 Then
             gp2bm.DrawString(FsMHz.ToString + "MHz", Font2, br_, 0, 0)
             rawScaleGbmp.DrawString(FsMHz.ToString + "MHz", Font2, br_, 0, 0)
         Else
-            fg2 = FsMHz / 1000.0
-            gp2bm.DrawString(fg2.ToString + "GHz", Font2, br_, 0, 0)
-            rawScaleGbmp.DrawString(fg2.ToString + "GHz", Font2, br_, 0, 0)
+            freqGHz = FsMHz / 1000.0
+            gp2bm.DrawString(freqGHz.ToString + "GHz", Font2, br_, 0, 0)
+            rawScaleGbmp.DrawString(freqGHz.ToString + "GHz", Font2, br_, 0, 0)
         End If
         If FpMHz < 1000 Then
             gp2bm.DrawString(FpMHz.ToString + "MHz", Font2, br_, 580, 0)
             rawScaleGbmp.DrawString(FpMHz.ToString + "MHz", Font2, br_, 580, 0)
         Else
-            fg2 = FpMHz / 1000.0
-            gp2bm.DrawString(fg2.ToString + "GHz", Font2, br_, 580, 0)
-            rawScaleGbmp.DrawString(fg2.ToString + "GHz", Font2, br_, 580, 0)
+            freqGHz = FpMHz / 1000.0
+            gp2bm.DrawString(freqGHz.ToString + "GHz", Font2, br_, 580, 0)
+            rawScaleGbmp.DrawString(freqGHz.ToString + "GHz", Font2, br_, 580, 0)
         End If
 
         ' FreqUnitChange takes Hz. Setting these labels is what lets WidePeakSearch run.
