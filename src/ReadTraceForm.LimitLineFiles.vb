@@ -21,13 +21,9 @@ Partial Public Class ReadTraceForm
     '====================================================================
     Public Function ReadDataDrawLimitLine(pathstring As String)
 
-        Const FREQ_MAXVALUE As Double = 3000        '3GHz
-        Const FREQ_MINVALUE As Double = 0.009     '9KHz
-        Const AMP_MAXVALUE As Double = 150
-        Const AMP_MINVALUE As Double = -20
         Dim ampmin As Double
         Dim myReader As StreamReader = Nothing
-        Dim ch() As Char
+        Dim ch As String
         Dim i, j As Integer
         Dim temp_value As Double
         ' Holds 101 points, indices 0 to 100. This must cover the points read plus two for every
@@ -49,12 +45,12 @@ Partial Public Class ReadTraceForm
                 LimitLineCounter = 0
 
                 While (myReader.Peek >= 0)
-                    ch = CType(myReader.ReadLine, Char())
+                    ch = myReader.ReadLine
 
-                    If InStr(CStr(ch), "Res/IF BW:") Then
+                    If InStr(ch, "Res/IF BW:") Then
 
                     Else
-                        Dim data() As String = Split(CStr(ch), ",")
+                        Dim data() As String = Split(ch, ",")
 
                         ' Only lines with exactly two numeric, comma-separated fields count. Any
                         ' other line is skipped silently.
@@ -210,7 +206,7 @@ Partial Public Class ReadTraceForm
                     FreqStopSetValue = LimitLineValue(LimitLineCounter - 1).freq
                     ' The menu text names the second file inside the EMI folder. "Standard" means
                     ' no second file is chosen.
-                    If AdditionalCheckBox.Checked And (CStr(AddStandardMenuItem.Text) <> "Standard") Then
+                    If AdditionalCheckBox.Checked And (AddStandardMenuItem.Text <> "Standard") Then
 
                         ReadDataAdditionalDrawLimitLine(EMIFolderTextBox.Text & "\" & AddStandardMenuItem.Text, FreqStartSetValue, FreqStopSetValue)
 
@@ -241,13 +237,9 @@ Partial Public Class ReadTraceForm
         ' Reads a second limit line into LimitLineAdditionalValue with the same clamping and
         ' sorting, but without band splitting or RBW assignment.
         Dim myReader As StreamReader = Nothing
-        Dim ch() As Char
+        Dim ch As String
         Dim i, j As Integer
 
-        Const FREQ_MAXVALUE As Double = 3000        '3GHz
-        Const FREQ_MINVALUE As Double = 0.009     '9KHz
-        Const AMP_MAXVALUE As Double = 150
-        Const AMP_MINVALUE As Double = -20
 
         Try
 
@@ -258,13 +250,13 @@ Partial Public Class ReadTraceForm
                 LimitLineAdditionalCounter = 0
 
                 While (myReader.Peek >= 0)
-                    ch = CType(myReader.ReadLine, Char())
+                    ch = myReader.ReadLine
 
-                    If InStr(CStr(ch), "Res/IF BW:") Then
-                        ch = CType(Replace(CStr(ch), "Res/IF BW:", ""), Char())
+                    If InStr(ch, "Res/IF BW:") Then
+                        ch = Replace(ch, "Res/IF BW:", "")
 
                     Else
-                        Dim data() As String = Split(CStr(ch), ",")
+                        Dim data() As String = Split(ch, ",")
 
                         If data.Length = 2 Then
                             If IsNumeric(data(0)) AndAlso IsNumeric(data(1)) Then
