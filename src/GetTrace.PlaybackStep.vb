@@ -17,9 +17,6 @@ Partial Public Class GetTrace
 
 
         Dim lineread As String
-        Dim temp As New System.Drawing.Bitmap(TracePictureBox.Image.Width, _
-                                              TracePictureBox.Image.Height)
-        temp.Dispose()
         Dim filegraphix As System.Drawing.Graphics
         Dim markerShow As Integer
         Dim refSignal As Boolean = False
@@ -538,14 +535,13 @@ Partial Public Class GetTrace
             Loop
 
 
-            Dim tempbp As New System.Drawing.Bitmap(TracePictureBox.Width, TracePictureBox.Height)
+            Dim tempbp As System.Drawing.Bitmap
             TracePens(0) = New System.Drawing.Pen(Color.Yellow, 1)
             TracePens(1) = New System.Drawing.Pen(Color.Fuchsia, 1)
             TracePens(2) = New System.Drawing.Pen(Color.Cyan, 1)
             TracePens(3) = New System.Drawing.Pen(Color.FromArgb(255, 128, 0), 1)
             ' Each tick draws on the mainpb background image. Each access to a resource image
             ' yields a new bitmap, so traces do not build up across steps.
-            tempbp.Dispose()
             tempbp = My.Resources.mainpb
 
             filegraphix = Graphics.FromImage(tempbp)

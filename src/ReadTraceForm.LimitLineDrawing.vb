@@ -327,13 +327,10 @@ Partial Public Class ReadTraceForm
     ''' </summary>
     Public Function ReDrawLimit()
 
-        Dim tbmp As New Bitmap(TracePictureBox.Image.Width, TracePictureBox.Image.Height)
-        Dim gbmp As New Bitmap(TracePictureBox.Width, TracePictureBox.Height) ' 建立新的Bitmap取得Form內圖片
+        Dim gbmp As Bitmap
         rawBmp = New Bitmap(TracePictureBox.Width, TracePictureBox.Height) ' 建立新的Bitmap取得Form內圖片
 
         Dim resultgbmp As Graphics
-        tbmp.Dispose()
-        gbmp.Dispose()
 
 
         ' With no mode name shown nothing is redrawn, and the frequency values below keep their

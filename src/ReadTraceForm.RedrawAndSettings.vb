@@ -106,8 +106,6 @@ Partial Public Class ReadTraceForm
     End Sub
 
     Public Function ReDrawMarker()
-        Dim bmp As Bitmap = New Bitmap(TracePictureBox.Image.Width, TracePictureBox.Image.Height)
-
         Dim gbmp As Graphics
         Dim MakerPixelValue(600) As Integer
         Dim DrawLinePen As Pen
@@ -122,18 +120,13 @@ Partial Public Class ReadTraceForm
         PreFlag = False
 
         Dim tempBmp As Bitmap
-        tempBmp = New Bitmap(TracePictureBox.Width, TracePictureBox.Height)
 
-        rawBmp = New Bitmap(TracePictureBox.Width, TracePictureBox.Height)
         DrawLinePen = New Pen(Color.Yellow, 1)
 
         ' Each picture is drawn twice: tempBmp with the background for display, and rawBmp without
         ' it, kept in the rawBmp and rawGbmp fields. Every drawing call below is made on both so
         ' they stay alike.
-        bmp.Dispose()
-        tempBmp.Dispose()
         tempBmp = ShowLogGrid(My.Resources.Resources.mainpb_log, FreqStartSetValue, FreqStopSetValue)
-        rawBmp.Dispose()
         rawBmp = ShowLogGrid(My.Resources.Resources.mainpb_log_nobg, FreqStartSetValue, FreqStopSetValue)
 
         gbmp = Graphics.FromImage(tempBmp)
@@ -219,8 +212,6 @@ Partial Public Class ReadTraceForm
     Public Function ReDrawImage()
 
 
-        Dim bmp As Bitmap = New Bitmap(TracePictureBox.Image.Width, TracePictureBox.Image.Height)
-
         Dim gbmp As Graphics
         Dim MakerPixelValue(600) As Integer
         Dim DrawLinePen As Pen
@@ -235,15 +226,10 @@ Partial Public Class ReadTraceForm
         PreFlag = False
 
         Dim tempBmp As Bitmap
-        tempBmp = New Bitmap(TracePictureBox.Width, TracePictureBox.Height)
 
-        rawBmp = New Bitmap(TracePictureBox.Width, TracePictureBox.Height)
         DrawLinePen = New Pen(Color.Yellow, 1)
 
-        bmp.Dispose()
-        tempBmp.Dispose()
         tempBmp = ShowLogGrid(My.Resources.Resources.mainpb_log, FreqStartSetValue, FreqStopSetValue)
-        rawBmp.Dispose()
         rawBmp = ShowLogGrid(My.Resources.Resources.mainpb_log_nobg, FreqStartSetValue, FreqStopSetValue)
 
         gbmp = Graphics.FromImage(tempBmp)
