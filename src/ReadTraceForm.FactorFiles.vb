@@ -84,16 +84,14 @@ Partial Public Class ReadTraceForm
                         ' skipped.
                         If readerpart.Length = 3 Then
                             If IsNumeric(readerpart(0)) AndAlso IsNumeric(readerpart(1)) Then
-                                ' MAXHOLDDELAYTIME is 3000, the same as FREQ_MAXVALUE, so
-                                ' frequencies end up clamped into 0..3000 MHz.
+                                ' Frequencies are clamped into 0..FREQ_MAXVALUE (3000 MHz).
                                 If Val(readerpart(0)) > FREQ_MAXVALUE Then
-                                    readerpart(0) = MAXHOLDDELAYTIME.ToString
+                                    readerpart(0) = FREQ_MAXVALUE.ToString
                                 ElseIf Val(readerpart(0)) < 0 Then
                                     readerpart(0) = 0
                                 End If
-                                ' Amplitudes are clamped into -100..100, because LIMITLINE_COUNT
-                                ' is 100.
-                                If Val(readerpart(1)) > LIMITLINE_COUNT Then
+                                ' Amplitudes are clamped into -100..100.
+                                If Val(readerpart(1)) > 100 Then
                                     readerpart(1) = 100
                                 ElseIf Val(readerpart(1)) < -100 Then
                                     readerpart(1) = -100
@@ -173,11 +171,11 @@ Partial Public Class ReadTraceForm
                         If readerpart.Length = 3 Then
                             If IsNumeric(readerpart(0)) AndAlso IsNumeric(readerpart(1)) Then
                                 If Val(readerpart(0)) > FREQ_MAXVALUE Then
-                                    readerpart(0) = MAXHOLDDELAYTIME.ToString
+                                    readerpart(0) = FREQ_MAXVALUE.ToString
                                 ElseIf Val(readerpart(0)) < 0 Then
                                     readerpart(0) = 0
                                 End If
-                                If Val(readerpart(1)) > LIMITLINE_COUNT Then
+                                If Val(readerpart(1)) > 100 Then
                                     readerpart(1) = 100
                                 ElseIf Val(readerpart(1)) < -100 Then
                                     readerpart(1) = -100

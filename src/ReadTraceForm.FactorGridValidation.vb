@@ -32,8 +32,8 @@ Partial Public Class ReadTraceForm
                 If sender.Text <> "" Then
                     ' The text is compared numerically, so anything typed above 3000 is replaced
                     ' by 3000.
-                    If sender.Text > MAXHOLDDELAYTIME Then
-                        sender.Text = MAXHOLDDELAYTIME
+                    If sender.Text > FREQ_MAXVALUE Then
+                        sender.Text = FREQ_MAXVALUE
                         ' Assigning Text moves the caret to the start; this puts it back at the
                         ' end so typing continues after the value.
                         sender.Select(sender.Text.Length, 0)
@@ -210,13 +210,13 @@ Partial Public Class ReadTraceForm
                             If IsNumeric(tmp(0)) = True AndAlso IsNumeric(tmp(1)) = True Then
                                 ' Frequencies above 3000 become 3000 and negatives become 0.
                                 If Val(tmp(0)) > FREQ_MAXVALUE Then
-                                    tmp(0) = MAXHOLDDELAYTIME
+                                    tmp(0) = FREQ_MAXVALUE
                                 ElseIf Val(tmp(0)) < 0 Then
                                     tmp(0) = 0
                                 End If
                                 ' dB values are clamped to -100..100, the same range enforced
                                 ' while typing in column 1.
-                                If Val(tmp(1)) > LIMITLINE_COUNT Then
+                                If Val(tmp(1)) > 100 Then
                                     tmp(1) = 100
                                 ElseIf Val(tmp(1)) < -100 Then
                                     tmp(1) = -100

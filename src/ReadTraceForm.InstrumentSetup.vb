@@ -503,14 +503,14 @@ Partial Public Class ReadTraceForm
                     ' Each pass adds the time from SetFreqValue, less READDELAYTIME.
                     sweeptime = SetFreqValue(FreqStartSetValue, FreqStopSetValue, i) - READDELAYTIME
                     SweepTimeWaitValue = SweepTimeWaitValue + sweeptime
-                    ShowSweepTime = ShowSweepTime + sweeptime - (FREQ_MAXVALUE)
+                    ShowSweepTime = ShowSweepTime + sweeptime - MAXHOLDDELAYTIME
                 Next i
 
                 SweepLabel.Text = TimeUnitChange(ShowSweepTime / 1000)
                 SweepLabel.Text = "--"                                                          'fix display --- sweeptime is just close value.
                 ' Maximum is an Integer, so the Double from "/" is rounded when stored. It must
                 ' not come out below the Minimum of 1 set at the start.
-                SweepProgressBar.Maximum = Int(SweepTimeWaitValue) / LIMITLINE_COUNT                          'SETING PROGRESSBAR SCALE
+                SweepProgressBar.Maximum = Int(SweepTimeWaitValue) / 100                          'SETING PROGRESSBAR SCALE
 
                 ' When the loop ends, i is 1, so this call gets index 1 while the loop used index
                 ' 0. The result sets the interval of Timer1, which must be at least 1 or the Timer

@@ -231,56 +231,56 @@ Partial Public Class ReadTraceForm
         If PeakTableToolStripButton.Checked OrElse EditPeakTableToolStripButton.Checked Then
             ' Header columns start at x 40 and step about 70 pixels. The value columns below are
             ' shifted a few pixels right of their headers.
-            g.DrawString(" Freq" & vbCrLf & "(MHz)", drawFont, drawBrush2, 40 + x, MAIN_SHIFT_X + y)
-            g.DrawString("   Level" & vbCrLf & "(dBuV/m)", drawFont, drawBrush2, 120 + x, MAIN_SHIFT_X + y)
-            g.DrawString("Over" & vbCrLf & "Limit" & vbCrLf & "(dB)", drawFont, drawBrush2, 200 + x, MAIN_SHIFT_X + y)
-            g.DrawString("Limit" & vbCrLf & "Line" & vbCrLf & "(dBuV/m)", drawFont, drawBrush2, 260 + x, MAIN_SHIFT_X + y)
-            g.DrawString("Read" & vbCrLf & "Level" & vbCrLf & "(dBuV)", drawFont, drawBrush2, 330 + x, MAIN_SHIFT_X + y)
-            g.DrawString("Probe" & vbCrLf & "Factor" & vbCrLf & "(dB/m)", drawFont, drawBrush2, 400 + x, MAIN_SHIFT_X + y)
-            g.DrawString("Cable" & vbCrLf & "Loss" & vbCrLf & "(dB)", drawFont, drawBrush2, 470 + x, MAIN_SHIFT_X + y)
-            g.DrawString("Preamp" & vbCrLf & "Factor" & vbCrLf & "(dB)", drawFont, drawBrush2, 540 + x, MAIN_SHIFT_X + y)
-            g.DrawString("Warning" & vbCrLf & "Fail", drawFont, drawBrush2, 610 + x, MAIN_SHIFT_X + y)
+            g.DrawString(" Freq" & vbCrLf & "(MHz)", drawFont, drawBrush2, 40 + x, 10 + y)
+            g.DrawString("   Level" & vbCrLf & "(dBuV/m)", drawFont, drawBrush2, 120 + x, 10 + y)
+            g.DrawString("Over" & vbCrLf & "Limit" & vbCrLf & "(dB)", drawFont, drawBrush2, 200 + x, 10 + y)
+            g.DrawString("Limit" & vbCrLf & "Line" & vbCrLf & "(dBuV/m)", drawFont, drawBrush2, 260 + x, 10 + y)
+            g.DrawString("Read" & vbCrLf & "Level" & vbCrLf & "(dBuV)", drawFont, drawBrush2, 330 + x, 10 + y)
+            g.DrawString("Probe" & vbCrLf & "Factor" & vbCrLf & "(dB/m)", drawFont, drawBrush2, 400 + x, 10 + y)
+            g.DrawString("Cable" & vbCrLf & "Loss" & vbCrLf & "(dB)", drawFont, drawBrush2, 470 + x, 10 + y)
+            g.DrawString("Preamp" & vbCrLf & "Factor" & vbCrLf & "(dB)", drawFont, drawBrush2, 540 + x, 10 + y)
+            g.DrawString("Warning" & vbCrLf & "Fail", drawFont, drawBrush2, 610 + x, 10 + y)
             If PeakTableToolStripButton.Checked Then
                 ' Row i is drawn at y + 50 + i*20, so row 1 is at y+70 and row 20 at y+450. Every
                 ' control named with i from 1 to 20 must exist, because Find(...)(0) throws when
                 ' nothing matches.
                 For i = 1 To PEAK_COUNTER
-                    g.DrawString(i.ToString, drawFont, drawBrush2, 5 + x, 50 + i * PEAK_COUNTER + y)
+                    g.DrawString(i.ToString, drawFont, drawBrush2, 5 + x, 50 + i * 20 + y)
                     ' Every cell is cut to 6 characters so it fits its column.
-                    g.DrawString(ReturnString(Me.Controls.Find("Peak" & i & "FreqLabel", True)(0).Text, 6), drawFont, drawBrush, 40 + x, 50 + i * PEAK_COUNTER + y)
-                    g.DrawString(ReturnString(Me.Controls.Find("Peak" & i & "AmpLabel", True)(0).Text, 6), drawFont, drawBrush, 130 + x, 50 + i * PEAK_COUNTER + y)
-                    g.DrawString(ReturnString(Me.Controls.Find("Over" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 205 + x, 50 + i * PEAK_COUNTER + y)
-                    g.DrawString(ReturnString(Me.Controls.Find("Limit" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 270 + x, 50 + i * PEAK_COUNTER + y)
-                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "AmpLabel", True)(0).Text, 6), drawFont, drawBrush, 330 + x, 50 + i * PEAK_COUNTER + y)
-                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "ProbeLabel", True)(0).Text, 6), drawFont, drawBrush, 400 + x, 50 + i * PEAK_COUNTER + y)
-                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "CableLabel", True)(0).Text, 6), drawFont, drawBrush, 475 + x, 50 + i * PEAK_COUNTER + y)
-                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "PreampLabel", True)(0).Text, 6), drawFont, drawBrush, 545 + x, 50 + i * PEAK_COUNTER + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("Peak" & i & "FreqLabel", True)(0).Text, 6), drawFont, drawBrush, 40 + x, 50 + i * 20 + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("Peak" & i & "AmpLabel", True)(0).Text, 6), drawFont, drawBrush, 130 + x, 50 + i * 20 + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("Over" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 205 + x, 50 + i * 20 + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("Limit" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 270 + x, 50 + i * 20 + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "AmpLabel", True)(0).Text, 6), drawFont, drawBrush, 330 + x, 50 + i * 20 + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "ProbeLabel", True)(0).Text, 6), drawFont, drawBrush, 400 + x, 50 + i * 20 + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "CableLabel", True)(0).Text, 6), drawFont, drawBrush, 475 + x, 50 + i * 20 + y)
+                    g.DrawString(ReturnString(Me.Controls.Find("ReadPeak" & i & "PreampLabel", True)(0).Text, 6), drawFont, drawBrush, 545 + x, 50 + i * 20 + y)
                     ' Fail is checked first, so it wins when both marks are visible. If neither is
                     ' visible, the cell stays blank.
                     If Me.Controls.Find("Fail" & i & "Label", True)(0).Visible Then
-                        g.DrawString("Fail", drawFont, drawBrush, 610 + x, 50 + i * PEAK_COUNTER + y)
+                        g.DrawString("Fail", drawFont, drawBrush, 610 + x, 50 + i * 20 + y)
                     ElseIf Me.Controls.Find("Warning" & i & "Label", True)(0).Visible Then
-                        g.DrawString("Warning", drawFont, drawBrush, 610 + x, 50 + i * PEAK_COUNTER + y)
+                        g.DrawString("Warning", drawFont, drawBrush, 610 + x, 50 + i * 20 + y)
                     End If
                 Next
             Else
                 For i = 1 To PEAK_COUNTER
-                    g.DrawString(i.ToString, drawFont, drawBrush2, 5 + x, 50 + i * PEAK_COUNTER + y)
+                    g.DrawString(i.ToString, drawFont, drawBrush2, 5 + x, 50 + i * 20 + y)
                     ' Rows with an empty frequency show only their number. This lets a partly
                     ' filled edit table print without blank values.
                     If Me.Controls.Find("EditFreq" & i & "TextBox", True)(0).Text <> "" Then
-                        g.DrawString(ReturnString(Me.Controls.Find("EditFreq" & i & "TextBox", True)(0).Text, 6), drawFont, drawBrush, 40 + x, 50 + i * PEAK_COUNTER + y)
-                        g.DrawString(ReturnString(Me.Controls.Find("EditReadLevel" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 130 + x, 50 + i * PEAK_COUNTER + y)
-                        g.DrawString(ReturnString(Me.Controls.Find("EditOver" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 205 + x, 50 + i * PEAK_COUNTER + y)
-                        g.DrawString(ReturnString(Me.Controls.Find("EditLimit" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 270 + x, 50 + i * PEAK_COUNTER + y)
-                        g.DrawString(ReturnString(Me.Controls.Find("EditReadAmp" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 330 + x, 50 + i * PEAK_COUNTER + y)
-                        g.DrawString(ReturnString(Me.Controls.Find("EditReadPeak" & i & "ProbeLabel", True)(0).Text, 6), drawFont, drawBrush, 400 + x, 50 + i * PEAK_COUNTER + y)
-                        g.DrawString(ReturnString(Me.Controls.Find("EditReadPeak" & i & "CableLabel", True)(0).Text, 6), drawFont, drawBrush, 475 + x, 50 + i * PEAK_COUNTER + y)
-                        g.DrawString(ReturnString(Me.Controls.Find("EditReadPeak" & i & "PreampLabel", True)(0).Text, 6), drawFont, drawBrush, 545 + x, 50 + i * PEAK_COUNTER + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditFreq" & i & "TextBox", True)(0).Text, 6), drawFont, drawBrush, 40 + x, 50 + i * 20 + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditReadLevel" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 130 + x, 50 + i * 20 + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditOver" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 205 + x, 50 + i * 20 + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditLimit" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 270 + x, 50 + i * 20 + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditReadAmp" & i & "Label", True)(0).Text, 6), drawFont, drawBrush, 330 + x, 50 + i * 20 + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditReadPeak" & i & "ProbeLabel", True)(0).Text, 6), drawFont, drawBrush, 400 + x, 50 + i * 20 + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditReadPeak" & i & "CableLabel", True)(0).Text, 6), drawFont, drawBrush, 475 + x, 50 + i * 20 + y)
+                        g.DrawString(ReturnString(Me.Controls.Find("EditReadPeak" & i & "PreampLabel", True)(0).Text, 6), drawFont, drawBrush, 545 + x, 50 + i * 20 + y)
                         If Me.Controls.Find("EditFail" & i & "Label", True)(0).Visible Then
-                            g.DrawString("Fail", drawFont, drawBrush, 610 + x, 50 + i * PEAK_COUNTER + y)
+                            g.DrawString("Fail", drawFont, drawBrush, 610 + x, 50 + i * 20 + y)
                         ElseIf Me.Controls.Find("EditWarning" & i & "Label", True)(0).Visible Then
-                            g.DrawString("Warning", drawFont, drawBrush, 610 + x, 50 + i * PEAK_COUNTER + y)
+                            g.DrawString("Warning", drawFont, drawBrush, 610 + x, 50 + i * 20 + y)
                         End If
                     End If
                 Next

@@ -327,10 +327,9 @@ Partial Public Class ReadTraceForm
             sender.Text = ""
         End If
         If sender.Text <> "" Then
-            ' The string is compared as a number, so input is capped at MAXHOLDDELAYTIME, which is
-            ' 3000 MHz here.
-            If sender.Text > MAXHOLDDELAYTIME Then
-                sender.Text = MAXHOLDDELAYTIME
+            ' The string is compared as a number, so input is capped at FREQ_MAXVALUE (3000 MHz).
+            If sender.Text > FREQ_MAXVALUE Then
+                sender.Text = FREQ_MAXVALUE
                 ' Setting Text moves the caret to the start, so it is put back at the end to let
                 ' typing continue.
                 sender.Select(sender.Text.Length, 0)

@@ -13,8 +13,8 @@ Partial Public Class ReadTraceForm
     Friend WithEvents RTFFileRichTextBox As System.Windows.Forms.RichTextBox
 
     ''' <summary>
-    ''' Draws the report header onto g, offset by x and y. The title is drawn MAIN_SHIFT_X above y,
-    ''' so a y smaller than 10 pushes it above the origin.
+    ''' Draws the report header onto g, offset by x and y. The title is drawn 10 pixels above y, so
+    ''' a y smaller than 10 pushes it above the origin.
     ''' </summary>
     Public Function CopyTitle(ByRef g As Graphics, ByVal x As Integer, ByVal y As Integer)
         Dim FontArial As Font = New Font("Arial", 9)
@@ -22,7 +22,7 @@ Partial Public Class ReadTraceForm
         Dim MySolidBrush As New SolidBrush(Color.Black)
         Dim FontLargeArial As Font = New Font("Arial", 20, FontStyle.Bold)
 
-        g.DrawString("Test Report", FontLargeArial, MySolidBrush, 300 + x, y - MAIN_SHIFT_X)
+        g.DrawString("Test Report", FontLargeArial, MySolidBrush, 300 + x, y - 10)
 
         g.DrawString("Client:" & ClientTextBox.Text, FontArial, MySolidBrush, 25 + x, 40 + y)
         g.DrawString("Distance:" & DistanceTextBox.Text, FontArial, MySolidBrush, 25 + x, 58 + y)
@@ -107,9 +107,9 @@ Partial Public Class ReadTraceForm
             ' the labels read 12.34, 2.34, -7.65 and so on down to -87.65. A scale text that
             ' cannot be converted to a Double makes CDbl throw.
             text = rel - (count - 1) * CDbl(ScaleComboBox.Text)
-            ' LIMITLINE_COUNT serves as the factor of 100 that keeps two decimal places. Fix
-            ' truncates toward zero, so -3.456 becomes -3.45, not -3.46.
-            text = Fix(text * LIMITLINE_COUNT) / LIMITLINE_COUNT
+            ' Multiplying by 100 keeps two decimal places. Fix truncates toward zero, so -3.456
+            ' becomes -3.45, not -3.46.
+            text = Fix(text * 100) / 100
             Me.Controls.Find("Rel" & count & "Label", True)(0).Text = text
             count = count + 1
         Loop Until count > 11

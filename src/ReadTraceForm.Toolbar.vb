@@ -360,8 +360,8 @@ Partial Public Class ReadTraceForm
                 mbSession.TerminationCharacter = 10
                 mbSession.SendEndEnabled = True
                 mbSession.TerminationCharacterEnabled = True
-                ' The wireless link reuses the 3000 ms MAXHOLDDELAYTIME as its I/O timeout.
-                mbSession.Timeout = MAXHOLDDELAYTIME
+                ' The wireless link waits 3000 ms for I/O.
+                mbSession.Timeout = 3000
                 m_ID = mbSession.Query("*idn?")
                 mbSession.Clear()
                 DeviceNameLabel.Text = "TCPIP0::" & IP1TextBox.Text & "." & IP2TextBox.Text & "." & IP3TextBox.Text & "." & IP4TextBox.Text & "::9000::SOCKET"
