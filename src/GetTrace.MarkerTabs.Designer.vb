@@ -28,7 +28,7 @@ Partial Class GetTrace
         '
         Me.Tra1CWRadioButton.AutoSize = True
         Me.Tra1CWRadioButton.Checked = True
-        Me.Tra1CWRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 20)
+        Me.Tra1CWRadioButton.Location = New System.Drawing.Point(10, 20)
         Me.Tra1CWRadioButton.Name = "Tra1CWRadioButton"
         Me.Tra1CWRadioButton.Size = New System.Drawing.Size(74, 16)
         Me.Tra1CWRadioButton.TabIndex = 50
@@ -39,7 +39,7 @@ Partial Class GetTrace
         'Tra1MaxRadioButton
         '
         Me.Tra1MaxRadioButton.AutoSize = True
-        Me.Tra1MaxRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 40)
+        Me.Tra1MaxRadioButton.Location = New System.Drawing.Point(10, 40)
         Me.Tra1MaxRadioButton.Name = "Tra1MaxRadioButton"
         Me.Tra1MaxRadioButton.Size = New System.Drawing.Size(70, 16)
         Me.Tra1MaxRadioButton.TabIndex = 54
@@ -77,7 +77,7 @@ Partial Class GetTrace
         '
         Me.Tra3BlankRadioButton.AutoSize = True
         Me.Tra3BlankRadioButton.Checked = True
-        Me.Tra3BlankRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 99)
+        Me.Tra3BlankRadioButton.Location = New System.Drawing.Point(10, 99)
         Me.Tra3BlankRadioButton.Name = "Tra3BlankRadioButton"
         Me.Tra3BlankRadioButton.Size = New System.Drawing.Size(51, 16)
         Me.Tra3BlankRadioButton.TabIndex = 60
@@ -88,7 +88,7 @@ Partial Class GetTrace
         'Tra3ViewRadioButton
         '
         Me.Tra3ViewRadioButton.AutoSize = True
-        Me.Tra3ViewRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 80)
+        Me.Tra3ViewRadioButton.Location = New System.Drawing.Point(10, 80)
         Me.Tra3ViewRadioButton.Name = "Tra3ViewRadioButton"
         Me.Tra3ViewRadioButton.Size = New System.Drawing.Size(47, 16)
         Me.Tra3ViewRadioButton.TabIndex = 59
@@ -98,7 +98,7 @@ Partial Class GetTrace
         'Tra3MinRadioButton
         '
         Me.Tra3MinRadioButton.AutoSize = True
-        Me.Tra3MinRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 60)
+        Me.Tra3MinRadioButton.Location = New System.Drawing.Point(10, 60)
         Me.Tra3MinRadioButton.Name = "Tra3MinRadioButton"
         Me.Tra3MinRadioButton.Size = New System.Drawing.Size(68, 16)
         Me.Tra3MinRadioButton.TabIndex = 58
@@ -117,7 +117,7 @@ Partial Class GetTrace
         'Tra3CWRadioButton
         '
         Me.Tra3CWRadioButton.AutoSize = True
-        Me.Tra3CWRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 20)
+        Me.Tra3CWRadioButton.Location = New System.Drawing.Point(10, 20)
         Me.Tra3CWRadioButton.Name = "Tra3CWRadioButton"
         Me.Tra3CWRadioButton.Size = New System.Drawing.Size(74, 16)
         Me.Tra3CWRadioButton.TabIndex = 50
@@ -127,7 +127,7 @@ Partial Class GetTrace
         'Tra3MaxRadioButton
         '
         Me.Tra3MaxRadioButton.AutoSize = True
-        Me.Tra3MaxRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 40)
+        Me.Tra3MaxRadioButton.Location = New System.Drawing.Point(10, 40)
         Me.Tra3MaxRadioButton.Name = "Tra3MaxRadioButton"
         Me.Tra3MaxRadioButton.Size = New System.Drawing.Size(70, 16)
         Me.Tra3MaxRadioButton.TabIndex = 54
@@ -165,7 +165,7 @@ Partial Class GetTrace
         '
         Me.Tra2BlankRadioButton.AutoSize = True
         Me.Tra2BlankRadioButton.Checked = True
-        Me.Tra2BlankRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 99)
+        Me.Tra2BlankRadioButton.Location = New System.Drawing.Point(10, 99)
         Me.Tra2BlankRadioButton.Name = "Tra2BlankRadioButton"
         Me.Tra2BlankRadioButton.Size = New System.Drawing.Size(51, 16)
         Me.Tra2BlankRadioButton.TabIndex = 60
@@ -176,7 +176,7 @@ Partial Class GetTrace
         'Tra2ViewRadioButton
         '
         Me.Tra2ViewRadioButton.AutoSize = True
-        Me.Tra2ViewRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 80)
+        Me.Tra2ViewRadioButton.Location = New System.Drawing.Point(10, 80)
         Me.Tra2ViewRadioButton.Name = "Tra2ViewRadioButton"
         Me.Tra2ViewRadioButton.Size = New System.Drawing.Size(47, 16)
         Me.Tra2ViewRadioButton.TabIndex = 59
@@ -186,7 +186,7 @@ Partial Class GetTrace
         'Tra2MinRadioButton
         '
         Me.Tra2MinRadioButton.AutoSize = True
-        Me.Tra2MinRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 60)
+        Me.Tra2MinRadioButton.Location = New System.Drawing.Point(10, 60)
         Me.Tra2MinRadioButton.Name = "Tra2MinRadioButton"
         Me.Tra2MinRadioButton.Size = New System.Drawing.Size(68, 16)
         Me.Tra2MinRadioButton.TabIndex = 58
@@ -205,7 +205,7 @@ Partial Class GetTrace
         'Tra2CWRadioButton
         '
         Me.Tra2CWRadioButton.AutoSize = True
-        Me.Tra2CWRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 20)
+        Me.Tra2CWRadioButton.Location = New System.Drawing.Point(10, 20)
         Me.Tra2CWRadioButton.Name = "Tra2CWRadioButton"
         Me.Tra2CWRadioButton.Size = New System.Drawing.Size(74, 16)
         Me.Tra2CWRadioButton.TabIndex = 50
@@ -215,7 +215,7 @@ Partial Class GetTrace
         'Tra2MaxRadioButton
         '
         Me.Tra2MaxRadioButton.AutoSize = True
-        Me.Tra2MaxRadioButton.Location = New System.Drawing.Point(MAIN_SHIFT_X, 40)
+        Me.Tra2MaxRadioButton.Location = New System.Drawing.Point(10, 40)
         Me.Tra2MaxRadioButton.Name = "Tra2MaxRadioButton"
         Me.Tra2MaxRadioButton.Size = New System.Drawing.Size(70, 16)
         Me.Tra2MaxRadioButton.TabIndex = 54
@@ -314,7 +314,7 @@ Partial Class GetTrace
         Me.Label59.Location = New System.Drawing.Point(53, 70)
         Me.Label59.Name = "Label59"
         Me.Label59.Size = New System.Drawing.Size(17, 12)
-        Me.Label59.TabIndex = MAIN_SHIFT_X
+        Me.Label59.TabIndex = 10
         Me.Label59.Text = "："
         '
         'Label60
@@ -492,7 +492,7 @@ Partial Class GetTrace
         Me.Label50.Location = New System.Drawing.Point(53, 70)
         Me.Label50.Name = "Label50"
         Me.Label50.Size = New System.Drawing.Size(17, 12)
-        Me.Label50.TabIndex = MAIN_SHIFT_X
+        Me.Label50.TabIndex = 10
         Me.Label50.Text = "："
         '
         'Label51
@@ -670,7 +670,7 @@ Partial Class GetTrace
         Me.Label33.Location = New System.Drawing.Point(53, 70)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(17, 12)
-        Me.Label33.TabIndex = MAIN_SHIFT_X
+        Me.Label33.TabIndex = 10
         Me.Label33.Text = "："
         '
         'Label31
@@ -860,7 +860,7 @@ Partial Class GetTrace
         Me.Label68.Location = New System.Drawing.Point(53, 70)
         Me.Label68.Name = "Label68"
         Me.Label68.Size = New System.Drawing.Size(17, 12)
-        Me.Label68.TabIndex = MAIN_SHIFT_X
+        Me.Label68.TabIndex = 10
         Me.Label68.Text = "："
         '
         'Label69
@@ -1038,7 +1038,7 @@ Partial Class GetTrace
         Me.Label78.Location = New System.Drawing.Point(53, 70)
         Me.Label78.Name = "Label78"
         Me.Label78.Size = New System.Drawing.Size(17, 12)
-        Me.Label78.TabIndex = MAIN_SHIFT_X
+        Me.Label78.TabIndex = 10
         Me.Label78.Text = "："
         '
         'Label79

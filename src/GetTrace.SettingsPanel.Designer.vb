@@ -583,7 +583,7 @@ Partial Class GetTrace
         'Label71
         '
         Label71.AutoSize = True
-        Label71.Location = New System.Drawing.Point(SettingGroupLocation_Y, 20)
+        Label71.Location = New System.Drawing.Point(134, 20)
         Label71.Name = "Label71"
         Label71.Size = New System.Drawing.Size(44, 12)
         Label71.TabIndex = 37

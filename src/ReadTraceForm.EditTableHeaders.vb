@@ -293,7 +293,7 @@ Partial Public Class ReadTraceForm
         Me.Label361.Name = "Label361"
         Me.Label361.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label361.Size = New System.Drawing.Size(57, 24)
-        Me.Label361.TabIndex = MAIN_SHIFT_Y
+        Me.Label361.TabIndex = 32
         Me.Label361.Text = "-------------" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "   dBuV/m"
         '
         'Label362
@@ -358,7 +358,7 @@ Partial Public Class ReadTraceForm
         Me.Label367.Location = New System.Drawing.Point(429, 15)
         Me.Label367.Name = "Label367"
         Me.Label367.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label367.Size = New System.Drawing.Size(MAIN_SHIFT_Y, 24)
+        Me.Label367.Size = New System.Drawing.Size(32, 24)
         Me.Label367.TabIndex = 26
         Me.Label367.Text = "Cable" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Loss"
         Me.Label367.TextAlign = System.Drawing.ContentAlignment.TopRight
@@ -431,7 +431,7 @@ Partial Public Class ReadTraceForm
         Me.Label373.Name = "Label373"
         Me.Label373.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label373.Size = New System.Drawing.Size(26, 12)
-        Me.Label373.TabIndex = PEAK_COUNTER
+        Me.Label373.TabIndex = 20
         Me.Label373.Text = "Freq"
         Me.Label373.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
@@ -532,7 +532,7 @@ Partial Public Class ReadTraceForm
         Me.Label383.Name = "Label383"
         Me.Label383.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Label383.Size = New System.Drawing.Size(17, 12)
-        Me.Label383.TabIndex = MAIN_SHIFT_X
+        Me.Label383.TabIndex = 10
         Me.Label383.Text = "9"
         '
         'Label384
@@ -1018,7 +1018,7 @@ Partial Public Class ReadTraceForm
         Me.CapturingGroupBox.ForeColor = System.Drawing.Color.Cyan
         Me.CapturingGroupBox.Location = New System.Drawing.Point(208, 219)
         Me.CapturingGroupBox.Name = "CapturingGroupBox"
-        Me.CapturingGroupBox.Size = New System.Drawing.Size(READDELAYTIME, 34)
+        Me.CapturingGroupBox.Size = New System.Drawing.Size(200, 34)
         Me.CapturingGroupBox.TabIndex = 240
         Me.CapturingGroupBox.TabStop = False
         Me.CapturingGroupBox.Text = "Capturing..."
@@ -1028,7 +1028,7 @@ Partial Public Class ReadTraceForm
         '
         Me.SweepProgressBar.Location = New System.Drawing.Point(6, 18)
         Me.SweepProgressBar.Name = "SweepProgressBar"
-        Me.SweepProgressBar.Size = New System.Drawing.Size(189, MAIN_SHIFT_X)
+        Me.SweepProgressBar.Size = New System.Drawing.Size(189, 10)
         Me.SweepProgressBar.TabIndex = 239
         '
         'IntervalPinkPictureBox
@@ -1102,7 +1102,7 @@ Partial Public Class ReadTraceForm
         Me.Peak1PictureBox.Image = CType(resources.GetObject("Peak1PictureBox.Image"), System.Drawing.Image)
         Me.Peak1PictureBox.Location = New System.Drawing.Point(46, 70)
         Me.Peak1PictureBox.Name = "Peak1PictureBox"
-        Me.Peak1PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak1PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak1PictureBox.TabIndex = 55
         Me.Peak1PictureBox.TabStop = False
         Me.Peak1PictureBox.Visible = False
@@ -1114,7 +1114,7 @@ Partial Public Class ReadTraceForm
         Me.Peak20PictureBox.Image = CType(resources.GetObject("Peak20PictureBox.Image"), System.Drawing.Image)
         Me.Peak20PictureBox.Location = New System.Drawing.Point(528, 70)
         Me.Peak20PictureBox.Name = "Peak20PictureBox"
-        Me.Peak20PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak20PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak20PictureBox.TabIndex = 54
         Me.Peak20PictureBox.TabStop = False
         Me.Peak20PictureBox.Visible = False

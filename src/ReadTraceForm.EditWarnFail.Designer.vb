@@ -742,7 +742,7 @@ Partial Class ReadTraceForm
         Me.EditFreq4TextBox.Name = "EditFreq4TextBox"
         Me.EditFreq4TextBox.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.EditFreq4TextBox.Size = New System.Drawing.Size(72, 22)
-        Me.EditFreq4TextBox.TabIndex = READDELAYTIME
+        Me.EditFreq4TextBox.TabIndex = 200
         Me.EditFreq4TextBox.Text = My.MySettings.Default.editfreq4
         '
         'EditFreq3TextBox

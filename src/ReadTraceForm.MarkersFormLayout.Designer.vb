@@ -12,7 +12,7 @@ Partial Class ReadTraceForm
         '
         Me.Peak19PictureBox.Location = New System.Drawing.Point(500, 70)
         Me.Peak19PictureBox.Name = "Peak19PictureBox"
-        Me.Peak19PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak19PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak19PictureBox.TabIndex = 53
         Me.Peak19PictureBox.TabStop = False
         Me.Peak19PictureBox.Visible = False
@@ -24,7 +24,7 @@ Partial Class ReadTraceForm
         Me.Peak17PictureBox.Image = CType(resources.GetObject("Peak17PictureBox.Image"), System.Drawing.Image)
         Me.Peak17PictureBox.Location = New System.Drawing.Point(447, 70)
         Me.Peak17PictureBox.Name = "Peak17PictureBox"
-        Me.Peak17PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak17PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak17PictureBox.TabIndex = 51
         Me.Peak17PictureBox.TabStop = False
         Me.Peak17PictureBox.Visible = False
@@ -36,7 +36,7 @@ Partial Class ReadTraceForm
         Me.Peak18PictureBox.Image = CType(resources.GetObject("Peak18PictureBox.Image"), System.Drawing.Image)
         Me.Peak18PictureBox.Location = New System.Drawing.Point(472, 70)
         Me.Peak18PictureBox.Name = "Peak18PictureBox"
-        Me.Peak18PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak18PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak18PictureBox.TabIndex = 52
         Me.Peak18PictureBox.TabStop = False
         Me.Peak18PictureBox.Visible = False
@@ -48,7 +48,7 @@ Partial Class ReadTraceForm
         Me.Peak16PictureBox.Image = CType(resources.GetObject("Peak16PictureBox.Image"), System.Drawing.Image)
         Me.Peak16PictureBox.Location = New System.Drawing.Point(422, 70)
         Me.Peak16PictureBox.Name = "Peak16PictureBox"
-        Me.Peak16PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak16PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak16PictureBox.TabIndex = 50
         Me.Peak16PictureBox.TabStop = False
         Me.Peak16PictureBox.Visible = False
@@ -60,7 +60,7 @@ Partial Class ReadTraceForm
         Me.Peak15PictureBox.Image = CType(resources.GetObject("Peak15PictureBox.Image"), System.Drawing.Image)
         Me.Peak15PictureBox.Location = New System.Drawing.Point(397, 70)
         Me.Peak15PictureBox.Name = "Peak15PictureBox"
-        Me.Peak15PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak15PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak15PictureBox.TabIndex = 49
         Me.Peak15PictureBox.TabStop = False
         Me.Peak15PictureBox.Visible = False
@@ -72,7 +72,7 @@ Partial Class ReadTraceForm
         Me.Peak14PictureBox.Image = CType(resources.GetObject("Peak14PictureBox.Image"), System.Drawing.Image)
         Me.Peak14PictureBox.Location = New System.Drawing.Point(372, 70)
         Me.Peak14PictureBox.Name = "Peak14PictureBox"
-        Me.Peak14PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak14PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak14PictureBox.TabIndex = 48
         Me.Peak14PictureBox.TabStop = False
         Me.Peak14PictureBox.Visible = False
@@ -84,7 +84,7 @@ Partial Class ReadTraceForm
         Me.Peak13PictureBox.Image = CType(resources.GetObject("Peak13PictureBox.Image"), System.Drawing.Image)
         Me.Peak13PictureBox.Location = New System.Drawing.Point(347, 70)
         Me.Peak13PictureBox.Name = "Peak13PictureBox"
-        Me.Peak13PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak13PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak13PictureBox.TabIndex = 47
         Me.Peak13PictureBox.TabStop = False
         Me.Peak13PictureBox.Visible = False
@@ -96,7 +96,7 @@ Partial Class ReadTraceForm
         Me.Peak12PictureBox.Image = CType(resources.GetObject("Peak12PictureBox.Image"), System.Drawing.Image)
         Me.Peak12PictureBox.Location = New System.Drawing.Point(321, 70)
         Me.Peak12PictureBox.Name = "Peak12PictureBox"
-        Me.Peak12PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak12PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak12PictureBox.TabIndex = 46
         Me.Peak12PictureBox.TabStop = False
         Me.Peak12PictureBox.Visible = False
@@ -108,7 +108,7 @@ Partial Class ReadTraceForm
         Me.Peak11PictureBox.Image = CType(resources.GetObject("Peak11PictureBox.Image"), System.Drawing.Image)
         Me.Peak11PictureBox.Location = New System.Drawing.Point(296, 70)
         Me.Peak11PictureBox.Name = "Peak11PictureBox"
-        Me.Peak11PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak11PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak11PictureBox.TabIndex = 45
         Me.Peak11PictureBox.TabStop = False
         Me.Peak11PictureBox.Visible = False
@@ -120,7 +120,7 @@ Partial Class ReadTraceForm
         Me.Peak10PictureBox.Image = CType(resources.GetObject("Peak10PictureBox.Image"), System.Drawing.Image)
         Me.Peak10PictureBox.Location = New System.Drawing.Point(271, 70)
         Me.Peak10PictureBox.Name = "Peak10PictureBox"
-        Me.Peak10PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak10PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak10PictureBox.TabIndex = 44
         Me.Peak10PictureBox.TabStop = False
         Me.Peak10PictureBox.Visible = False
@@ -132,7 +132,7 @@ Partial Class ReadTraceForm
         Me.Peak9PictureBox.Image = CType(resources.GetObject("Peak9PictureBox.Image"), System.Drawing.Image)
         Me.Peak9PictureBox.Location = New System.Drawing.Point(246, 70)
         Me.Peak9PictureBox.Name = "Peak9PictureBox"
-        Me.Peak9PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak9PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak9PictureBox.TabIndex = 43
         Me.Peak9PictureBox.TabStop = False
         Me.Peak9PictureBox.Visible = False
@@ -144,7 +144,7 @@ Partial Class ReadTraceForm
         Me.Peak8PictureBox.Image = CType(resources.GetObject("Peak8PictureBox.Image"), System.Drawing.Image)
         Me.Peak8PictureBox.Location = New System.Drawing.Point(221, 70)
         Me.Peak8PictureBox.Name = "Peak8PictureBox"
-        Me.Peak8PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak8PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak8PictureBox.TabIndex = 42
         Me.Peak8PictureBox.TabStop = False
         Me.Peak8PictureBox.Visible = False
@@ -156,7 +156,7 @@ Partial Class ReadTraceForm
         Me.Peak7PictureBox.Image = CType(resources.GetObject("Peak7PictureBox.Image"), System.Drawing.Image)
         Me.Peak7PictureBox.Location = New System.Drawing.Point(196, 70)
         Me.Peak7PictureBox.Name = "Peak7PictureBox"
-        Me.Peak7PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak7PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak7PictureBox.TabIndex = 41
         Me.Peak7PictureBox.TabStop = False
         Me.Peak7PictureBox.Visible = False
@@ -168,7 +168,7 @@ Partial Class ReadTraceForm
         Me.Peak6PictureBox.Image = CType(resources.GetObject("Peak6PictureBox.Image"), System.Drawing.Image)
         Me.Peak6PictureBox.Location = New System.Drawing.Point(171, 70)
         Me.Peak6PictureBox.Name = "Peak6PictureBox"
-        Me.Peak6PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak6PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak6PictureBox.TabIndex = 40
         Me.Peak6PictureBox.TabStop = False
         Me.Peak6PictureBox.Visible = False
@@ -180,7 +180,7 @@ Partial Class ReadTraceForm
         Me.Peak5PictureBox.Image = CType(resources.GetObject("Peak5PictureBox.Image"), System.Drawing.Image)
         Me.Peak5PictureBox.Location = New System.Drawing.Point(146, 70)
         Me.Peak5PictureBox.Name = "Peak5PictureBox"
-        Me.Peak5PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak5PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak5PictureBox.TabIndex = 39
         Me.Peak5PictureBox.TabStop = False
         Me.Peak5PictureBox.Visible = False
@@ -192,7 +192,7 @@ Partial Class ReadTraceForm
         Me.Peak4PictureBox.Image = CType(resources.GetObject("Peak4PictureBox.Image"), System.Drawing.Image)
         Me.Peak4PictureBox.Location = New System.Drawing.Point(121, 70)
         Me.Peak4PictureBox.Name = "Peak4PictureBox"
-        Me.Peak4PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak4PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak4PictureBox.TabIndex = 38
         Me.Peak4PictureBox.TabStop = False
         Me.Peak4PictureBox.Visible = False
@@ -204,7 +204,7 @@ Partial Class ReadTraceForm
         Me.Peak3PictureBox.Image = CType(resources.GetObject("Peak3PictureBox.Image"), System.Drawing.Image)
         Me.Peak3PictureBox.Location = New System.Drawing.Point(96, 72)
         Me.Peak3PictureBox.Name = "Peak3PictureBox"
-        Me.Peak3PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak3PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak3PictureBox.TabIndex = 37
         Me.Peak3PictureBox.TabStop = False
         Me.Peak3PictureBox.Visible = False
@@ -216,7 +216,7 @@ Partial Class ReadTraceForm
         Me.Peak2PictureBox.Image = CType(resources.GetObject("Peak2PictureBox.Image"), System.Drawing.Image)
         Me.Peak2PictureBox.Location = New System.Drawing.Point(71, 70)
         Me.Peak2PictureBox.Name = "Peak2PictureBox"
-        Me.Peak2PictureBox.Size = New System.Drawing.Size(19, MAIN_SHIFT_Y)
+        Me.Peak2PictureBox.Size = New System.Drawing.Size(19, 32)
         Me.Peak2PictureBox.TabIndex = 36
         Me.Peak2PictureBox.TabStop = False
         Me.Peak2PictureBox.Visible = False

@@ -192,7 +192,7 @@ Partial Class ReadTraceForm
         Me.SaveProbeFactorButton.Image = CType(resources.GetObject("SaveProbeFactorButton.Image"), System.Drawing.Image)
         Me.SaveProbeFactorButton.Location = New System.Drawing.Point(325, 15)
         Me.SaveProbeFactorButton.Name = "SaveProbeFactorButton"
-        Me.SaveProbeFactorButton.Size = New System.Drawing.Size(MAIN_SHIFT_Y, MAIN_SHIFT_Y)
+        Me.SaveProbeFactorButton.Size = New System.Drawing.Size(32, 32)
         Me.SaveProbeFactorButton.TabIndex = 3
         Me.SaveProbeFactorButton.UseVisualStyleBackColor = True
         '
@@ -201,7 +201,7 @@ Partial Class ReadTraceForm
         Me.OpenProbeFactorButton.Image = CType(resources.GetObject("OpenProbeFactorButton.Image"), System.Drawing.Image)
         Me.OpenProbeFactorButton.Location = New System.Drawing.Point(280, 15)
         Me.OpenProbeFactorButton.Name = "OpenProbeFactorButton"
-        Me.OpenProbeFactorButton.Size = New System.Drawing.Size(MAIN_SHIFT_Y, MAIN_SHIFT_Y)
+        Me.OpenProbeFactorButton.Size = New System.Drawing.Size(32, 32)
         Me.OpenProbeFactorButton.TabIndex = 2
         Me.OpenProbeFactorButton.UseVisualStyleBackColor = True
         '
@@ -694,7 +694,7 @@ Partial Class ReadTraceForm
         Me.Fail4Label.Name = "Fail4Label"
         Me.Fail4Label.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.Fail4Label.Size = New System.Drawing.Size(31, 12)
-        Me.Fail4Label.TabIndex = READDELAYTIME
+        Me.Fail4Label.TabIndex = 200
         Me.Fail4Label.Text = "FAIL"
         Me.Fail4Label.TextAlign = System.Drawing.ContentAlignment.TopRight
         '

@@ -100,7 +100,7 @@ Partial Class ReadTraceForm
         Me.OpenFolderButton.Image = CType(resources.GetObject("OpenFolderButton.Image"), System.Drawing.Image)
         Me.OpenFolderButton.Location = New System.Drawing.Point(509, 13)
         Me.OpenFolderButton.Name = "OpenFolderButton"
-        Me.OpenFolderButton.Size = New System.Drawing.Size(MAIN_SHIFT_Y, MAIN_SHIFT_Y)
+        Me.OpenFolderButton.Size = New System.Drawing.Size(32, 32)
         Me.OpenFolderButton.TabIndex = 18
         Me.OpenFolderButton.UseVisualStyleBackColor = True
         '
@@ -619,7 +619,7 @@ Partial Class ReadTraceForm
         Me.GroupBox3.Location = New System.Drawing.Point(7, 483)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(257, 30)
-        Me.GroupBox3.TabIndex = MAIN_SHIFT_Y
+        Me.GroupBox3.TabIndex = 32
         Me.GroupBox3.TabStop = False
         '
         'Label82
@@ -764,7 +764,7 @@ Partial Class ReadTraceForm
         'ReadTraceToolStrip
         '
         Me.ReadTraceToolStrip.GripMargin = New System.Windows.Forms.Padding(0)
-        Me.ReadTraceToolStrip.ImageScalingSize = New System.Drawing.Size(MAIN_SHIFT_Y, MAIN_SHIFT_Y)
+        Me.ReadTraceToolStrip.ImageScalingSize = New System.Drawing.Size(32, 32)
         Me.ReadTraceToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripButton, Me.WebToolStripButton, Me.printerpreviewToolStripButton, Me.PrintToolStripButton, Me.ToolStripSeparator4, Me.SettingToolStripButton, Me.RefreshToolStripButton, Me.ToolStripSeparator5, Me.PictureToolStripButton, Me.StartToolStripButton, Me.StopToolStripButton, Me.ToolStripButton2, Me.PeakTableToolStripButton, Me.EditPeakTableToolStripButton, Me.ToolStripSeparator1, Me.ProbeFactorToolStripButton, Me.CableLossToolStripButton, Me.PreampFactorToolStripButton, Me.ToolStripSeparator2, Me.ViewTraceSaveToolStripButton, Me.ToolStripDropDownButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator3})
         Me.ReadTraceToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.ReadTraceToolStrip.Location = New System.Drawing.Point(0, 0)
@@ -972,7 +972,7 @@ Partial Class ReadTraceForm
         '
         'Trace4ToolStripMenuItem
         '
-        Me.Trace4ToolStripMenuItem.ForeColor = System.Drawing.Color.FromArgb(READDELAYTIME, CType(CType(100, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Trace4ToolStripMenuItem.ForeColor = System.Drawing.Color.FromArgb(CType(CType(200, Byte), Integer), CType(CType(100, Byte), Integer), CType(CType(0, Byte), Integer))
         Me.Trace4ToolStripMenuItem.Name = "Trace4ToolStripMenuItem"
         Me.Trace4ToolStripMenuItem.Size = New System.Drawing.Size(111, 22)
         Me.Trace4ToolStripMenuItem.Text = "Trace 4"
