@@ -6,8 +6,6 @@ Partial Public Class GetTrace
     'TrShow and unit condition
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim tempBitmap = New Bitmap(TracePictureBox.Image.Width, TracePictureBox.Image.Height)
-        tempBitmap.Dispose()
         Dim g As Graphics
         Dim i As Integer
         Dim j As Integer
@@ -54,15 +52,15 @@ Partial Public Class GetTrace
                 Me.CapturingGroupBox.Visible = False
 
                 For i = 0 To 3      'get data from 4 traces
-                    ' A trace in state 4 is neither read nor drawn, and its TrData row is left
+                    ' A trace in state BLANK is neither read nor drawn, and its TrData row is left
                     ' empty.
-                    If (TraStat(i, 0) = 4) Then
+                    If (TraStat(i, 0) = BLANK) Then
                         'nothing
                     Else
-                        ' A state 0 trace reuses the data of an earlier state 0 trace with the
+                        ' A CLEAN trace reuses the data of an earlier CLEAN trace with the
                         ' same TraStat(i, 1) setting instead of querying the instrument again.
                         ' Only lower indices are checked, and the last match wins.
-                        If TraStat(i, 0) = 0 Then
+                        If TraStat(i, 0) = CLEAN Then
                             TraReadEnabled(i) = True
                             SameConditionFlag = False
 
@@ -103,19 +101,17 @@ Partial Public Class GetTrace
                     End If
                 Next
 
-            Dim bm As Bitmap = New Bitmap(TracePictureBox.Width, TracePictureBox.Height)
+            Dim bm As Bitmap
             TraPen(0) = New Pen(Color.Yellow, 1)
             TraPen(1) = New Pen(Color.Fuchsia, 1)
             TraPen(2) = New Pen(Color.Cyan, 1)
             TraPen(3) = New Pen(Color.FromArgb(255, 128, 0), 1)
-            ' The trace lines are drawn onto the grid picture from resources, not onto the bitmap
-            ' created above.
-            bm.Dispose()
+            ' The trace lines are drawn onto the grid picture from resources.
             bm = My.Resources.mainpb
             g = Graphics.FromImage(bm)
 
             For i = 0 To 3
-                If (TraStat(i, 0) = 4) Then
+                If (TraStat(i, 0) = BLANK) Then
                     'nothing
                 Else
                     For j = 0 To 600
