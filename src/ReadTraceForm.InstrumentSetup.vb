@@ -516,7 +516,7 @@ Partial Public Class ReadTraceForm
                 ' 0. The result sets the interval of Timer1, which must be at least 1 or the Timer
                 ' throws and the Catch below stops the sweep.
                 Timer1.Interval = SetFreqValue(FreqStartSetValue, FreqStopSetValue, i)          'SET READ TRACE DELAY TIME
-                ShowSweepTime = ShowSweepTime + Timer1.Interval - 200
+                ShowSweepTime = ShowSweepTime + Timer1.Interval - READDELAYTIME
                 ' The timers start only after every read-back value has parsed. A parse failure
                 ' above leaves them off and goes through StopSweep.
                 Timer1.Enabled = True
