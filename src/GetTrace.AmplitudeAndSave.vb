@@ -246,12 +246,12 @@ Partial Public Class GetTrace
         Timer4.Enabled = False
         CapturingGroupBox.Visible = False
         CapturingGroupBox.Refresh()
-        ' The record, picture and ToolStripButton2 buttons come back only with a live connection;
+        ' The record, picture and Setting All Parameter buttons come back only with a live connection;
         ' without one they keep their current state.
         If ConnectFlag = True Then
             RecordToolStripButton.Enabled = True
             PictureToolStripButton.Enabled = True
-            ToolStripButton2.Enabled = True
+            SettingAllParameterToolStripButton.Enabled = True
         End If
     End Sub
 

@@ -451,7 +451,7 @@ Partial Public Class GetTrace
         CapturingGroupBox.Visible = False
         CapturingGroupBox.Refresh()
         PictureToolStripButton.Enabled = False
-        ToolStripButton2.Enabled = False
+        SettingAllParameterToolStripButton.Enabled = False
         RunToolStripButton.Enabled = True
         StopToolStripButton.Enabled = False
 

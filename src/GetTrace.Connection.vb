@@ -506,7 +506,7 @@ Partial Public Class GetTrace
                 SettingGroupBox.Location = ConnectionPortGroupBox.Location
                 RecordToolStripButton.Enabled = True
                 PictureToolStripButton.Enabled = True
-                ToolStripButton2.Enabled = True
+                SettingAllParameterToolStripButton.Enabled = True
                 GetToolStrip.Refresh()
                 SendCommand(":CALCulate:JITTer:STATe ON", False, SendFlag)
                 SendCommand(":CALCulate:JITTer:STATe OFF", False, SendFlag)

@@ -26,7 +26,7 @@ Partial Class GetTrace
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.PictureToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripButton()
+        Me.SettingAllParameterToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.DateLabel = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.AttLabel = New System.Windows.Forms.Label()
@@ -548,7 +548,7 @@ Partial Class GetTrace
         '
         Me.GetToolStrip.GripMargin = New System.Windows.Forms.Padding(0, 2, 2, 2)
         Me.GetToolStrip.ImageScalingSize = New System.Drawing.Size(36, 36)
-        Me.GetToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripButton, Me.CSVToolStripButton, Me.RestoreSettingsToolStripButton, Me.SaveSettingToolStripButton, Me.ToolStripSeparator2, Me.SettingEmailButton, Me.ToolStripSeparator5, Me.ConnectToolStripButton, Me.RefreshToolStripButton, Me.DisconnectToolStripButton, Me.ToolStripSeparator1, Me.RunToolStripButton, Me.StopToolStripButton, Me.RecordToolStripButton, Me.ToolStripSeparator3, Me.PictureToolStripButton, Me.ToolStripSeparator4, Me.ToolStripButton2})
+        Me.GetToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripButton, Me.CSVToolStripButton, Me.RestoreSettingsToolStripButton, Me.SaveSettingToolStripButton, Me.ToolStripSeparator2, Me.SettingEmailButton, Me.ToolStripSeparator5, Me.ConnectToolStripButton, Me.RefreshToolStripButton, Me.DisconnectToolStripButton, Me.ToolStripSeparator1, Me.RunToolStripButton, Me.StopToolStripButton, Me.RecordToolStripButton, Me.ToolStripSeparator3, Me.PictureToolStripButton, Me.ToolStripSeparator4, Me.SettingAllParameterToolStripButton})
         Me.GetToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.GetToolStrip.Name = "GetToolStrip"
         Me.GetToolStrip.Size = New System.Drawing.Size(1270, 39)
@@ -689,14 +689,14 @@ Partial Class GetTrace
         Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
         Me.ToolStripSeparator4.Size = New System.Drawing.Size(6, 39)
         '
-        'ToolStripButton2
+        'SettingAllParameterToolStripButton
         '
-        Me.ToolStripButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton2.Image = My.Resources.Resources.advanced_icon
-        Me.ToolStripButton2.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Size = New System.Drawing.Size(36, 36)
-        Me.ToolStripButton2.Text = "Setting All Parameter"
+        Me.SettingAllParameterToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SettingAllParameterToolStripButton.Image = My.Resources.Resources.advanced_icon
+        Me.SettingAllParameterToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.SettingAllParameterToolStripButton.Name = "SettingAllParameterToolStripButton"
+        Me.SettingAllParameterToolStripButton.Size = New System.Drawing.Size(36, 36)
+        Me.SettingAllParameterToolStripButton.Text = "Setting All Parameter"
         '
         'DateLabel
         '

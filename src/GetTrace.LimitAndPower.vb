@@ -450,7 +450,7 @@ Partial Public Class GetTrace
     ''' Starts a capture. The controls are locked and the capturing box is drawn before the
     ''' parameters go to the instrument.
     ''' </summary>
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+    Private Sub SettingAllParameterToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingAllParameterToolStripButton.Click
         MainForm.MenuStrip1.Focus()
         RecordRunChangeFlag = False
         ' The progress bar starts at 1, with Minimum equal to Value, so it restarts from empty on
@@ -463,7 +463,7 @@ Partial Public Class GetTrace
         ' The toolbar stays disabled so another run, record or picture cannot start while the
         ' capture is running.
         PictureToolStripButton.Enabled = False
-        ToolStripButton2.Enabled = False
+        SettingAllParameterToolStripButton.Enabled = False
         RunToolStripButton.Enabled = False
         RecordToolStripButton.Enabled = False
         PictureToolStripButton.Enabled = False

@@ -230,7 +230,7 @@ Partial Public Class GetTrace
                     If (ConnectFlag = True) Then
                         RecordToolStripButton.Enabled = True
                         PictureToolStripButton.Enabled = True
-                        ToolStripButton2.Enabled = True
+                        SettingAllParameterToolStripButton.Enabled = True
                     End If
                 Else
                     Timer1.Enabled = True
@@ -240,7 +240,7 @@ Partial Public Class GetTrace
                 ' A plain run is a single read, so every control is restored and both timers stop.
                 RunToolStripButton.Enabled = True
                 PictureToolStripButton.Enabled = True
-                ToolStripButton2.Enabled = True
+                SettingAllParameterToolStripButton.Enabled = True
                 RecordToolStripButton.Enabled = True
                 StopToolStripButton.Enabled = False
                 RecordingGroupBox.Enabled = True
@@ -260,7 +260,7 @@ Partial Public Class GetTrace
             RecordTimer.Enabled = False
             RunToolStripButton.Enabled = True
             PictureToolStripButton.Enabled = True
-            ToolStripButton2.Enabled = True
+            SettingAllParameterToolStripButton.Enabled = True
             RecordToolStripButton.Enabled = True
             StopToolStripButton.Enabled = False
             RecordingGroupBox.Enabled = True

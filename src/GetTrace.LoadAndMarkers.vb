@@ -211,7 +211,7 @@ Partial Public Class GetTrace
                     StopConnect()
 
                     PictureToolStripButton.Enabled = False
-                    ToolStripButton2.Enabled = False
+                    SettingAllParameterToolStripButton.Enabled = False
                     RunToolStripButton.Enabled = False
                     RecordToolStripButton.Enabled = False
                     PictureToolStripButton.Enabled = False
@@ -304,7 +304,7 @@ Partial Public Class GetTrace
         StopToolStripButton.Enabled = False
         RecordToolStripButton.Enabled = False
         PictureToolStripButton.Enabled = False
-        ToolStripButton2.Enabled = False
+        SettingAllParameterToolStripButton.Enabled = False
         Timer2.Enabled = True
 
         Call ChcekLimitTrace()

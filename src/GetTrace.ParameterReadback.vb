@@ -64,7 +64,7 @@ Partial Public Class GetTrace
 
         ' Every toolbar button is disabled so a second capture cannot start while this one runs.
         PictureToolStripButton.Enabled = False
-        ToolStripButton2.Enabled = False
+        SettingAllParameterToolStripButton.Enabled = False
         RunToolStripButton.Enabled = False
         RecordToolStripButton.Enabled = False
         PictureToolStripButton.Enabled = False

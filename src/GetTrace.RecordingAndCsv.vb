@@ -47,7 +47,7 @@ Partial Public Class GetTrace
                     LimitLineGroupBox.Enabled = False
                     RecordingIntervalGroupBox.Enabled = False
                     PictureToolStripButton.Enabled = False
-                    ToolStripButton2.Enabled = False
+                    SettingAllParameterToolStripButton.Enabled = False
                     RunToolStripButton.Enabled = False
                     RecordToolStripButton.Enabled = False
                     PictureToolStripButton.Enabled = False

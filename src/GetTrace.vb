@@ -87,7 +87,7 @@ Partial Public Class GetTrace
     Friend WithEvents IP2TextBox As System.Windows.Forms.TextBox
     Friend WithEvents IP1TextBox As System.Windows.Forms.TextBox
     Friend WithEvents WirelessGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SettingAllParameterToolStripButton As System.Windows.Forms.ToolStripButton
 
     ' Trace
     Dim FreqStartValue As Double

@@ -201,7 +201,7 @@ Partial Public Class ReadTraceForm
         Me.PictureToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.StartToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.StopToolStripButton = New System.Windows.Forms.ToolStripButton()
-        Me.ToolStripButton2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
         Me.PeakTableToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.EditPeakTableToolStripButton = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()

@@ -765,7 +765,7 @@ Partial Class ReadTraceForm
         '
         Me.ReadTraceToolStrip.GripMargin = New System.Windows.Forms.Padding(0)
         Me.ReadTraceToolStrip.ImageScalingSize = New System.Drawing.Size(32, 32)
-        Me.ReadTraceToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripButton, Me.WebToolStripButton, Me.printerpreviewToolStripButton, Me.PrintToolStripButton, Me.ToolStripSeparator4, Me.SettingToolStripButton, Me.RefreshToolStripButton, Me.ToolStripSeparator5, Me.PictureToolStripButton, Me.StartToolStripButton, Me.StopToolStripButton, Me.ToolStripButton2, Me.PeakTableToolStripButton, Me.EditPeakTableToolStripButton, Me.ToolStripSeparator1, Me.ProbeFactorToolStripButton, Me.CableLossToolStripButton, Me.PreampFactorToolStripButton, Me.ToolStripSeparator2, Me.ViewTraceSaveToolStripButton, Me.ToolStripDropDownButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator3})
+        Me.ReadTraceToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SaveToolStripButton, Me.WebToolStripButton, Me.printerpreviewToolStripButton, Me.PrintToolStripButton, Me.ToolStripSeparator4, Me.SettingToolStripButton, Me.RefreshToolStripButton, Me.ToolStripSeparator5, Me.PictureToolStripButton, Me.StartToolStripButton, Me.StopToolStripButton, Me.ToolStripSeparator6, Me.PeakTableToolStripButton, Me.EditPeakTableToolStripButton, Me.ToolStripSeparator1, Me.ProbeFactorToolStripButton, Me.CableLossToolStripButton, Me.PreampFactorToolStripButton, Me.ToolStripSeparator2, Me.ViewTraceSaveToolStripButton, Me.ToolStripDropDownButton2, Me.ToolStripDropDownButton1, Me.ToolStripSeparator3})
         Me.ReadTraceToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.ReadTraceToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.ReadTraceToolStrip.Name = "ReadTraceToolStrip"
@@ -870,10 +870,10 @@ Partial Class ReadTraceForm
         Me.StopToolStripButton.Size = New System.Drawing.Size(36, 36)
         Me.StopToolStripButton.Text = "Stop"
         '
-        'ToolStripButton2
+        'ToolStripSeparator6
         '
-        Me.ToolStripButton2.Name = "ToolStripButton2"
-        Me.ToolStripButton2.Size = New System.Drawing.Size(6, 39)
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(6, 39)
         '
         'PeakTableToolStripButton
         '

@@ -59,7 +59,7 @@ Partial Public Class ReadTraceForm
     Friend WithEvents WebToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents RefreshToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ViewTrace1ToolStripMenuItem0 As System.Windows.Forms.ToolStripMenuItem

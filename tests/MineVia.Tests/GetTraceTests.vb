@@ -125,7 +125,7 @@ Public Class GetTraceTests
 
             ' Setting All Parameter puts the form's settings back after the instrument was preset.
             g.SendCommand("*RST", False)
-            g.ToolStripButton2.PerformClick()
+            g.SettingAllParameterToolStripButton.PerformClick()
             Assert.Equal({"2E+08", "4E+08", "-20", "5", "9000", "10000", "0.05", "4", "MINH", "VIEW", "WRIT", "MAXH", "QUASI"},
                          {":FREQ:STAR?", ":FREQ:STOP?", ":DISP:TRAC:Y:RLEV?", ":DISP:TRAC:Y:PDIV?", ":BAND?", ":BAND:VID?", ":SWE:TIME?", ":AVER:COUN?",
                           ":DISP:TRAC1:MODE?", ":DISP:TRAC2:MODE?", ":DISP:TRAC3:MODE?", ":DISP:TRAC4:MODE?", ":DET?"}.Select(Function(q) Ask(g, q)))
