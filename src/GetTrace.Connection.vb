@@ -393,7 +393,7 @@ Partial Public Class GetTrace
                         val = RefLevel - (val / 45) * ScaleValue
                         ' Only dBm values are rounded to two decimals. Every value, including the
                         ' last one, is followed by a comma, so the string always ends with ",".
-                        strdata += CStr(val.ToString("0.00")) + ","
+                        strdata += val.ToString("0.00") + ","
                 End Select
 
 
@@ -457,7 +457,7 @@ Partial Public Class GetTrace
                 mbSession.TerminationCharacter = 10
                 mbSession.TerminationCharacterEnabled = True
                 mbSession.SendEndEnabled = True
-                deviceName = CStr(mbSession.Query("*idn?"))
+                deviceName = mbSession.Query("*idn?")
                 mbSession.Clear()
                 DeviceNameLabel.Text = TCPIPComboBox.Text
             ElseIf USBRadioButton.Checked Then
@@ -468,7 +468,7 @@ Partial Public Class GetTrace
                 DeviceNameLabel.Text = USBComboBox.Text
             ElseIf GPIBRadioButton.Checked Then
                 mbSession = CType(ResourceManager.GetLocalManager().Open(GPIBComboBox.Text), MessageBasedSession)
-                deviceName = CStr(mbSession.Query("*idn?" + vbCrLf))
+                deviceName = mbSession.Query("*idn?" + vbCrLf)
                 mbSession.Clear()
                 DeviceNameLabel.Text = GPIBComboBox.Text
             ElseIf WirelessRadioButton.Checked Then
@@ -480,7 +480,7 @@ Partial Public Class GetTrace
                 mbSession.SendEndEnabled = True
                 mbSession.TerminationCharacterEnabled = True
                 mbSession.Timeout = 3000
-                deviceName = CStr(mbSession.Query("*idn?" + vbCrLf))
+                deviceName = mbSession.Query("*idn?" + vbCrLf)
                 mbSession.Clear()
                 DeviceNameLabel.Text = "TCPIP0::" + IP1TextBox.Text + "." + IP2TextBox.Text + "." + IP3TextBox.Text + "." + IP4TextBox.Text + "::9000::SOCKET"
 

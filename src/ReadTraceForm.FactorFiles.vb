@@ -42,7 +42,7 @@ Partial Public Class ReadTraceForm
                         ' makes Value.ToString throw, and the error is reported in the message box.
                         ' With ASCII encoding, any non-ASCII character is written as '?'.
                         For i As Integer = 1 To readerCount - 1
-                            Writedata = CStr(ProbeFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
+                            Writedata = (ProbeFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
                                           ProbeFactorDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
                             writer2.WriteLine(Writedata)
                         Next
@@ -134,7 +134,7 @@ Partial Public Class ReadTraceForm
                     Try
                         writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
                         For i As Integer = 1 To readerCount - 1
-                            Writedata = CStr(Me.CableLossDataGridView.Item(0, i - 1).Value.ToString & "," & _
+                            Writedata = (Me.CableLossDataGridView.Item(0, i - 1).Value.ToString & "," & _
                                           Me.CableLossDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
                             writer2.WriteLine(Writedata)
                         Next
@@ -213,7 +213,7 @@ Partial Public Class ReadTraceForm
                     Try
                         writer2.WriteLine("Frequency(MHz),Amplitude(dBuv),")
                         For i As Integer = 1 To readerCount - 1
-                            Writedata = CStr(Me.PreampFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
+                            Writedata = (Me.PreampFactorDataGridView.Item(0, i - 1).Value.ToString & "," & _
                                           Me.PreampFactorDataGridView.Item(1, i - 1).Value.ToString & ",").ToCharArray()
                             writer2.WriteLine(Writedata)
                         Next
