@@ -516,20 +516,7 @@ Partial Public Class GetTrace
                 MessageBox.Show("Model Error!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 MainForm.MenuStrip1.Focus()
                 StopConnect()
-                ' StopConnect has just enabled ConnectToolStripButton, so the session is disposed here.
-                If ConnectToolStripButton.Enabled = True Then
-                    If ComPortRadioButton.Checked Then
-                        spSession.Dispose()
-                    ElseIf TCPIPRadioButton.Checked Then
-                        mbSession.Dispose()
-                    ElseIf USBRadioButton.Checked Then
-                        mbSession.Dispose()
-                    ElseIf GPIBRadioButton.Checked Then
-                        mbSession.Dispose()
-                    ElseIf WirelessRadioButton.Checked Then
-                        mbSession.Dispose()
-                    End If
-                End If
+                DisposeOpenSession()
             Else
                 DisposeOpenSession()
             End If
