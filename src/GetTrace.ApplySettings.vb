@@ -400,11 +400,13 @@ Partial Public Class GetTrace
     Private Sub DisconnectToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisconnectToolStripButton.Click
         MainForm.MenuStrip1.Focus()
         Try
-
+            ' StopConnect enables Connect again, so whether a session is open is read before it.
+            Dim connected As Boolean = Not ConnectToolStripButton.Enabled
             StopConnect()
 
-            If ConnectToolStripButton.Enabled = False Then
-                ' Serial links hold spSession, while TCP/IP, USB and GPIB all use mbSession.
+            If connected Then
+                ' Serial links hold spSession, while TCP/IP, USB, GPIB and wireless all use
+                ' mbSession.
                 If ComPortRadioButton.Checked = True Then
                     spSession.Dispose()
                 ElseIf TCPIPRadioButton.Checked = True Then
@@ -412,6 +414,8 @@ Partial Public Class GetTrace
                 ElseIf USBRadioButton.Checked = True Then
                     mbSession.Dispose()
                 ElseIf GPIBRadioButton.Checked = True Then
+                    mbSession.Dispose()
+                ElseIf WirelessRadioButton.Checked = True Then
                     mbSession.Dispose()
                 End If
             End If

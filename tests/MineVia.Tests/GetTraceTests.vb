@@ -53,9 +53,12 @@ Public Class GetTraceTests
                 g.ConnectToolStripButton.PerformClick()
                 Assert.Equal(pair.Item2, g.DeviceNameLabel.Text)
                 Assert.Equal("1E+08", Ask(g, ":FREQ:STAR?"))
+                Dim session As Object = GetType(GetTrace).GetField(If(pair.Item1 Is g.ComPortRadioButton, "spSession", "mbSession"), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(g)
                 g.DisconnectToolStripButton.PerformClick()
                 Assert.Equal("--", g.DeviceNameLabel.Text)
                 Assert.True(g.ConnectToolStripButton.Enabled)
+                ' The session is closed, not left open to the instrument.
+                Assert.Throws(Of ObjectDisposedException)(Sub() CType(session, NationalInstruments.VisaNS.MessageBasedSession).Write("*CLS"))
             Next
             Assert.Empty(Bench.Shown)
         Finally
