@@ -124,6 +124,20 @@ Partial Public Class GetTrace
                     Me.Controls.Find("ChannelBWTr" & pii & "Label", True)(0).Text = "--"
                     Me.Controls.Find("ChPowerLabelTr" & pii & "Label", True)(0).Text = "--"
                 Else
+                    ' The markers can be dragged past each other, so the left one always
+                    ' becomes Xstart.
+                    If IntervalX1PictureBox.Location.X > IntervalX2PictureBox.Location.X Then
+                        ' Subtracting MAIN_SHIFT_X turns a marker's pixel X into a trace point
+                        ' index. A marker at X = 110 reads point 100.
+                        Xstart = IntervalX2PictureBox.Location.X - MAIN_SHIFT_X
+                        Xend = IntervalX1PictureBox.Location.X - MAIN_SHIFT_X
+                    Else
+                        Xstart = IntervalX1PictureBox.Location.X - MAIN_SHIFT_X
+                        Xend = IntervalX2PictureBox.Location.X - MAIN_SHIFT_X
+                    End If
+                    ' Clamping keeps the indexes inside the 601 points of TraValue.
+                    If Xstart < 0 Then Xstart = 0
+                    If Xend > 600 Then Xend = 600
                     For pi = Xstart To Xend
                         If TraValue(pii - 1, pi) <> 0 Then
                             IsInteger = True
@@ -134,21 +148,6 @@ Partial Public Class GetTrace
                         Me.Controls.Find("ChannelBWTr" & pii & "Label", True)(0).Text = "--"
                         Me.Controls.Find("ChPowerLabelTr" & pii & "Label", True)(0).Text = "--"  'ChPowerLabelTr1Label
                     Else
-                        ' The markers can be dragged past each other, so the left one always
-                        ' becomes Xstart.
-                        If IntervalX1PictureBox.Location.X > IntervalX2PictureBox.Location.X Then
-                            ' Subtracting MAIN_SHIFT_X turns a marker's pixel X into a trace point
-                            ' index. A marker at X = 110 reads point 100.
-                            Xstart = IntervalX2PictureBox.Location.X - MAIN_SHIFT_X
-                            Xend = IntervalX1PictureBox.Location.X - MAIN_SHIFT_X
-                        Else
-                            Xstart = IntervalX1PictureBox.Location.X - MAIN_SHIFT_X
-                            Xend = IntervalX2PictureBox.Location.X - MAIN_SHIFT_X
-                        End If
-                        ' Clamping keeps the indexes inside the 601 points of TraValue.
-                        If Xstart < 0 Then Xstart = 0
-                        If Xend > 600 Then Xend = 600
-
                         For pi = Xstart To Xend
                             ' Turns each dB point into linear power before summing. For example,
                             ' -20 gives 0.01.

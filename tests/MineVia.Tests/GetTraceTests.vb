@@ -505,13 +505,14 @@ Public Class GetTraceTests
 
     <Fact>
     Public Sub ChannelPowerBetweenTheIntervalLines()
-        ' A record of one step over 100..160 MHz (RBW 100 kHz): trace 1 at -20 dBm on points
-        ' 100..200 and -60 dBm elsewhere, trace 3 at -40 dBm everywhere, traces 2 and 4 blank.
+        ' A record of one step over 100..160 MHz (RBW 100 kHz): trace 1 at 0 dBm on point 0, -20
+        ' dBm on points 100..200 and -60 dBm elsewhere, trace 3 at -40 dBm everywhere, traces 2
+        ' and 4 blank.
         Dim file As String = Path.Combine(Bench.NewFolder(), "step.Tr9")
         Dim level = Function(v As Func(Of Integer, Integer)) String.Join("", Enumerable.Range(0, 601).Select(Function(i) v(i) & ","))
         IO.File.WriteAllLines(file, {"Recording interval:0:1", "Store the length of time:0:0:0:1", "Data: 2024-01-02     Time: 10 : 00 : 00",
             "Ref:0  dBm,0", "Att:10dB,", "Sacle:10dB/,", "Start Freq:100000000,", "Center:130MHz,", "Stop Freq:160MHz,", "RBW:100000,", "VBW:100kHz,",
-            "Span:60000000,", "Sweep:10  ms,", "Unit:dBm,", "Trace1:0,0,", level(Function(i) If(i >= 100 AndAlso i <= 200, -20, -60)), "Trace2:Blank,",
+            "Span:60000000,", "Sweep:10  ms,", "Unit:dBm,", "Trace1:0,0,", level(Function(i) If(i = 0, 0, If(i >= 100 AndAlso i <= 200, -20, -60))), "Trace2:Blank,",
             "Trace3:0,0,", level(Function(i) -40), "Trace4:Blank,"}.Concat(Enumerable.Range(1, 6).Select(Function(i) "Mkr" & i & ":OFF")).Concat(Enumerable.Range(1, 6).Select(Function(i) "DMkr" & i & ":OFF")))
         Dim g As GetTrace = Open()
         Try
