@@ -141,8 +141,9 @@ Partial Public Class GetTrace
     End Sub
 
     Private Sub LimitTextBox_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LimitTextBox.Leave
-        ' An emptied field gets TextLastString back before LimitValueSetting sees it.
-        If sender.text = "" Then
+        ' An emptied field, or one that is no number, such as a lone "-", gets TextLastString
+        ' back before LimitValueSetting sees it.
+        If Not Double.TryParse(sender.text, Globalization.NumberStyles.Float, Nothing, 0.0) Then
             sender.text = TextLastString
         End If
         LimitValueSetting(sender)

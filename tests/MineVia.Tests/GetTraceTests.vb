@@ -584,6 +584,11 @@ Public Class GetTraceTests
             Assert.Equal("3250", g.StopFreqTextBox.Text)
             g.AmpTextBox.Text = "50" : g.CheckAmp(g.AmpTextBox)
             g.LimitTextBox.Text = "-200" : g.LimitValueSetting(g.LimitTextBox)
+            ' A lone "-" left in the limit box gives way to the value it held.
+            g.TabControl1.SelectedIndex = 4
+            g.LimitTextBox.Focus()
+            g.LimitTextBox.Text = "-"
+            g.AmpTextBox.Focus()
             g.AvgONValueTextBox.Text = "500"
             g.PeakExcursionTextBox.Text = "120"
             Assert.Equal({"30", "-120", "200", "100"}, {g.AmpTextBox.Text, g.LimitTextBox.Text, g.AvgONValueTextBox.Text, g.PeakExcursionTextBox.Text})
