@@ -49,11 +49,11 @@ Public Class LimitSetForm
         Dim i As String
         mystring = ""
         fsdirectory = ReadTraceForm.EMIFolderTextBox.Text
-        ' This runs before the Try, so a missing folder is not reported by the message box below.
-        myfilepath = My.Computer.FileSystem.GetFiles(fsdirectory, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
 
         Try
             LimitDataGridView.Rows.Clear()
+            ' A missing folder is reported by the message box below, and leaves the list empty.
+            myfilepath = My.Computer.FileSystem.GetFiles(fsdirectory, FileIO.SearchOption.SearchTopLevelOnly, "*.csv")
 
             For Each i In myfilepath
 
@@ -81,19 +81,19 @@ Public Class LimitSetForm
                 End If
             Next
 
-            ' With no rows there is no current cell, so Remove and Open are disabled to keep their
-            ' handlers from reading one.
-            If LimitDataGridView.Rows.Count = 0 Then
-                RemoveButton.Enabled = False
-                OpenButton.Enabled = False
-            Else
-                RemoveButton.Enabled = True
-                OpenButton.Enabled = True
-            End If
-
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
+
+        ' With no rows there is no current cell, so Remove and Open are disabled to keep their
+        ' handlers from reading one.
+        If LimitDataGridView.Rows.Count = 0 Then
+            RemoveButton.Enabled = False
+            OpenButton.Enabled = False
+        Else
+            RemoveButton.Enabled = True
+            OpenButton.Enabled = True
+        End If
         Return Nothing
     End Function
 

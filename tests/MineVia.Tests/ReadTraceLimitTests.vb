@@ -182,6 +182,19 @@ Public Class ReadTraceLimitTests
             ' Closing LimitSetForm refills the EMI menus; the chosen main line stays.
             Assert.Equal({"B.csv", "C.csv"}, rt.OtherMenuItem.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).OrderBy(Function(s) s))
             Assert.Equal("B.csv", rt.StandardMenuItem.Text)
+
+            ' The folder is gone: the list says so and is left empty, with nothing to open or remove.
+            Bench.Shown.Clear()
+            Directory.Delete(folder, True)
+            Act("LimitSetForm", Sub(f) CType(f, LimitSetForm).CloseButton.PerformClick())
+            main.LimitLineToolStripMenuItem.PerformClick()
+            If failure IsNot Nothing Then Throw failure
+            Dim list As LimitSetForm = MyProject.Forms.LimitSetForm
+            Assert.Equal({"False", "False"}, Rows(list.LimitDataGridView).Concat({CStr(list.OpenButton.Enabled), CStr(list.RemoveButton.Enabled)}))
+            ' Closing it, the EMI window finds its limit file gone too.
+            Assert.Contains(folder, Bench.Shown(0))
+            Assert.Equal({"File not found!!"}, Bench.Shown.Skip(1))
+            Bench.Shown.Clear()
         Finally
             CloseReadTrace(rt)
         End Try
