@@ -225,7 +225,11 @@ Partial Public Class ReadTraceForm
             MacStopFreq = Math.Pow(10, MacStopX * Solpe) * FreqStartValue
 
             ' From here MacStartX and MacStopX hold indexes into the peak list, not pixels. The
-            ' list is sorted by falling frequency, so the stop marker yields the lower index.
+            ' list is sorted by falling frequency, so the stop marker yields the lower index. With
+            ' no peak below the start marker the range runs to the end of the list; with none below
+            ' the stop marker it is empty.
+            MacStopX = x_peak - 1
+            MacStartX = x_peak
             For kk = 0 To x_peak - 1
                 If MacStartFreq >= PeakFreq_Arry(kk) Then
                     MacStopX = kk - 1
@@ -238,7 +242,7 @@ Partial Public Class ReadTraceForm
 
             For kk = 0 To x_peak - 1
                 If MacStopFreq > PeakFreq_Arry(kk) Then
-                    MacStartX = kk - 1
+                    MacStartX = kk
                     If MacStartX < 0 Then
                         MacStartX = 0
                     End If
@@ -247,6 +251,8 @@ Partial Public Class ReadTraceForm
             Next
 
             ' The highest amplitude among the selected peaks wins; its frequency is shown in MHz.
+            ' With no peak between the markers nothing is shown.
+            If MacStartX > MacStopX Then Return vbNullString
             MacStartFreqY = PeakAmp_Arry(MacStartX)
             MacStartFreq = (PeakFreq_Arry(MacStartX) / 1000000.0)
 

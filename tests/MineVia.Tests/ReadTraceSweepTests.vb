@@ -179,6 +179,31 @@ Public Class ReadTraceSweepTests
     End Sub
 
     <Fact>
+    Public Sub AddPeakTakesTheHighestPeakBetweenTheMarkers()
+        Dim form As ReadTraceForm = Open()
+        Try
+            ' With RMS detection and a narrow VBW the noise is smooth: the three signals are the only
+            ' peaks.
+            form.DetectionComboBox.Text = "RMS"
+            form.VBWComboBox.SelectedItem = "30kHz"
+            form.EditPeakTableToolStripButton.PerformClick()
+            SingleSweep(form)
+            form.OpenIntervalCheckBox.Checked = True
+            ' Markers at 150 and 500 MHz take 250 MHz, not the stronger 1 GHz; at 40 and 90 MHz,
+            ' with no peak between them, nothing.
+            For Each x In {({285, 491}), ({59, 198})}
+                form.IntervalX1PictureBox.Location = New Point(x(1), 0)
+                form.IntervalX2PictureBox.Location = New Point(x(0), 0)
+                form.AddPeakButton.PerformClick()
+            Next
+            Assert.Equal({"249.95", ""}, {form.EditFreq1TextBox.Text, form.EditFreq2TextBox.Text})
+        Finally
+            Close(form)
+        End Try
+        Assert.Empty(Bench.Shown)
+    End Sub
+
+    <Fact>
     Public Sub ViewTraceSavesReopensAndShows()
         Dim form As ReadTraceForm = Open()
         Dim csv As String = Path.Combine(Bench.NewFolder(), "view.csv")
