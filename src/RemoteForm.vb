@@ -138,8 +138,13 @@ Public Class RemoteForm
         imageInstance.ipString = IP1TextBox.Text & "." & IP2TextBox.Text & "." & IP3TextBox.Text & "." & IP4TextBox.Text
 
         ' ConnectCheck runs on the UI thread, so the form does not respond during the query and
-        ' the port probes.
-        ConnectCheck()
+        ' the port probes. An instrument that cannot be reached or does not answer is reported.
+        Try
+            ConnectCheck()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, "Connect Failed", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            StopClient()
+        End Try
 
     End Sub
 
@@ -185,6 +190,7 @@ Public Class RemoteForm
             ButtonEMC.Visible = False
             MessageBox.Show("Model Error!", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             StopClient()
+            Exit Sub
         End If
 
         socket1 = New Net.Sockets.TcpClient
@@ -815,7 +821,8 @@ Public Class RemoteForm
             ' finished draw.
             If imageUpdateControlFlag Then
                 ' The clone leaves the caller free to reuse its bitmap once this returns. Paint
-                ' draws only from imageBmp.
+                ' draws only from imageBmp. The frame it replaces is released.
+                imageBmp.Dispose()
                 imageBmp = CType(bmp.Clone(), Bitmap)
                 If SettingEmailForm.SendemailCheckBox.Checked = True _
                     AndAlso SettingEmailForm.SendModeSingleRadioButton.Checked Then

@@ -745,7 +745,8 @@ Public Class RemoteForm930
 
             If imageUpdateControlFlag = True Then
                 ' Clone gives the form its own copy, so imageBmp does not share the caller's
-                ' bitmap.
+                ' bitmap. The frame it replaces is released.
+                imageBmp.Dispose()
                 imageBmp = bmp.Clone
                 ' Single mode mails once and then unchecks the option. A later red pixel sends
                 ' nothing until the option is checked again.

@@ -83,9 +83,37 @@ Public Class RemoteTests
         Return picture
     End Function
 
+    ''' <summary>Whether the frame the panel shows is released once the next one takes its place.</summary>
+    Private Shared Function ReleasesReplacedFrames(ByVal panel As Form) As Boolean
+        Dim field As Reflection.FieldInfo = panel.GetType().GetField("imageBmp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim shown As Bitmap = CType(field.GetValue(panel), Bitmap)
+        Assert.True(Bench.WaitUntil(Function() field.GetValue(panel) IsNot shown, 5000))
+        Try
+            Return shown.Width < 0
+        Catch ex As ArgumentException
+            Return True
+        End Try
+    End Function
+
+    ''' <summary>An instrument of the refused model on a port of its own: it answers one query with a V2 identity.</summary>
+    Private Shared Function OldModel() As TcpListener
+        Dim listener As New TcpListener(IPAddress.Loopback, 0)
+        listener.Start()
+        listener.BeginAcceptTcpClient(Sub(r)
+                                          Using client As TcpClient = listener.EndAcceptTcpClient(r)
+                                              Dim query(255) As Byte
+                                              client.GetStream().Read(query, 0, query.Length)
+                                              Dim reply As Byte() = Encoding.ASCII.GetBytes("Old model,SIM0002,V2.00" & vbLf)
+                                              client.GetStream().Write(reply, 0, reply.Length)
+                                          End Using
+                                      End Sub, Nothing)
+        Return listener
+    End Function
+
     <Fact>
     Public Sub ConnectShowsTheLiveScreenAndDisconnects()
         Bench.StartInstrument()
+        Bench.StartAnswering()
         Bench.Shown.Clear()
         Assert.Equal("1", Scpi(":FREQ:SPAN 100 MHz;*OPC?"))
         Dim main As MainForm = MyProject.Forms.MainForm : main.Show()
@@ -98,13 +126,36 @@ Public Class RemoteTests
             Assert.True(remote.ButtonEMC.Visible)
             Assert.True(Shows(remote.JPGPictureBox9330, Pass))
             Assert.Equal(Grid, Screen(remote.JPGPictureBox9330).GetPixel(50, 85))
+            Assert.True(ReleasesReplacedFrames(remote))
             remote.ClientStopButton.PerformClick()
             Assert.True(remote.ClientButton.Enabled)
             Assert.False(remote.ButtonFrequency.Enabled)
+            Assert.Empty(Bench.Shown)
+
+            ' An instrument of the refused model is told apart and left; its screen is not read.
+            Dim old As TcpListener = OldModel()
+            Environment.SetEnvironmentVariable("VISA_STUB_PORT", CType(old.LocalEndpoint, IPEndPoint).Port.ToString())
+            Try
+                remote.ClientButton.PerformClick()
+            Finally
+                Environment.SetEnvironmentVariable("VISA_STUB_PORT", Nothing)
+                old.Stop()
+            End Try
+            Dim images As Object = GetType(RemoteForm).GetField("imageInstance", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(remote)
+            Assert.False(CType(images, ImageReadClass).connectFlag)
+            Assert.True(remote.ClientButton.Enabled)
+
+            ' No instrument at the address: the error is shown and the panel stays disconnected.
+            Bench.StopInstrument()
+            remote.ClientButton.PerformClick()
+            Assert.True(remote.ClientButton.Enabled)
+            Assert.False(remote.ButtonFrequency.Enabled)
+            Assert.Equal("Model Error!", Bench.Shown(0))
+            Assert.StartsWith("VI_ERROR_RSRC_NFOUND", Bench.Shown(1))
         Finally
+            Bench.Shown.Clear()
             ClosePanel(remote)
         End Try
-        Assert.Empty(Bench.Shown)
     End Sub
 
     <Fact>
@@ -216,6 +267,7 @@ Public Class RemoteTests
         Dim other As RemoteForm930 = CType(OpenPanel("930"), RemoteForm930)
         Dim file As String
         Try
+            Assert.True(ReleasesReplacedFrames(other))
             file = SaveTo(other.SaveFileDialog1, "screen.png")
             MyProject.Forms.MainForm.SaveAsRemoteToolStripMenuItem.PerformClick()
         Finally
