@@ -251,8 +251,9 @@ Partial Public Class ReadTraceForm
             Next
 
             ' The highest amplitude among the selected peaks wins; its frequency is shown in MHz.
-            ' With no peak between the markers nothing is shown.
-            If MacStartX > MacStopX Then Return vbNullString
+            ' With no peak between the markers nothing is shown. That includes a start marker
+            ' above every peak, which the clamp above leaves at index 0.
+            If MacStartX > MacStopX OrElse PeakFreq_Arry(MacStopX) <= MacStartFreq Then Return vbNullString
             MacStartFreqY = PeakAmp_Arry(MacStartX)
             MacStartFreq = (PeakFreq_Arry(MacStartX) / 1000000.0)
 

@@ -180,23 +180,24 @@ Public Class ReadTraceSweepTests
 
     <Fact>
     Public Sub AddPeakTakesTheHighestPeakBetweenTheMarkers()
-        Dim form As ReadTraceForm = Open()
+        ' One band, 30 to 300 MHz, on a log grid: a marker at x stands for 30 * 10^((x - 10) / 600) MHz.
+        Dim form As ReadTraceForm = Open({"Description: add peak", "30,40", "300,40"})
         Try
-            ' With RMS detection and a narrow VBW the noise is smooth: the three signals are the only
-            ' peaks.
+            ' With RMS detection and a narrow VBW the noise is smooth: the signals near 100 and 250
+            ' MHz are the only peaks.
             form.DetectionComboBox.Text = "RMS"
             form.VBWComboBox.SelectedItem = "30kHz"
             form.EditPeakTableToolStripButton.PerformClick()
             SingleSweep(form)
             form.OpenIntervalCheckBox.Checked = True
-            ' Markers at 150 and 500 MHz take 250 MHz, not the stronger 1 GHz; at 40 and 90 MHz,
-            ' with no peak between them, nothing.
-            For Each x In {({285, 491}), ({59, 198})}
+            ' No peak between 150 and 240 MHz, nor between 40 and 90, nor between 270 and 290, so
+            ' these add nothing; 80 to 150 MHz takes the one near 100.
+            For Each x In {({429, 551}), ({84, 296}), ({582, 601}), ({265, 429})}
                 form.IntervalX1PictureBox.Location = New Point(x(1), 0)
                 form.IntervalX2PictureBox.Location = New Point(x(0), 0)
                 form.AddPeakButton.PerformClick()
             Next
-            Assert.Equal({"249.95", ""}, {form.EditFreq1TextBox.Text, form.EditFreq2TextBox.Text})
+            Assert.Equal({"100.2", "", ""}, {form.EditFreq1TextBox.Text, form.EditFreq2TextBox.Text, form.EditFreq3TextBox.Text})
         Finally
             Close(form)
         End Try
