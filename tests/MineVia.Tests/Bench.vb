@@ -130,6 +130,18 @@ Public Module Bench
                End Function)
     End Sub
 
+    ''' <summary>
+    ''' Answers the next save dialog with a file in a new folder, where the dialog opens: Mono's
+    ''' file dialog can hang on closing while it still makes thumbnails of the pictures it shows, as
+    ''' in the folder of the picture it saved last.
+    ''' </summary>
+    Public Function SaveTo(ByVal dialog As SaveFileDialog, ByVal name As String) As String
+        dialog.InitialDirectory = NewFolder()
+        dialog.FileName = ""
+        AnswerFile(Path.Combine(dialog.InitialDirectory, name))
+        Return Path.Combine(dialog.InitialDirectory, name)
+    End Function
+
     ''' <summary>Hands a window message to a control, as Mono's message loop does with mouse and key input.</summary>
     Public Sub Send(ByVal c As Control, ByVal msg As Integer, ByVal wParam As Integer, ByVal lParam As Integer)
         Dim wndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)

@@ -347,6 +347,7 @@ Public Class GetTraceTests
             Assert.Equal("-20", rows(300)(1))
             Assert.Equal(4, lines.Where(Function(l) l.StartsWith("Trace")).Count())
 
+            Dim pictures As New List(Of String)
             For Each toner In {False, True}
                 Bench.Answer(Function(f)
                                  If Not f.ContainsFocus Then Return False
@@ -355,10 +356,10 @@ Public Class GetTraceTests
                                  t.SelectSaveOkButton.PerformClick()
                                  Return True
                              End Function)
-                Bench.AnswerFile(Path.Combine(dir, toner & ".png"))
+                pictures.Add(Bench.SaveTo(g.ImageSaveFileDialog, toner & ".png"))
                 g.SaveToolStripButton.PerformClick()
             Next
-            Using normal As New Bitmap(Path.Combine(dir, "False.png")), toned As New Bitmap(Path.Combine(dir, "True.png"))
+            Using normal As New Bitmap(pictures(0)), toned As New Bitmap(pictures(1))
                 Assert.Equal(normal.Size, toned.Size)
                 ' The picture holds trace 1 (yellow) with the -20 dBm peak at the middle of the span.
                 Dim x0 As Integer = g.TracePictureBox.Left + 10 + 300

@@ -237,7 +237,6 @@ Public Class ReadTraceSweepTests
     <Fact>
     Public Sub PictureSavesNormalAndToner()
         Dim form As ReadTraceForm = Open()
-        Dim dir As String = Bench.NewFolder()
         Dim pictures As New List(Of Bitmap)
         Try
             SingleSweep(form)
@@ -249,9 +248,9 @@ Public Class ReadTraceSweepTests
                                  CType(f, SaveTypeForm).SelectSaveOkButton.PerformClick()
                                  Return True
                              End Function)
-                Bench.AnswerFile(Path.Combine(dir, toner & ".png"))
+                Dim file As String = Bench.SaveTo(form.SaveFileDialog1, toner & ".png")
                 form.SaveToolStripButton.PerformClick()
-                pictures.Add(New Bitmap(Path.Combine(dir, toner & ".png")))
+                pictures.Add(New Bitmap(file))
             Next
             ' The dialog of the next start opens on the saved choice, and OK keeps it.
             MyProject.Forms.SaveTypeForm = Nothing
@@ -260,9 +259,9 @@ Public Class ReadTraceSweepTests
                              CType(f, SaveTypeForm).SelectSaveOkButton.PerformClick()
                              Return True
                          End Function)
-            Bench.AnswerFile(Path.Combine(dir, "saved.png"))
+            Dim saved As String = Bench.SaveTo(form.SaveFileDialog1, "saved.png")
             form.SaveToolStripButton.PerformClick()
-            pictures.Add(New Bitmap(Path.Combine(dir, "saved.png")))
+            pictures.Add(New Bitmap(saved))
         Finally
             Close(form)
         End Try

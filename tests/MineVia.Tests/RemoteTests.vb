@@ -65,17 +65,6 @@ Public Class RemoteTests
         MyProject.Forms.MainForm.SettingEMailToolStripMenuItem.Enabled = True
     End Sub
 
-    ''' <summary>
-    ''' Answers the panel's save dialog with a file in a new folder, where the dialog opens: Mono's
-    ''' file dialog can hang on closing while it still makes thumbnails of the pictures it shows.
-    ''' </summary>
-    Private Shared Function SaveTo(ByVal dialog As SaveFileDialog, ByVal name As String) As String
-        dialog.InitialDirectory = Bench.NewFolder()
-        dialog.FileName = ""
-        Bench.AnswerFile(Path.Combine(dialog.InitialDirectory, name))
-        Return Path.Combine(dialog.InitialDirectory, name)
-    End Function
-
     ''' <summary>Reads a saved picture and deletes it, so that no later dialog shows it.</summary>
     Private Shared Function Saved(ByVal file As String) As Bitmap
         Dim picture As New Bitmap(New MemoryStream(IO.File.ReadAllBytes(file)))
@@ -241,10 +230,10 @@ Public Class RemoteTests
         Dim normalFile, tonerFile As String
         Try
             MyProject.Forms.SaveTypeForm.SaveTonerRadioButton.Checked = False : MyProject.Forms.SaveTypeForm.NormalRadioButton.Checked = True
-            normalFile = SaveTo(remote.SaveFileDialog1, "normal.png")
+            normalFile = Bench.SaveTo(remote.SaveFileDialog1, "normal.png")
             remote.ButtonSavejpeg.PerformClick()
             MyProject.Forms.SaveTypeForm.SaveTonerRadioButton.Checked = True : MyProject.Forms.SaveTypeForm.NormalRadioButton.Checked = False
-            tonerFile = SaveTo(remote.SaveFileDialog1, "toner.png")
+            tonerFile = Bench.SaveTo(remote.SaveFileDialog1, "toner.png")
             MyProject.Forms.MainForm.SaveAsRemoteToolStripMenuItem.PerformClick()
         Finally
             MyProject.Forms.SaveTypeForm.SaveTonerRadioButton.Checked = False : MyProject.Forms.SaveTypeForm.NormalRadioButton.Checked = True
@@ -268,7 +257,7 @@ Public Class RemoteTests
         Dim file As String
         Try
             Assert.True(ReleasesReplacedFrames(other))
-            file = SaveTo(other.SaveFileDialog1, "screen.png")
+            file = Bench.SaveTo(other.SaveFileDialog1, "screen.png")
             MyProject.Forms.MainForm.SaveAsRemoteToolStripMenuItem.PerformClick()
         Finally
             ClosePanel(other)
