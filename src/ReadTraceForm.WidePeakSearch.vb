@@ -227,15 +227,12 @@ Partial Public Class ReadTraceForm
             ' From here MacStartX and MacStopX hold indexes into the peak list, not pixels. The
             ' list is sorted by falling frequency, so the stop marker yields the lower index. With
             ' no peak below the start marker the range runs to the end of the list; with none below
-            ' the stop marker it is empty.
+            ' the stop marker, or none above the start marker, it is empty.
             MacStopX = x_peak - 1
             MacStartX = x_peak
             For kk = 0 To x_peak - 1
                 If MacStartFreq >= PeakFreq_Arry(kk) Then
                     MacStopX = kk - 1
-                    If MacStopX < 0 Then
-                        MacStopX = 0
-                    End If
                     Exit For '这里exit for的作用限于for, 之后才头交给if -End If
                 End If
             Next
@@ -243,17 +240,13 @@ Partial Public Class ReadTraceForm
             For kk = 0 To x_peak - 1
                 If MacStopFreq > PeakFreq_Arry(kk) Then
                     MacStartX = kk
-                    If MacStartX < 0 Then
-                        MacStartX = 0
-                    End If
                     Exit For
                 End If
             Next
 
             ' The highest amplitude among the selected peaks wins; its frequency is shown in MHz.
-            ' With no peak between the markers nothing is shown. That includes a start marker
-            ' above every peak, which the clamp above leaves at index 0.
-            If MacStartX > MacStopX OrElse PeakFreq_Arry(MacStopX) <= MacStartFreq Then Return vbNullString
+            ' With no peak between the markers nothing is shown.
+            If MacStartX > MacStopX Then Return vbNullString
             MacStartFreqY = PeakAmp_Arry(MacStartX)
             MacStartFreq = (PeakFreq_Arry(MacStartX) / 1000000.0)
 
