@@ -404,21 +404,7 @@ Partial Public Class GetTrace
             Dim connected As Boolean = Not ConnectToolStripButton.Enabled
             StopConnect()
 
-            If connected Then
-                ' Serial links hold spSession, while TCP/IP, USB, GPIB and wireless all use
-                ' mbSession.
-                If ComPortRadioButton.Checked = True Then
-                    spSession.Dispose()
-                ElseIf TCPIPRadioButton.Checked = True Then
-                    mbSession.Dispose()
-                ElseIf USBRadioButton.Checked = True Then
-                    mbSession.Dispose()
-                ElseIf GPIBRadioButton.Checked = True Then
-                    mbSession.Dispose()
-                ElseIf WirelessRadioButton.Checked = True Then
-                    mbSession.Dispose()
-                End If
-            End If
+            If connected Then DisposeOpenSession()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error05", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
